@@ -1,0 +1,1 @@
+Friend Delegate Sub ProjectEventDelegate(ByVal sender As Object, ByVal e As RunoffEventArgs.ProjectEventArgs)

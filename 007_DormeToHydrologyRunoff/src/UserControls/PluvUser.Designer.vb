@@ -1,0 +1,728 @@
+Imports System.Windows.Forms
+
+Namespace UserControls
+Partial Class PluvUser
+    Inherits UserControl
+
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.gbxTempCrit = New System.Windows.Forms.GroupBox()
+        Me.lblNamePluvOper = New System.Windows.Forms.Label()
+        Me.rdoValue = New System.Windows.Forms.RadioButton()
+        Me.rdoPR = New System.Windows.Forms.RadioButton()
+        Me.lblDaysAntPio = New System.Windows.Forms.Label()
+        Me.cmbAntProPlu = New System.Windows.Forms.ComboBox()
+        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.cmbPluvStat = New System.Windows.Forms.ComboBox()
+        Me.lblPluvDes = New System.Windows.Forms.Label()
+        Me.lblAltitudine = New System.Windows.Forms.Label()
+        Me.txtAltit = New System.Windows.Forms.TextBox()
+        Me.trkDaysAntProPlu = New System.Windows.Forms.TrackBar()
+        Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
+        Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
+        Me.pbxNotefiles = New System.Windows.Forms.PictureBox()
+        Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
+        Me.toolAlarms = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.pnlTable1 = New System.Windows.Forms.Panel()
+        Me.btnSearchStation = New System.Windows.Forms.Button()
+        Me.pnlTable2 = New System.Windows.Forms.Panel()
+        Me.nudDaysAntProPlu = New System.Windows.Forms.NumericUpDown()
+        Me.lvwPluvCum = New System.Windows.Forms.ListView()
+        Me.clmDDA = New System.Windows.Forms.ColumnHeader()
+        Me.clmAltit = New System.Windows.Forms.ColumnHeader()
+        Me.clmHp = New System.Windows.Forms.ColumnHeader()
+        Me.clmNote = New System.Windows.Forms.ColumnHeader()
+        Me.lblPirDes = New System.Windows.Forms.Label()
+        Me.txtPirDes = New System.Windows.Forms.TextBox()
+        Me.pnlTable4 = New System.Windows.Forms.Panel()
+        Me.gbxPluvCum = New System.Windows.Forms.GroupBox()
+        Me.lblDaysPluv = New System.Windows.Forms.Label()
+        Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
+        Me.txtAreaCont = New System.Windows.Forms.TextBox()
+        Me.txtCodPluvSt = New System.Windows.Forms.TextBox()
+        Me.btnSearchPluvSt = New System.Windows.Forms.Button()
+        Me.lblPrPlu = New System.Windows.Forms.Label()
+        Me.lblAreaPluvCont = New System.Windows.Forms.Label()
+        Me.lblCodePluvStat = New System.Windows.Forms.Label()
+        Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
+        Me.toolEsporta = New System.Windows.Forms.ToolStripSplitButton()
+        Me.toolNarrative = New System.Windows.Forms.ToolStripMenuItem()
+        Me.DescrUser1 = New DescrUser()
+        Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
+        Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
+        Me.txtFilePluv = New System.Windows.Forms.ToolStripTextBox()
+        Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnSave = New System.Windows.Forms.ToolStripButton()
+        Me.UndoToolStripButton = New System.Windows.Forms.ToolStripButton()
+        Me.btnPrint = New System.Windows.Forms.ToolStripButton()
+        Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
+        Me.btnExport = New System.Windows.Forms.ToolStripButton()
+        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
+        Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
+        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
+        Me.gbxTempCrit.SuspendLayout()
+        CType(Me.trkDaysAntProPlu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.TableLayoutPanel1.SuspendLayout()
+        CType(Me.pbxNotefiles, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.StatusStrip1.SuspendLayout()
+        Me.pnlTable1.SuspendLayout()
+        Me.pnlTable2.SuspendLayout()
+        CType(Me.nudDaysAntProPlu, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.pnlTable4.SuspendLayout()
+        Me.gbxPluvCum.SuspendLayout()
+        Me.TableLayoutPanel2.SuspendLayout()
+        Me.ToolStrip2.SuspendLayout()
+        Me.ToolStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'gbxTempCrit
+        '
+        Me.gbxTempCrit.Controls.Add(Me.lblNamePluvOper)
+        Me.gbxTempCrit.Controls.Add(Me.rdoValue)
+        Me.gbxTempCrit.Controls.Add(Me.rdoPR)
+        Me.gbxTempCrit.Controls.Add(Me.lblDaysAntPio)
+        Me.gbxTempCrit.Controls.Add(Me.cmbAntProPlu)
+        Me.gbxTempCrit.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gbxTempCrit.Location = New System.Drawing.Point(212, 124)
+        Me.gbxTempCrit.Name = "gbxTempCrit"
+        Me.gbxTempCrit.Size = New System.Drawing.Size(264, 90)
+        Me.gbxTempCrit.TabIndex = 23
+        Me.gbxTempCrit.TabStop = False
+        Me.gbxTempCrit.Text = "Tempo critico storico(giorni)"
+        '
+        'lblNamePluvOper
+        '
+        Me.lblNamePluvOper.AutoSize = True
+        Me.lblNamePluvOper.Location = New System.Drawing.Point(5, 48)
+        Me.lblNamePluvOper.Name = "lblNamePluvOper"
+        Me.lblNamePluvOper.Size = New System.Drawing.Size(147, 13)
+        Me.lblNamePluvOper.TabIndex = 19
+        Me.lblNamePluvOper.Text = "Operational pluv. station name"
+        '
+        'rdoValue
+        '
+        Me.rdoValue.AutoSize = True
+        Me.rdoValue.Location = New System.Drawing.Point(8, 65)
+        Me.rdoValue.Name = "rdoValue"
+        Me.rdoValue.Size = New System.Drawing.Size(99, 17)
+        Me.rdoValue.TabIndex = 18
+        Me.rdoValue.Text = "A"
+        '
+        'rdoPR
+        '
+        Me.rdoPR.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.rdoPR.AutoSize = True
+        Me.rdoPR.Checked = True
+        Me.rdoPR.Location = New System.Drawing.Point(144, 65)
+        Me.rdoPR.Name = "rdoPR"
+        Me.rdoPR.Size = New System.Drawing.Size(96, 17)
+        Me.rdoPR.TabIndex = 17
+        Me.rdoPR.TabStop = True
+        Me.rdoPR.Text = "P"
+        '
+        'lblDaysAntPio
+        '
+        Me.lblDaysAntPio.AutoSize = True
+        Me.lblDaysAntPio.Location = New System.Drawing.Point(5, 22)
+        Me.lblDaysAntPio.Name = "lblDaysAntPio"
+        Me.lblDaysAntPio.Size = New System.Drawing.Size(99, 13)
+        Me.lblDaysAntPio.TabIndex = 16
+        Me.lblDaysAntPio.Text = "Antecedent rainfall"
+        '
+        'cmbAntProPlu
+        '
+        Me.cmbAntProPlu.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmbAntProPlu.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbAntProPlu.Location = New System.Drawing.Point(110, 19)
+        Me.cmbAntProPlu.Name = "cmbAntProPlu"
+        Me.cmbAntProPlu.Size = New System.Drawing.Size(148, 21)
+        Me.cmbAntProPlu.TabIndex = 15
+        '
+        'lblTitle
+        '
+        Me.lblTitle.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblTitle.AutoSize = True
+        Me.lblTitle.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTitle.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblTitle.Location = New System.Drawing.Point(2, 14)
+        Me.lblTitle.Name = "lblTitle"
+        Me.lblTitle.Size = New System.Drawing.Size(117, 13)
+        Me.lblTitle.TabIndex = 21
+        Me.lblTitle.Text = "Rainfall-runoff line definition with station"
+        '
+        'cmbPluvStat
+        '
+        Me.cmbPluvStat.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmbPluvStat.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPluvStat.Items.AddRange(New Object() {"No station", "Pluviometric station", "Pluviographic station", "Raingauge station", "Synthetic station"})
+        Me.cmbPluvStat.Location = New System.Drawing.Point(5, 31)
+        Me.cmbPluvStat.Name = "cmbPluvStat"
+        Me.cmbPluvStat.Size = New System.Drawing.Size(183, 21)
+        Me.cmbPluvStat.TabIndex = 20
+        '
+        'lblPluvDes
+        '
+        Me.lblPluvDes.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblPluvDes.AutoSize = True
+        Me.lblPluvDes.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPluvDes.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblPluvDes.Location = New System.Drawing.Point(3, 265)
+        Me.lblPluvDes.Name = "lblPluvDes"
+        Me.lblPluvDes.Size = New System.Drawing.Size(203, 13)
+        Me.lblPluvDes.TabIndex = 19
+        Me.lblPluvDes.Text = "Rainfall-runoff line description"
+        '
+        'lblAltitudine
+        '
+        Me.lblAltitudine.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblAltitudine.AutoSize = True
+        Me.lblAltitudine.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblAltitudine.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblAltitudine.Location = New System.Drawing.Point(3, 235)
+        Me.lblAltitudine.Name = "lblAltitudine"
+        Me.lblAltitudine.Size = New System.Drawing.Size(124, 13)
+        Me.lblAltitudine.TabIndex = 18
+        Me.lblAltitudine.Text = "Northern Apennines Line"
+        '
+        'txtAltit
+        '
+        Me.txtAltit.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.txtAltit.Location = New System.Drawing.Point(0, 6)
+        Me.txtAltit.Name = "txtAltit"
+        Me.txtAltit.Size = New System.Drawing.Size(71, 20)
+        Me.txtAltit.TabIndex = 25
+        Me.txtAltit.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'trkDaysAntProPlu
+        '
+        Me.trkDaysAntProPlu.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.trkDaysAntProPlu.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.trkDaysAntProPlu.Location = New System.Drawing.Point(6, 19)
+        Me.trkDaysAntProPlu.Maximum = 100
+        Me.trkDaysAntProPlu.Name = "trkDaysAntProPlu"
+        Me.trkDaysAntProPlu.Size = New System.Drawing.Size(204, 45)
+        Me.trkDaysAntProPlu.SmallChange = 10
+        Me.trkDaysAntProPlu.TabIndex = 26
+        Me.trkDaysAntProPlu.TickFrequency = 10
+        Me.trkDaysAntProPlu.TickStyle = System.Windows.Forms.TickStyle.TopLeft
+        '
+        'ErrorProvider1
+        '
+        Me.ErrorProvider1.ContainerControl = Me
+        '
+        'TableLayoutPanel1
+        '
+        Me.TableLayoutPanel1.ColumnCount = 3
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 55.0!))
+        Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
+        Me.TableLayoutPanel1.Controls.Add(Me.pbxNotefiles, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.StatusStrip1, 0, 11)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblAltitudine, 0, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblPluvDes, 0, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.pnlTable1, 1, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.pnlTable2, 1, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.lvwPluvCum, 0, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblPirDes, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtPirDes, 1, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.pnlTable4, 0, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.gbxPluvCum, 2, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.gbxTempCrit, 1, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel2, 2, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.DescrUser1, 2, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.ToolStrip1, 0, 2)
+        Me.TableLayoutPanel1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel1.Location = New System.Drawing.Point(0, 0)
+        Me.TableLayoutPanel1.Name = "TableLayoutPanel1"
+        Me.TableLayoutPanel1.RowCount = 13
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 5.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 5.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 40.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 10.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 10.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel1.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 5.0!))
+        Me.TableLayoutPanel1.Size = New System.Drawing.Size(701, 475)
+        Me.TableLayoutPanel1.TabIndex = 28
+        '
+        'pbxNotefiles
+        '
+        Me.TableLayoutPanel1.SetColumnSpan(Me.pbxNotefiles, 3)
+        Me.pbxNotefiles.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pbxNotefiles.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bbp
+        Me.pbxNotefiles.Location = New System.Drawing.Point(0, 0)
+        Me.pbxNotefiles.Margin = New System.Windows.Forms.Padding(0)
+        Me.pbxNotefiles.Name = "pbxNotefiles"
+        Me.pbxNotefiles.Size = New System.Drawing.Size(701, 40)
+        Me.pbxNotefiles.TabIndex = 49
+        Me.pbxNotefiles.TabStop = False
+        '
+        'StatusStrip1
+        '
+        Me.TableLayoutPanel1.SetColumnSpan(Me.StatusStrip1, 3)
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolAlarms})
+        Me.StatusStrip1.Location = New System.Drawing.Point(0, 448)
+        Me.StatusStrip1.Name = "StatusStrip1"
+        Me.StatusStrip1.Size = New System.Drawing.Size(701, 22)
+        Me.StatusStrip1.TabIndex = 0
+        Me.StatusStrip1.Text = "StatusStrip1"
+        '
+        'toolAlarms
+        '
+        Me.toolAlarms.BackColor = System.Drawing.Color.Transparent
+        Me.toolAlarms.Name = "toolAlarms"
+        Me.toolAlarms.Size = New System.Drawing.Size(11, 17)
+        Me.toolAlarms.Text = ""
+        '
+        'pnlTable1
+        '
+        Me.pnlTable1.Controls.Add(Me.btnSearchStation)
+        Me.pnlTable1.Controls.Add(Me.txtAltit)
+        Me.pnlTable1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlTable1.Location = New System.Drawing.Point(212, 227)
+        Me.pnlTable1.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
+        Me.pnlTable1.Name = "pnlTable1"
+        Me.pnlTable1.Size = New System.Drawing.Size(267, 30)
+        Me.pnlTable1.TabIndex = 29
+        '
+        'btnSearchStation
+        '
+        Me.btnSearchStation.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.btnSearchStation.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSearchStation.Location = New System.Drawing.Point(75, 7)
+        Me.btnSearchStation.Margin = New System.Windows.Forms.Padding(1)
+        Me.btnSearchStation.Name = "btnSearchStation"
+        Me.btnSearchStation.Size = New System.Drawing.Size(30, 19)
+        Me.btnSearchStation.TabIndex = 26
+        Me.btnSearchStation.Text = "..."
+        Me.btnSearchStation.UseVisualStyleBackColor = True
+        '
+        'pnlTable2
+        '
+        Me.pnlTable2.Controls.Add(Me.nudDaysAntProPlu)
+        Me.pnlTable2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlTable2.Location = New System.Drawing.Point(212, 257)
+        Me.pnlTable2.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
+        Me.pnlTable2.Name = "pnlTable2"
+        Me.pnlTable2.Size = New System.Drawing.Size(267, 30)
+        Me.pnlTable2.TabIndex = 30
+        '
+        'nudDaysAntProPlu
+        '
+        Me.nudDaysAntProPlu.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.nudDaysAntProPlu.Location = New System.Drawing.Point(0, 6)
+        Me.nudDaysAntProPlu.Maximum = New Decimal(New Integer() {180, 0, 0, 0})
+        Me.nudDaysAntProPlu.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.nudDaysAntProPlu.Name = "nudDaysAntProPlu"
+        Me.nudDaysAntProPlu.Size = New System.Drawing.Size(71, 20)
+        Me.nudDaysAntProPlu.TabIndex = 26
+        Me.nudDaysAntProPlu.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.nudDaysAntProPlu.Value = New Decimal(New Integer() {15, 0, 0, 0})
+        '
+        'lvwPluvCum
+        '
+        Me.lvwPluvCum.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.clmDDA, Me.clmAltit, Me.clmHp, Me.clmNote})
+        Me.TableLayoutPanel1.SetColumnSpan(Me.lvwPluvCum, 2)
+        Me.lvwPluvCum.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lvwPluvCum.FullRowSelect = True
+        Me.lvwPluvCum.GridLines = True
+        Me.lvwPluvCum.Location = New System.Drawing.Point(3, 300)
+        Me.lvwPluvCum.Name = "lvwPluvCum"
+        Me.lvwPluvCum.Size = New System.Drawing.Size(473, 145)
+        Me.lvwPluvCum.TabIndex = 31
+        Me.lvwPluvCum.UseCompatibleStateImageBehavior = False
+        Me.lvwPluvCum.View = System.Windows.Forms.View.Details
+        '
+        'clmDDA
+        '
+        Me.clmDDA.Text = "DDA (Km²)"
+        Me.clmDDA.Width = 30
+        '
+        'clmAltit
+        '
+        Me.clmAltit.Text = "Altitude"
+        Me.clmAltit.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmAltit.Width = 100
+        '
+        'clmHp
+        '
+        Me.clmHp.Text = "Hp"
+        Me.clmHp.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmHp.Width = 100
+        '
+        'clmNote
+        '
+        Me.clmNote.Text = "Note"
+        Me.clmNote.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmNote.Width = 100
+        '
+        'lblPirDes
+        '
+        Me.lblPirDes.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblPirDes.AutoSize = True
+        Me.lblPirDes.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPirDes.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblPirDes.Location = New System.Drawing.Point(3, 94)
+        Me.lblPirDes.Name = "lblPirDes"
+        Me.lblPirDes.Size = New System.Drawing.Size(124, 13)
+        Me.lblPirDes.TabIndex = 21
+        Me.lblPirDes.Text = "Pluviographic station name"
+        '
+        'txtPirDes
+        '
+        Me.txtPirDes.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtPirDes.Location = New System.Drawing.Point(212, 91)
+        Me.txtPirDes.Name = "txtPirDes"
+        Me.txtPirDes.Size = New System.Drawing.Size(264, 20)
+        Me.txtPirDes.TabIndex = 33
+        '
+        'pnlTable4
+        '
+        Me.pnlTable4.Controls.Add(Me.lblTitle)
+        Me.pnlTable4.Controls.Add(Me.cmbPluvStat)
+        Me.pnlTable4.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pnlTable4.Location = New System.Drawing.Point(3, 124)
+        Me.pnlTable4.Name = "pnlTable4"
+        Me.pnlTable4.Size = New System.Drawing.Size(203, 90)
+        Me.pnlTable4.TabIndex = 37
+        '
+        'gbxPluvCum
+        '
+        Me.gbxPluvCum.Controls.Add(Me.lblDaysPluv)
+        Me.gbxPluvCum.Controls.Add(Me.trkDaysAntProPlu)
+        Me.gbxPluvCum.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gbxPluvCum.Location = New System.Drawing.Point(482, 124)
+        Me.gbxPluvCum.Name = "gbxPluvCum"
+        Me.gbxPluvCum.Size = New System.Drawing.Size(216, 90)
+        Me.gbxPluvCum.TabIndex = 28
+        Me.gbxPluvCum.TabStop = False
+        Me.gbxPluvCum.Text = "Pluvgrafic stations"
+        '
+        'lblDaysPluv
+        '
+        Me.lblDaysPluv.AutoSize = True
+        Me.lblDaysPluv.Location = New System.Drawing.Point(6, 61)
+        Me.lblDaysPluv.Name = "lblDaysPluv"
+        Me.lblDaysPluv.Size = New System.Drawing.Size(67, 13)
+        Me.lblDaysPluv.TabIndex = 27
+        Me.lblDaysPluv.Text = "Duration of precipitation"
+        '
+        'TableLayoutPanel2
+        '
+        Me.TableLayoutPanel2.ColumnCount = 3
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 35.0!))
+        Me.TableLayoutPanel2.Controls.Add(Me.txtAreaCont, 1, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.txtCodPluvSt, 1, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.btnSearchPluvSt, 2, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblPrPlu, 0, 1)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblAreaPluvCont, 0, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblCodePluvStat, 0, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.ToolStrip2, 0, 0)
+        Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TableLayoutPanel2.Location = New System.Drawing.Point(482, 300)
+        Me.TableLayoutPanel2.Name = "TableLayoutPanel2"
+        Me.TableLayoutPanel2.RowCount = 6
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 25.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle())
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Absolute, 5.0!))
+        Me.TableLayoutPanel2.RowStyles.Add(New System.Windows.Forms.RowStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
+        Me.TableLayoutPanel2.Size = New System.Drawing.Size(216, 145)
+        Me.TableLayoutPanel2.TabIndex = 38
+        '
+        'txtAreaCont
+        '
+        Me.txtAreaCont.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtAreaCont.Location = New System.Drawing.Point(107, 53)
+        Me.txtAreaCont.Name = "txtAreaCont"
+        Me.txtAreaCont.ReadOnly = True
+        Me.txtAreaCont.Size = New System.Drawing.Size(71, 20)
+        Me.txtAreaCont.TabIndex = 3
+        Me.txtAreaCont.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtCodPluvSt
+        '
+        Me.txtCodPluvSt.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtCodPluvSt.Location = New System.Drawing.Point(107, 79)
+        Me.txtCodPluvSt.Name = "txtCodPluvSt"
+        Me.txtCodPluvSt.ReadOnly = True
+        Me.txtCodPluvSt.Size = New System.Drawing.Size(71, 20)
+        Me.txtCodPluvSt.TabIndex = 3
+        Me.txtCodPluvSt.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'btnSearchPluvSt
+        '
+        Me.btnSearchPluvSt.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnSearchPluvSt.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnSearchPluvSt.Location = New System.Drawing.Point(182, 79)
+        Me.btnSearchPluvSt.Margin = New System.Windows.Forms.Padding(1)
+        Me.btnSearchPluvSt.Name = "btnSearchPluvSt"
+        Me.btnSearchPluvSt.Size = New System.Drawing.Size(33, 19)
+        Me.btnSearchPluvSt.TabIndex = 27
+        Me.btnSearchPluvSt.Text = "..."
+        Me.btnSearchPluvSt.UseVisualStyleBackColor = True
+        '
+        'lblPrPlu
+        '
+        Me.lblPrPlu.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblPrPlu.AutoSize = True
+        Me.TableLayoutPanel2.SetColumnSpan(Me.lblPrPlu, 3)
+        Me.lblPrPlu.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblPrPlu.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblPrPlu.Location = New System.Drawing.Point(3, 31)
+        Me.lblPrPlu.Name = "lblPrPlu"
+        Me.lblPrPlu.Size = New System.Drawing.Size(53, 13)
+        Me.lblPrPlu.TabIndex = 1
+        Me.lblPrPlu.Text = "Precipitazione"
+        '
+        'lblAreaPluvCont
+        '
+        Me.lblAreaPluvCont.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblAreaPluvCont.AutoSize = True
+        Me.lblAreaPluvCont.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblAreaPluvCont.Location = New System.Drawing.Point(3, 56)
+        Me.lblAreaPluvCont.Name = "lblAreaPluvCont"
+        Me.lblAreaPluvCont.Size = New System.Drawing.Size(76, 13)
+        Me.lblAreaPluvCont.TabIndex = 28
+        Me.lblAreaPluvCont.Text = "Rainfall-Runoff area"
+        '
+        'lblCodePluvStat
+        '
+        Me.lblCodePluvStat.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblCodePluvStat.AutoSize = True
+        Me.lblCodePluvStat.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblCodePluvStat.Location = New System.Drawing.Point(3, 82)
+        Me.lblCodePluvStat.Name = "lblCodePluvStat"
+        Me.lblCodePluvStat.Size = New System.Drawing.Size(98, 13)
+        Me.lblCodePluvStat.TabIndex = 28
+        Me.lblCodePluvStat.Text = "Operational pluv. station"
+        '
+        'ToolStrip2
+        '
+        Me.TableLayoutPanel2.SetColumnSpan(Me.ToolStrip2, 3)
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolEsporta, Me.ToolStripSeparator3, Me.ToolStripButton3})
+        Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
+        Me.ToolStrip2.Name = "ToolStrip2"
+        Me.ToolStrip2.Size = New System.Drawing.Size(216, 25)
+        Me.ToolStrip2.TabIndex = 33
+        Me.ToolStrip2.Text = "ToolStrip2"
+        '
+        'toolEsporta
+        '
+        Me.toolEsporta.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolNarrative})
+        Me.toolEsporta.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdk
+        Me.toolEsporta.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.toolEsporta.Name = "toolEsporta"
+        Me.toolEsporta.Size = New System.Drawing.Size(73, 22)
+        Me.toolEsporta.Text = "Export"
+        Me.toolEsporta.ToolTipText = "Exports grafical data"
+        '
+        'toolNarrative
+        '
+        Me.toolNarrative.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bec
+        Me.toolNarrative.Name = "toolNarrative"
+        Me.toolNarrative.Size = New System.Drawing.Size(190, 22)
+        Me.toolNarrative.Text = "Exports data to file"
+        Me.toolNarrative.ToolTipText = "Exports data to file"
+        '
+        'DescrUser1
+        '
+        Me.DescrUser1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.DescrUser1.Element = Nothing
+        Me.DescrUser1.Location = New System.Drawing.Point(482, 84)
+        Me.DescrUser1.MinimumSize = New System.Drawing.Size(150, 36)
+        Me.DescrUser1.Name = "DescrUser1"
+        Me.DescrUser1.Size = New System.Drawing.Size(216, 36)
+        Me.DescrUser1.TabIndex = 39
+        '
+        'ToolStrip1
+        '
+        Me.TableLayoutPanel1.SetColumnSpan(Me.ToolStrip1, 3)
+        Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.txtFilePluv, Me.ToolStripSeparator1, Me.btnSave, Me.UndoToolStripButton, Me.btnPrint, Me.ToolStripSeparator2, Me.btnExport})
+        Me.ToolStrip1.Location = New System.Drawing.Point(0, 45)
+        Me.ToolStrip1.Name = "ToolStrip1"
+        Me.ToolStrip1.Size = New System.Drawing.Size(701, 31)
+        Me.ToolStrip1.TabIndex = 48
+        Me.ToolStrip1.Text = "ToolStrip1"
+        '
+        'ToolStripLabel1
+        '
+        Me.ToolStripLabel1.Name = "ToolStripLabel1"
+        Me.ToolStripLabel1.Size = New System.Drawing.Size(88, 28)
+        Me.ToolStripLabel1.Text = "File"
+        '
+        'txtFilePluv
+        '
+        Me.txtFilePluv.Name = "txtFilePluv"
+        Me.txtFilePluv.Size = New System.Drawing.Size(300, 31)
+        '
+        'ToolStripSeparator1
+        '
+        Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
+        Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 31)
+        '
+        'btnSave
+        '
+        Me.btnSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnSave.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bed
+        Me.btnSave.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(28, 28)
+        Me.btnSave.Text = "Save"
+        Me.btnSave.ToolTipText = "Save"
+        '
+        'UndoToolStripButton
+        '
+        Me.UndoToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.UndoToolStripButton.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bel
+        Me.UndoToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.UndoToolStripButton.Name = "UndoToolStripButton"
+        Me.UndoToolStripButton.Size = New System.Drawing.Size(28, 28)
+        Me.UndoToolStripButton.Text = "Undo"
+        Me.UndoToolStripButton.ToolTipText = "Undo the most recent execution limited to the current session"
+        '
+        'btnPrint
+        '
+        Me.btnPrint.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnPrint.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdj
+        Me.btnPrint.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPrint.Name = "btnPrint"
+        Me.btnPrint.Size = New System.Drawing.Size(28, 28)
+        Me.btnPrint.Text = "Print"
+        Me.btnPrint.ToolTipText = "Customizes and prints the current graph"
+        '
+        'ToolStripSeparator2
+        '
+        Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
+        Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 31)
+        '
+        'btnExport
+        '
+        Me.btnExport.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnExport.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdl
+        Me.btnExport.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnExport.Name = "btnExport"
+        Me.btnExport.Size = New System.Drawing.Size(28, 28)
+        Me.btnExport.Text = "Export data"
+        '
+        'ToolStripSeparator3
+        '
+        Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
+        Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 25)
+        '
+        'ToolStripButton3
+        '
+        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.ToolStripButton3.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdm
+        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.ToolStripButton3.Name = "ToolStripButton3"
+        Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
+        Me.ToolStripButton3.Text = "Save"
+        Me.ToolStripButton3.ToolTipText = "Settings"
+        '
+        'PluvUser
+        '
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
+        Me.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.Controls.Add(Me.TableLayoutPanel1)
+        Me.HelpProvider1.SetHelpKeyword(Me, "PluvUser")
+        Me.HelpProvider1.SetHelpNavigator(Me, System.Windows.Forms.HelpNavigator.Topic)
+        Me.MinimumSize = New System.Drawing.Size(670, 475)
+        Me.Name = "PluvUser"
+        Me.HelpProvider1.SetShowHelp(Me, True)
+        Me.Size = New System.Drawing.Size(701, 475)
+        Me.gbxTempCrit.ResumeLayout(False)
+        Me.gbxTempCrit.PerformLayout()
+        CType(Me.trkDaysAntProPlu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.TableLayoutPanel1.ResumeLayout(False)
+        Me.TableLayoutPanel1.PerformLayout()
+        CType(Me.pbxNotefiles, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.StatusStrip1.ResumeLayout(False)
+        Me.StatusStrip1.PerformLayout()
+        Me.pnlTable1.ResumeLayout(False)
+        Me.pnlTable1.PerformLayout()
+        Me.pnlTable2.ResumeLayout(False)
+        CType(Me.nudDaysAntProPlu, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.pnlTable4.ResumeLayout(False)
+        Me.pnlTable4.PerformLayout()
+        Me.gbxPluvCum.ResumeLayout(False)
+        Me.gbxPluvCum.PerformLayout()
+        Me.TableLayoutPanel2.ResumeLayout(False)
+        Me.TableLayoutPanel2.PerformLayout()
+        Me.ToolStrip2.ResumeLayout(False)
+        Me.ToolStrip2.PerformLayout()
+        Me.ToolStrip1.ResumeLayout(False)
+        Me.ToolStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents gbxTempCrit As GroupBox
+    Friend WithEvents lblNamePluvOper As Windows.Forms.Label
+    Friend WithEvents rdoValue As RadioButton
+    Friend WithEvents rdoPR As RadioButton
+    Friend WithEvents lblDaysAntPio As Label
+    Friend WithEvents cmbAntProPlu As ComboBox
+    Friend WithEvents lblTitle As Windows.Forms.Label
+    Friend WithEvents cmbPluvStat As Windows.Forms.ComboBox
+    Friend WithEvents lblPluvDes As Windows.Forms.Label
+    Friend WithEvents lblAltitudine As Windows.Forms.Label
+    Friend WithEvents txtAltit As Windows.Forms.TextBox
+    Friend WithEvents trkDaysAntProPlu As TrackBar
+    Friend WithEvents ErrorProvider1 As Windows.Forms.ErrorProvider
+    Friend WithEvents TableLayoutPanel1 As Windows.Forms.TableLayoutPanel
+    Friend WithEvents pbxNotefiles As Windows.Forms.PictureBox
+    Friend WithEvents StatusStrip1 As Windows.Forms.StatusStrip
+    Friend WithEvents toolAlarms As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents pnlTable1 As Panel
+    Friend WithEvents btnSearchStation As Windows.Forms.Button
+    Friend WithEvents pnlTable2 As Panel
+    Friend WithEvents nudDaysAntProPlu As NumericUpDown
+    Friend WithEvents lvwPluvCum As Windows.Forms.ListView
+    Friend WithEvents clmDDA As Windows.Forms.ColumnHeader
+    Friend WithEvents clmAltit As Windows.Forms.ColumnHeader
+    Friend WithEvents clmHp As Windows.Forms.ColumnHeader
+    Friend WithEvents clmNote As Windows.Forms.ColumnHeader
+    Friend WithEvents lblPirDes As Windows.Forms.Label
+    Friend WithEvents txtPirDes As Windows.Forms.TextBox
+    Friend WithEvents pnlTable4 As Panel
+    Friend WithEvents gbxPluvCum As Windows.Forms.GroupBox
+    Friend WithEvents lblDaysPluv As Label
+    Friend WithEvents TableLayoutPanel2 As Windows.Forms.TableLayoutPanel
+    Friend WithEvents txtAreaCont As TextBox
+    Friend WithEvents txtCodPluvSt As Windows.Forms.TextBox
+    Friend WithEvents btnSearchPluvSt As Button
+    Friend WithEvents lblPrPlu As Label
+    Friend WithEvents lblAreaPluvCont As Windows.Forms.Label
+    Friend WithEvents lblCodePluvStat As Windows.Forms.Label
+    Friend WithEvents ToolStrip2 As ToolStrip
+    Friend WithEvents toolEsporta As Windows.Forms.ToolStripSplitButton
+    Friend WithEvents toolNarrative As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DescrUser1 As DescrUser
+    Friend WithEvents ToolStrip1 As Windows.Forms.ToolStrip
+    Friend WithEvents ToolStripLabel1 As ToolStripLabel
+    Friend WithEvents txtFilePluv As Windows.Forms.ToolStripTextBox
+    Friend WithEvents ToolStripSeparator1 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnSave As Windows.Forms.ToolStripButton
+    Friend WithEvents UndoToolStripButton As Windows.Forms.ToolStripButton
+    Friend WithEvents btnPrint As Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator2 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents btnExport As ToolStripButton
+    Friend WithEvents ToolTip1 As Windows.Forms.ToolTip
+    Friend WithEvents ToolStripSeparator3 As Windows.Forms.ToolStripSeparator
+    Friend WithEvents ToolStripButton3 As Windows.Forms.ToolStripButton
+    Friend WithEvents HelpProvider1 As Windows.Forms.HelpProvider
+End Class
+End Namespace
