@@ -97,7 +97,7 @@ Public Class Attivazione
             Dim scelta As New Selezione(stati)
             scelta.ShowDialog()
             If scelta.DialogResult = Windows.Forms.DialogResult.OK Then
-                stato = scelta.i
+                stato = scelta.Selezionato
             Else
                 MessageBox.Show("Attivazione annullata", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If
@@ -181,14 +181,14 @@ Public Class Attivazione
                 LabelCambiEseguiti.Text = ServiceManager.Resmanager.GetString("Frase014") & ": " & stato.CambiEseguiti.ToString
                 LabelCambiDisponibili.Text = ServiceManager.Resmanager.GetString("Frase015") & ": " & stato.CambiPossibili.ToString
 
-            ElseIf stato.Risultato = ServiceRisultatoAttivazione.Ok Then
+            ElseIf stato.Risultato = ServiceRisultatoAttivazione.SoftwareAttivabile Then
                 LabelStato.Text = ServiceManager.Resmanager.GetString("Frase020")
                 If stato.AttivazioneVersionePrecedente Then
                     LabelStato.Text &= Environment.NewLine & ServiceManager.Resmanager.GetString("Frase022")
                 End If
                 LabelTipoAttivazione.Text = ServiceManager.Resmanager.GetString("Frase011") & ": " & stato.Tipo.ToString
                 _swAttivabile = True
-                If stato.Tipo = ServiceLicenzeTipoAttivazione.Online Then
+                If stato.Tipo = ServiceTipoAttivazione.Software Then
                     LabelLicRilasciate.Text = ServiceManager.Resmanager.GetString("Frase012") & ": " & stato.LicenzeRilasciate.ToString
                     LabelLicDisponibili.Text = ServiceManager.Resmanager.GetString("Frase013") & ": " & stato.LicenzeSoftwareDisponibili.ToString
                     ' Change counts are shown only when the maximum has been exceeded; otherwise
@@ -320,7 +320,7 @@ Public Class Attivazione
             ' Passing Me as owner centres the selection dialog on this form.
             scelta.ShowDialog(Me)
             If scelta.DialogResult = Windows.Forms.DialogResult.OK Then
-                stato = scelta.i
+                stato = scelta.Selezionato
             Else
                 MessageBox.Show("Attivazione annullata", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
             End If

@@ -121,12 +121,13 @@ Public Class LicenseSW
         Dim miosimmetrico As Passport = ServiceManager.MyPassport
 
         Dim mySimClient As SymmetricAlgorithm = SymmetricAlgorithm.Create
+        ' Senza chiavi (risorsa Settings assente) anche l'assegnazione fallisce: la licenza e' rifiutata.
+        Try
         mySimClient.Key = miosimmetrico.k1.Key
         mySimClient.IV = miosimmetrico.k1.IV
         Dim cs As New CryptoStream(st, mySimClient.CreateDecryptor, CryptoStreamMode.Read)
         Dim br As New BinaryReader(cs)
         Dim s As String
-        Try
             s = miosimmetrico.DecodeString(br.ReadString)
             Dim cdCliente As UInt32 = Convert.ToUInt32(s)
             _intestazioneLicenza = New Intestazione(cdCliente)

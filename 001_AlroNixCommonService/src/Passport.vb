@@ -60,6 +60,8 @@ Public Class Passport
 
     Private Sub New(sm As ServiceManager)
         _sm = sm
+        ' Settings.Apri restituisce Nothing se la risorsa non si decodifica: le chiavi restano vuote.
+        If Settings.Apri IsNot Nothing Then
         Dim k1() As Byte = Convert.FromBase64String(Settings.Apri.Code.Item("3"))
         Dim ms As New MemoryStream(k1)
         Dim rij As RijndaelManaged = InizializeCrypto(4)
@@ -68,6 +70,7 @@ Public Class Passport
         Me.k1 = New ServiceKeyPair With {.Key = sr.ReadBytes(32), .IV = sr.ReadBytes(16)}
         Me.k2 = New ServiceKeyPair With {.Key = sr.ReadBytes(32), .IV = sr.ReadBytes(16)}
         sr.Close()
+        End If
 
         _connessioneDisponibile = _sm.ConnessioneDisponibile()
 

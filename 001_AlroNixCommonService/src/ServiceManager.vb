@@ -355,7 +355,7 @@ Public Class ServiceManager
             Dim stato() As ServiceStatoAttivazione = QueryStatoAttivazione()
             If stato IsNot Nothing Then
                 For i As Integer = 0 To stato.Length - 1
-                    If stato(i).CodiceProgramma = artID AndAlso stato(i).Risultato = ServiceEsitoRichiesta.Approvata AndAlso stato(i).AttivazioneVersionePrecedente = False Then
+                    If stato(i).CodiceProgramma = artID AndAlso stato(i).Risultato = ServiceRisultatoAttivazione.SoftwareAttivabile AndAlso stato(i).AttivazioneVersionePrecedente = False Then
                         Return True
                     End If
                 Next

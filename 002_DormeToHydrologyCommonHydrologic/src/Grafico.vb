@@ -1174,49 +1174,28 @@ Public Class Grafico
 
             If .ShowDialog = System.Windows.Forms.DialogResult.OK Then
 
-                Dim myTempFiles As New TempFileCollection
-                Dim strFileName As String = myTempFiles.AddExtension(StringLookup.yu(401), False)
-
-                Dim gg As Graphics = Me._supDisegno.Surface.CreateGraphics()
-
-                Dim m_graph As Graphics
-
-                Dim metaFile As Metafile = Nothing
-                Dim hdc As IntPtr = gg.GetHdc
-                ' The chart is first recorded to a temporary metafile, then converted to the
-                ' chosen raster format by Save.
-                metaFile = New Metafile(strFileName, hdc)
-
-                gg.ReleaseHdc(hdc)
-
-                m_graph = Graphics.FromImage(metaFile)
-
-                ' Points here, whereas SalvaEmf uses pixels.
-                m_graph.PageUnit = GraphicsUnit.Point
-                Me.DisegnaAssiCartesiani(m_graph)
-
-                m_graph.Dispose()
+                ' libgdiplus (Mono) can't record a metafile, so the chart is drawn into a bitmap
+                ' by GetGrafico and then saved in the chosen raster format.
+                Dim immagine As Bitmap = Me.GetGrafico()
 
                 ' FilterIndex is 1-based and must follow the filter order in the dialog string.
                 ' Any other index saves nothing.
                 Select Case .FilterIndex
                     Case 1
-                        metaFile.Save(.FileName, ImageFormat.Bmp)
+                        immagine.Save(.FileName, ImageFormat.Bmp)
 
                     Case 2
-                        metaFile.Save(.FileName, ImageFormat.Jpeg)
+                        immagine.Save(.FileName, ImageFormat.Jpeg)
                     Case 3
-                        metaFile.Save(.FileName, ImageFormat.Gif)
+                        immagine.Save(.FileName, ImageFormat.Gif)
 
                     Case 4
-                        metaFile.Save(.FileName, ImageFormat.Png)
+                        immagine.Save(.FileName, ImageFormat.Png)
 
                     Case 5
-                        metaFile.Save(.FileName, ImageFormat.Tiff)
+                        immagine.Save(.FileName, ImageFormat.Tiff)
                 End Select
-                metaFile.Dispose()
-                myTempFiles.Delete()
-                myTempFiles = Nothing
+                immagine.Dispose()
             End If
         End With
 
@@ -1228,39 +1207,24 @@ Public Class Grafico
         Dim gg As Graphics
 
         Dim m_graph As Graphics
-        Dim metaFile As Metafile = Nothing
-        Dim hdc As IntPtr
-
-        Dim myTempFiles As New TempFileCollection
-        Dim strFileName As String
-
-        strFileName = myTempFiles.AddExtension(StringLookup.yu(401), False)
 
         gg = Me._supDisegno.Surface.CreateGraphics()
         ' The layout is recomputed for the screen before capturing.
         Me.CalcolaAreaGrafico(gg, Me._supDisegno)
         Me.Refresh()
 
-        hdc = gg.GetHdc
-        metaFile = New Metafile(strFileName, hdc)
-        gg.ReleaseHdc(hdc)
-
-        m_graph = Graphics.FromImage(metaFile)
+        ' libgdiplus (Mono) can't record a metafile, so the chart is drawn straight into a
+        ' bitmap of the panel's size.
+        m_image = New Bitmap(Me._supDisegno.Surface.Width, Me._supDisegno.Surface.Height)
+        m_graph = Graphics.FromImage(m_image)
 
         Me.DisegnaAssiCartesiani(m_graph)
 
-        metaFile.Dispose()
         m_graph.Dispose()
 
-        metaFile = Nothing
         m_graph = Nothing
         gg = Nothing
 
-        ' The returned bitmap is loaded from the temporary metafile written above.
-        m_image = New Bitmap(strFileName)
-
-        myTempFiles.Delete()
-        myTempFiles = Nothing
         Return m_image
     End Function
 

@@ -20,7 +20,7 @@ Friend Class GraphSelection
     End Property
     Private ReadOnly Property RegionOfSelection As Region
         Get
-            Return If(_selection IsNot Nothing, _selection.Region(DrawArea), Nothing)
+            Return If(_selection IsNot Nothing, _selection.LimitiOggetto(DrawArea), Nothing)
         End Get
     End Property
 
@@ -52,7 +52,7 @@ Friend Class GraphSelection
 
         ' Only series under the point are collected, so the Serie loops below can read ZOrder.
         For Each obj In Elements
-            If obj.Region(DrawArea).IsVisible(Location) AndAlso TypeOf obj Is Serie Then
+            If obj.LimitiOggetto(DrawArea).IsVisible(Location) AndAlso TypeOf obj Is Serie Then
                 selected.Add(obj)
             End If
         Next
@@ -81,7 +81,7 @@ Friend Class GraphSelection
             ' With no series hit, the first element in list order that contains the point is
             ' chosen.
             For Each obj In Elements
-                If obj.Region(DrawArea).IsVisible(Location) Then
+                If obj.LimitiOggetto(DrawArea).IsVisible(Location) Then
                     If obj Is _selection Then
                         DrawArea.Surface.Cursor = Cursors.Default
                     Else

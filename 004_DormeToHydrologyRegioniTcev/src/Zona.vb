@@ -7,9 +7,9 @@ Public Class Zona
     Private _nome As String
     Private _descrizione As String
     Private _mappa As Image
-    Private _serie_ls As List(Of Parametro) 'serie di tempo/parametri
-    Private _serie_ts As List(Of Parametro) 'serie Ts(t)
-    Private _elencoSottozone As List(Of Sottozona)
+    Private _serie_ls As New List(Of Parametro) 'serie di tempo/parametri
+    Private _serie_ts As New List(Of Parametro) 'serie Ts(t)
+    Private _elencoSottozone As New List(Of Sottozona)
 
     ''' <summary>
     ''' sets or gets the zone name

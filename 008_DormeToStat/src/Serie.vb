@@ -36,6 +36,13 @@ Public Class Serie
         _serie = value
     End Sub
 
+    ''' <summary>
+    ''' Serie vuota, i dati si aggiungono con AddDato.
+    ''' </summary>
+    Sub New(ByVal parent As Object)
+        Me.New(New List(Of Double), parent)
+    End Sub
+
 #End Region
 
 #Region "Properties"
@@ -285,8 +292,8 @@ Public Class Serie
                 s3 += ((i - _media) / Me._sqm) ^ 3
             Next i
             ' Unbiased skewness, N/((N-1)(N-2)) times the sum of cubed standardized deviations.
-            ' Values 1, 2, 6 give mean 3, sqm about 2.646, cubed z sum about 1.08, so _ca is about
-            ' 3/2 × 1.08 ≈ 1.62.
+            ' Values 1, 2, 6 give mean 3, sqm about 2.646, cubed z sum about 0.972, so _ca is about
+            ' 3/2 × 0.972 ≈ 1.458.
             _ca = CDbl(N) / CDbl((N - 1) * (N - 2)) * s3
         End If
     End Sub

@@ -221,6 +221,12 @@ Partial Friend NotInheritable Class DeflateEncoder
         Private mWriter As BitWriter
         Private mMatcher As LazyMatcher
 
+        Public Sub New(ByVal target As Stream)
+            mBase = target
+            mWriter = New BitWriter(target)
+            mMatcher = New LazyMatcher()
+        End Sub
+
         Public ReadOnly Property Output() As Stream
             Get
                 Return mBase
@@ -324,7 +330,7 @@ Partial Friend NotInheritable Class DeflateEncoder
             End If
 
             Dim dynamicLength As Integer = DeflateTables.ct(litLengths, litFreq) + DeflateTables.ct(distLengths, distFreq) + extraBits
-            Dim fixedLength As Integer = DeflateTables.cu(litLengths, distLengths) + extraBits
+            Dim fixedLength As Integer = DeflateTables.cu(litFreq, distFreq) + extraBits
 
             Dim useFixed As Boolean = (fixedLength <= dynamicLength) OrElse ((storedLength > dynamicLength) = False)
 

@@ -599,7 +599,7 @@ Public Class Asse
     ''' dell'asse
     ''' </summary>
     ''' <param name="gr">Tramite questo parametro vengono fornite le informazioni sull'ambiente grafico in cui verrà rappresentato l'oggetto</param>
-    Public ReadOnly Property TitleSize(ByVal gr As Graphics) As SizeF Implements IGraphElement.TitleSize
+    Public ReadOnly Property TitleSize(ByVal gr As Graphics) As SizeF
         Get
             If Double.IsPositiveInfinity(Min) OrElse Double.IsNegativeInfinity(Max) OrElse Not TitoloPresente Then
                 Return SizeF.Empty
@@ -675,7 +675,7 @@ Public Class Asse
     ''' <summary>
     ''' Ottiene l'area che delimita i dati rispetto all'asse
     ''' </summary>
-    Friend ReadOnly Property LimitiOggetto(ByVal area As DrawArea) As Region
+    Friend ReadOnly Property LimitiOggetto(ByVal area As DrawArea) As Region Implements IGraphElement.LimitiOggetto
         Get
             Dim result As Region = Nothing
 

@@ -493,7 +493,7 @@ Namespace GraphElements
         ''' <value></value>
         ''' <returns></returns>
         ''' <remarks></remarks>
-        Public ReadOnly Property LimitiOggetto(ByVal area As DrawArea) As System.Drawing.Region
+        Public ReadOnly Property LimitiOggetto(ByVal area As DrawArea) As System.Drawing.Region Implements IGraphElement.LimitiOggetto
             Get
                 ' Returns only a frame 3 px wide on each side of the border: the outer rectangle
                 ' inflated by 3, XOR the inner one deflated by 3. Example: a 100×60 legend gives

@@ -20,6 +20,16 @@ Namespace GraphElements
 
 #End Region
 
+#Region "Costruttori"
+		''' <summary>
+		''' Area di stampa data la pagina del device e il rettangolo interno ai margini.
+		''' </summary>
+		Public Sub New(ByVal page As Rectangle, ByVal margins As Rectangle)
+			MyBase.New(margins.Left - page.Left, page.Right - margins.Right, margins.Top - page.Top, page.Bottom - margins.Bottom)
+			_printRect = page
+		End Sub
+#End Region
+
 #Region "Propietà della Classe"
 		''' <summary>
 		''' Indica l'altezza utile definita come l'altezza areadi stampa meno i margini

@@ -72,7 +72,7 @@ Public Class Serie
         End Get
     End Property
 
-    Public Property IndiceSerie As Integer Implements IGraphElement.IndiceSerie
+    Public Property IndiceSerie As Integer
         Get
             Return _indiceSerie
         End Get
@@ -87,13 +87,13 @@ Public Class Serie
                 _nomeSerie = Descrizioni.DescrizioneIt0003 + _indiceSerie.ToString()
             End If
 
-            ' In colour mode value + 1 also indexes _colori, so value must stay below
-            ' _colori.Length - 1. In black-and-white mode value indexes _motivi, which has 14
+            ' In colour mode the background is the next palette colour, wrapping to the first
+            ' for the last series. In black-and-white mode value indexes _motivi, which has 14
             ' entries.
             If _tipoStampa = ModoStampa.Colore Then
                 _colPrimoPiano = _colori(value)
                 _motivo = SettingsAccess.Settings.SerieStileTratteggio
-                _colSfondo = _colori(value + 1)
+                _colSfondo = _colori((value + 1) Mod _colori.Length)
             ElseIf _tipoStampa = ModoStampa.BiancoNero Then
                 _colPrimoPiano = System.Drawing.Color.Black
                 _colSfondo = System.Drawing.Color.White
@@ -112,7 +112,7 @@ Public Class Serie
         End Set
     End Property
 
-    Public Property ZOrder As Integer Implements IGraphElement.ZOrder
+    Public Property ZOrder As Integer
         Get
             Return _zOrder
         End Get
@@ -125,7 +125,7 @@ Public Class Serie
             Return _datiSerie
         End Get
     End Property
-    Public Property NomeSerie As String Implements IGraphElement.NomeSerie
+    Public Property NomeSerie As String
         Get
             Return _nomeSerie
         End Get
@@ -182,7 +182,7 @@ Public Class Serie
     ''' MinX, MaxX, MinY and MaxY each make one pass over the points and return NaN for an empty
     ''' series.
     ''' </summary>
-    Public ReadOnly Property MinX As Double Implements IGraphElement.MinX
+    Public ReadOnly Property MinX As Double
         Get
             If _datiSerie.Count = 0 Then
                 Return Double.NaN
@@ -197,7 +197,7 @@ Public Class Serie
         End Get
     End Property
 
-    Public ReadOnly Property MaxX As Double Implements IGraphElement.MaxX
+    Public ReadOnly Property MaxX As Double
         Get
             If _datiSerie.Count = 0 Then
                 Return Double.NaN
@@ -212,7 +212,7 @@ Public Class Serie
         End Get
     End Property
 
-    Public ReadOnly Property MinY As Double Implements IGraphElement.MinY
+    Public ReadOnly Property MinY As Double
         Get
             If _datiSerie.Count = 0 Then
                 Return Double.NaN
@@ -227,7 +227,7 @@ Public Class Serie
         End Get
     End Property
 
-    Public ReadOnly Property MaxY As Double Implements IGraphElement.MaxY
+    Public ReadOnly Property MaxY As Double
         Get
             If _datiSerie.Count = 0 Then
                 Return Double.NaN
@@ -459,7 +459,7 @@ Public Class Serie
     Friend _graphContext As GraphSelection
 
     Private _impostazioni As Impostazioni
-    Friend Property Settings As Impostazioni Implements IGraphElement.Settings
+    Friend Property Settings As Impostazioni
         Get
             Return _impostazioni
         End Get
@@ -483,7 +483,7 @@ Public Class Serie
     ''' <summary>
     ''' Nothing is drawn until both axes are assigned.
     ''' </summary>
-    Friend Sub DrawSerie(ByVal f As Graphics) Implements IGraphElement.DrawSerie
+    Friend Sub DrawSerie(ByVal f As Graphics)
         If Me.AsseX_Serie IsNot Nothing AndAlso Me.AsseY_Serie IsNot Nothing Then
             If _tipo = TipoSerie.Istogramma Then
                 DisegnaIstogramma(f)
@@ -502,7 +502,7 @@ Public Class Serie
 
 #Region "DrawData"
 
-    Friend Sub DrawLegendEntry(ByVal f As Graphics, ByVal legendaGrafico As Legenda, ByVal x As Single, ByVal y As Single) Implements IGraphElement.DrawLegendEntry
+    Friend Sub DrawLegendEntry(ByVal f As Graphics, ByVal legendaGrafico As Legenda, ByVal x As Single, ByVal y As Single)
         ' The symbol is 70% of the entry height, starting 15% down, so it is vertically centred
         ' (15 + 70 + 15).
         Dim altezzaSimbolo As Single = legendaGrafico.AltezzaVoceLegenda(f) * 0.7F
@@ -798,7 +798,7 @@ Public Class Serie
     Public Sub ResetColors()
         If _tipoStampa = ModoStampa.Colore Then
             _colPrimoPiano = _colori(_indiceSerie)
-            _colSfondo = _colori(_indiceSerie + 1)
+            _colSfondo = _colori((_indiceSerie + 1) Mod _colori.Length)
         Else
             _colPrimoPiano = System.Drawing.Color.Black
             _colSfondo = System.Drawing.Color.White

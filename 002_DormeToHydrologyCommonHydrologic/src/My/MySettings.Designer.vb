@@ -376,3 +376,22 @@ Namespace My
         End Property
     End Class
 End Namespace
+
+Namespace My
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(), _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(), _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()> _
+    Friend Module MySettingsProperty
+
+        ''' <summary>
+        ''' The same shared instance as SettingsAccess.Settings and MySettings.Instance.
+        ''' </summary>
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")> _
+        Friend ReadOnly Property Settings() As Global.DormeTo.Hydrology.Common.HydrologicGraph.My.MySettings
+            Get
+                Return Global.DormeTo.Hydrology.Common.HydrologicGraph.My.MySettings.Instance
+            End Get
+        End Property
+    End Module
+End Namespace

@@ -43,13 +43,13 @@ Public Class UsrGrafico
             ' Checked only for colour printing; any other print mode shows as unchecked.
             ColorCheckBox.Checked = _datiGrafico.TipoStampa = ModoStampa.Colore
             SeriesListBox.DataSource = _datiGrafico.ElencoSerie
-            SeriesListBox.DisplayMember = "Name"
+            SeriesListBox.DisplayMember = "NomeSerie"
             AxisComboBox.Items.Add(_datiGrafico.AsseX)
             AxisComboBox.Items.Add(_datiGrafico.AsseY)
             ' The second Y axis is listed only when it has been set up, so the list holds two or
             ' three axes.
             If _datiGrafico.AsseY2.AsseImpostato Then AxisComboBox.Items.Add(_datiGrafico.AsseY2)
-            AxisComboBox.DisplayMember = "NomeAsse"
+            AxisComboBox.DisplayMember = "DescrizioneTipo"
             ' Starts with the X axis selected so the axis edit button has an axis to open.
             AxisComboBox.SelectedItem = _datiGrafico.AsseX
             AddHandler TitleTextBox.TextChanged, AddressOf TextBoxTitoloTextChanged
@@ -214,7 +214,7 @@ Public Class UsrGrafico
     End Sub
 
     Private Sub ButtonModificaAsseClick(ByVal sender As Object, ByVal e As EventArgs) Handles AxisEditButton.Click
-        Dim asse As Asse = CType(AxisComboBox.SelectedItem, Asse)
+        Dim asse As GraphElements.Asse = CType(AxisComboBox.SelectedItem, GraphElements.Asse)
         ' Nothing happens when no axis is selected.
         If asse Is Nothing Then Exit Sub
         Dim form As New FormContainer(asse)

@@ -1,6 +1,6 @@
 Namespace Dialogs
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Friend Class CheckOut
+Partial Friend Class CheckOut
     Inherits System.Windows.Forms.Form
 
     'Form esegue l'override del metodo Dispose per pulire l'elenco dei componenti.

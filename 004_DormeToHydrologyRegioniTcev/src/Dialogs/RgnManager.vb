@@ -118,6 +118,7 @@ Namespace Dialogs
                                                   ByVal e As System.Windows.Forms.MouseEventArgs) Handles ZoneListView.MouseDoubleClick
 
             Dim li As ListViewItem = ZoneListView.GetItemAt(e.Location.X, e.Location.Y)
+            If li Is Nothing Then Exit Sub
             m_EditZona(CType(li.Tag, Zona))
 
         End Sub

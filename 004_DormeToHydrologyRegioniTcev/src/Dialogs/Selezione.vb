@@ -149,13 +149,13 @@ Public Class Selezione
         End Get
     End Property
 
-    Public ReadOnly Property LsValue() As Double
+    Public ReadOnly Property RetLs() As Double
         Get
             Return _ls
         End Get
     End Property
 
-    Public ReadOnly Property TsValue() As Double
+    Public ReadOnly Property RetTs() As Double
         Get
             Return _ts
         End Get
@@ -167,7 +167,7 @@ Public Class Selezione
         End Get
     End Property
 
-    Public ReadOnly Property L1Value() As Double
+    Public ReadOnly Property RetL1() As Double
         Get
             Return _l1
         End Get

@@ -17,6 +17,12 @@ Namespace Enums
         DatiCaricati = 6
         DatiSalvati = 7
         DatiOrdinati = 8
+        Editing = 9
+        Modificata = 10
+        ' Altri nomi usati dai chiamanti per gli stessi stati
+        SvuotamentoSerieCompleto = Azzerata
+        DatoEliminato = DatoRimosso
+        GruppoDatiAggiunti = GruppoDatiImmessi
     End Enum
 
 #End Region

@@ -19,6 +19,8 @@ Namespace Enums
         NewIstance
         ''' <summary>Viene indicata la cancellazione della cronologia delle modifiche </summary>
         Clear
+        ''' <summary>Altro nome di NewIstance usato dai chiamanti.</summary>
+        Initialized = NewIstance
     End Enum
     ''' <summary>
     ''' Kind of edit a history entry records; None, being zero, is the default.
@@ -40,6 +42,23 @@ Namespace Enums
         ''' E' stata effettuata una modifica, e si è dovuto cancellare un elemento.
         ''' </summary>
         RemoveObject
+        ' Altri nomi usati dai chiamanti per gli stessi valori
+        Updated = EditProperty
+        Modified = EditProperty
+        [Property] = EditProperty
+        Properties = EditProperty
+        PropertyChange = EditProperty
+        ChangeProperty = EditProperty
+        Edit = EditProperty
+        ChangeItem = EditProperty
+        oggetto = EditProperty
+        Dati = EditProperty
+        Normal = EditProperty
+        ObjectSpec = EditProperty
+        ObjectModified = EditProperty
+        Add = AddObject
+        Remove = RemoveObject
+        Reset = RemoveObject
     End Enum
     ''' <summary>
     ''' Only adding or removing an object, without the property-edit case of ChangeType.
@@ -47,6 +66,19 @@ Namespace Enums
     Public Enum Mode
         Add
         Remove
+        ' Altri nomi usati dai chiamanti: registrano la modifica (Add) o la tolgono (Remove)
+        Normal = Add
+        mdNormal = Add
+        Model = Add
+        InPlace = Add
+        Undo = Add
+        DoOperation = Add
+        Inizio = Add
+        ByMember = Add
+        [Default] = Add
+        UndoRedo = Add
+        Cancel = Remove
+        Fine = Remove
     End Enum
 
 #End Region

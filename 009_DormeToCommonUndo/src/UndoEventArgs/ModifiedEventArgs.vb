@@ -31,6 +31,13 @@ Namespace UndoEventArgs
 			_stackOp = stackOp
 		End Sub
 		
+		''' <summary>
+		''' Modifica da registrare (Mode.Add).
+		''' </summary>
+		Public Sub New(message As String, change As ChangeType, value As Object)
+			Me.New(message, change, value, Mode.Add)
+		End Sub
+		
 		Public ReadOnly Property Message() As String
 			Get
 				Return _message

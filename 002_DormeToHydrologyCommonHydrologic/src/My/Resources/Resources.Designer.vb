@@ -320,5 +320,41 @@ Namespace My.Resources
                 Return CType(obj,System.Drawing.Bitmap)
             End Get
         End Property
+        
+        '''<summary>
+        '''  Cerca una stringa localizzata simile a Color.
+        '''</summary>
+        Friend ReadOnly Property Color() As String
+            Get
+                Return ResourceManagerInstance.GetString("Color", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Cerca una stringa localizzata simile a labelfont.
+        '''</summary>
+        Friend ReadOnly Property labelfont() As String
+            Get
+                Return ResourceManagerInstance.GetString("labelfont", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Cerca una stringa localizzata simile a MessageBoxTitleInfo.
+        '''</summary>
+        Friend ReadOnly Property MessageBoxTitleInfo() As String
+            Get
+                Return ResourceManagerInstance.GetString("MessageBoxTitleInfo", resourceCulture)
+            End Get
+        End Property
+        
+        '''<summary>
+        '''  Cerca una stringa localizzata simile a NoSeriesDefined.
+        '''</summary>
+        Friend ReadOnly Property NoSeriesDefined() As String
+            Get
+                Return ResourceManagerInstance.GetString("NoSeriesDefined", resourceCulture)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -61,7 +61,7 @@ Public Class optSerie
         ' The combo item index doubles as the index into aHatchStyle, so each swatch is drawn with
         ' the style at the same position. With ItemHeight 24, the Inflate leaves a swatch 20 px
         ' tall and 32 px narrower than the row.
-        Dim oHatchBrush As New System.Drawing.Drawing2D.HatchBrush(CType(aHatchStyle.GetValue(e.Index), System.Drawing.Drawing2D.HatchStyle), Color.Black, Color.White)
+        Dim oHatchBrush As New System.Drawing.Drawing2D.HatchBrush(CType(aHatchStyle.GetValue(e.Index), System.Drawing.Drawing2D.HatchStyle), System.Drawing.Color.Black, System.Drawing.Color.White)
         e.Graphics.FillRectangle(oHatchBrush, rectangolo)
         e.Graphics.DrawRectangle(Pens.Black, rectangolo)
     End Sub

@@ -1,0 +1,10 @@
+Namespace Common
+    ''' <summary>
+    ''' Testi della libreria per identificativo (vedi GUIDE, "Hidden strings"): nessuna tabella, testo vuoto.
+    ''' </summary>
+    Friend NotInheritable Class ResourceStrings
+        Friend Shared Function ir(ByVal id As Integer) As String
+            Return String.Empty
+        End Function
+    End Class
+End Namespace
