@@ -77,7 +77,7 @@ Public Class Report
 #Region "Insert Methods"
 
 #Region "Paragraph Methods"
-    Public Sub AddParagraph(text As String, style As StileTesto, alignment As TextAlignment)
+    Public Sub AddParagraph(text As String, style As StileTesto, Optional alignment As TextAlignment = TextAlignment.Left)
         Dim par As New Paragraph(text, Helper.GetStyle(style))
 
         par.Alignment = Helper.GetAlignment(alignment)
@@ -85,7 +85,9 @@ Public Class Report
     End Sub
 
     Private Function InsertImage(img As System.Drawing.Image, perc As Integer, alignment As TextAlignment) As Image
-        Dim jpg As Image = Image.GetInstance(img, ImageFormat.Png)
+        Dim png As New MemoryStream()
+        img.Save(png, ImageFormat.Png)
+        Dim jpg As Image = Image.GetInstance(png.ToArray())
         Dim tmp As Single = jpg.Width
         ' The target width is perc percent of a 21 cm page less both margins. The division is
         ' floating, so perc 50 gives 0.5, not 0. With 2 cm margins and perc 50 the image ends
@@ -110,7 +112,9 @@ Public Class Report
 
 
     Private Function InsertBMP(ByVal img As System.Drawing.Image, ByVal perc As Integer, ByVal align As TextAlignment) As Image
-        Dim bmp As Image = Image.GetInstance(img, ImageFormat.Png)
+        Dim png As New MemoryStream()
+        img.Save(png, ImageFormat.Png)
+        Dim bmp As Image = Image.GetInstance(png.ToArray())
         ' This scales relative to the image's own size, not the page width. So widthPerc means
         ' something different here than in the other AddImage overload.
         bmp.ScalePercent(perc)
@@ -135,7 +139,7 @@ Public Class Report
         New_par.Add(InsertImage(img, widthPerc, TextAlignment.Center))
         Me.doc.Add(New_par)
 
-        If didascalia IsNot String.Empty Then
+        If didascalia <> String.Empty Then
             AddParagraph(didascalia, StileTesto.Didascalia, TextAlignment.Center)
         End If
     End Sub
@@ -175,7 +179,7 @@ Public Class Report
     End Sub
 
 
-    Public Sub AddPhrase(text As String, dimension As Integer, style As StileCarattere)
+    Public Sub AddPhrase(text As String, dimension As Integer, Optional style As StileCarattere = StileCarattere.Normale)
         Dim nPhrase As New Phrase(text, Helper.GetStyle(dimension, style))
 
         ' Phrases added before CreateParagraph are silently dropped.
@@ -232,10 +236,10 @@ Public Class Report
     ''' colsWidths is expected to hold one relative width per column, and widthPerc is a
     ''' percentage of the usable width. Any table not yet added is replaced.
     ''' </summary>
-    Public Sub CreateTable(colums As Integer, widthPerc As Single, borderWidth As Single, spacing As Single, padding As Single, colsWidths As Single())
+    Public Sub CreateTable(colums As Integer, widthPerc As Single, borderWidth As Single, spacing As Single, padding As Single, ParamArray colsWidths As Single())
         Dim nTable As New Table(colums)
         nTable.BorderWidth = borderWidth
-        nTable.BorderColor = New Color(0, 0, 0)
+        nTable.BorderColor = New BaseColor(0, 0, 0)
         nTable.Padding = padding
         nTable.Spacing = spacing
         nTable.Widths = colsWidths
@@ -245,7 +249,7 @@ Public Class Report
         tab = nTable
     End Sub
 
-    Public Sub AddCell(text As String, dimension As Integer, style As StileCarattere, alignment As TextAlignment, header As Boolean, gray As Single, colSpan As Integer, rowSpan As Integer)
+    Public Sub AddCell(text As String, dimension As Integer, Optional style As StileCarattere = StileCarattere.Normale, Optional alignment As TextAlignment = TextAlignment.Center, Optional header As Boolean = True, Optional gray As Single = 1, Optional colSpan As Integer = 1, Optional rowSpan As Integer = 1)
         Dim nPar As New Paragraph(text, Helper.GetStyle(dimension, style))
         Select Case alignment
             Case TextAlignment.Left

@@ -169,7 +169,7 @@ Public Class Tcev
         ' Partenza: la componente di base è la Gumbel dei momenti; la componente straordinaria
         ' parte da alcune coppie (Λ*, θ*) e si tiene la stima di verosimiglianza maggiore.
         Dim tg As Double = sigma * Math.Sqrt(6) / Math.PI
-        Dim lg As Double = Math.Exp(_campione.Media / tg - Eulero)
+        Dim e1 As Double = _campione.Media - Eulero * tg
         ' Incognite: ε1 = θ1·ln Λ1, ln θ1, ε2 = θ2·ln Λ2, ln(θ* - 1): le posizioni ε restano nella
         ' scala dei dati, θ > 0 e θ2 > θ1.
         Dim f As Func(Of Double(), Double) =
@@ -181,7 +181,7 @@ Public Class Tcev
         Dim fMigliore As Double = Double.PositiveInfinity
         For Each lsIniz As Double In {0.05, 0.5}
             For Each tsIniz As Double In {2.0, 4.0}
-                Dim q0() As Double = {tg * Math.Log(lg), Math.Log(tg), tsIniz * tg * (Math.Log(lsIniz) + Math.Log(lg) / tsIniz), Math.Log(tsIniz - 1)}
+                Dim q0() As Double = {e1, Math.Log(tg), e1 + tsIniz * tg * Math.Log(lsIniz), Math.Log(tsIniz - 1)}
                 Dim q() As Double = NelderMead(f, q0, tg)
                 If q IsNot Nothing AndAlso f(q) < fMigliore Then migliore = q : fMigliore = f(q)
             Next
@@ -191,7 +191,7 @@ Public Class Tcev
         SetTcev(Math.Exp(migliore(0) / t1Stima), t1Stima, Math.Exp(migliore(2) / t2Stima), t2Stima)
         _ts = _t2 / _t1
         _ls = _l2 / Math.Pow(_l1, 1 / _ts)
-        ' Una componente che collassa (θ → 0, Λ → ∞) non è una stima: la verosimiglianza non ha massimo
+        ' Un Λ infinito (componente collassata, θ → 0) non è una stima
         If Not ParametriValidi() Then Fallita(MotivoNonConvergenza) : Return
         _media = _campione.Media
         RaiseEvent StimaCompletata(Me, New StimaCompletataEventArgs())
@@ -250,6 +250,7 @@ Public Class Tcev
         SetTcev(l1, t1, l2, t2)
         _ts = t2 / t1
         _ls = l2 / Math.Pow(l1, 1 / _ts)
+        _eta = Double.NaN
     End Sub
 
     ''' <summary>
@@ -362,9 +363,10 @@ Public Class Tcev
         For j As Integer = 1 To 10000
             Dim termine As Double = Math.Exp(j * Math.Log(ls) + LnGamma(j / ts) - LnGamma(j + 1))
             t0 += If(j Mod 2 = 1, -termine, termine)
-            If Not termine > 0.000000000000000001 * Math.Max(1, Math.Abs(t0)) Then Exit For
+            If Not termine > 0.000000000000000001 * Math.Max(1, Math.Abs(t0)) Then Return Math.Log(l1) + Eulero - t0
         Next
-        Return Math.Log(l1) + Eulero - t0
+        ' Con θ* vicino a 1 e Λ* > 1 i termini non calano in tempo utile: η non si calcola.
+        Return Double.NaN
     End Function
 
     ''' <summary>

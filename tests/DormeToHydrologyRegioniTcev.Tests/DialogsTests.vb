@@ -31,6 +31,39 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
+    Sub EditZona_aggiunge_Ls_Ts_e_segna_il_numero_non_valido()
+        Dim z As New Zona
+        Using f As New EditZona(z)
+            f.Show()
+            f.LsTextBox.Text = "20.5"
+            f.TsTextBox.Text = "0.3"
+            f.AddButton.PerformClick()
+            Assert.Equal(20.5, z(60))
+            Assert.Equal(1, f.ListView1.Items.Count)
+
+            f.LsTextBox.Text = "x"
+            f.AddButton.PerformClick()
+            Assert.NotEqual("", f.ErrorProvider1.GetError(f.LsTextBox))
+            Assert.Equal(20.5, z(60))
+        End Using
+    End Sub
+
+    <Fact>
+    Sub EditSottozona_aggiunge_L1_per_una_durata_della_zona()
+        Dim z As New Zona
+        z.Add_LsTs(60, 20.5, 0.3)
+        Dim sz = z.AddSottozona()
+        Using f As New EditSottozona(sz)
+            f.Show()
+            f.DurateCheckedListBox.SetItemChecked(0, True)
+            f.L1TextBox.Text = "0.25"
+            f.AddButton.PerformClick()
+        End Using
+
+        Assert.Equal(0.25, sz(60))
+    End Sub
+
+    <Fact>
     Sub RgnManager_aggiunge_una_zona_e_la_salva()
         NuovoFileDati()
         Using m As New RgnManager
