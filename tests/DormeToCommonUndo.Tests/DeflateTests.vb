@@ -42,6 +42,26 @@ Public Class DeflateTests
         Assert.Equal(dati, letti.ToArray())
     End Sub
 
+    ''' <summary>
+    ''' Random bytes cost more with Huffman codes than as they are, so the blocks are stored:
+    ''' the output is the input plus 5 header bytes a block.
+    ''' </summary>
+    <Fact>
+    Public Sub IncompressibleDataIsStored()
+        Dim dati(20000) As Byte
+        Call New Random(3).NextBytes(dati)
+        Dim compressi As New MemoryStream()
+        Using enc As New DeflateEncoder.DeflateOutputStream(compressi, True)
+            enc.Write(dati, 0, dati.Length)
+        End Using
+        Assert.True(compressi.Length <= dati.Length + 16)
+
+        compressi.Position = 0
+        Dim letti As New MemoryStream()
+        Inflater.Decompress(compressi, letti)
+        Assert.Equal(dati, letti.ToArray())
+    End Sub
+
     <Fact>
     Public Sub InflaterReadsDeflateStreamOutput()
         Dim dati = Campione()
