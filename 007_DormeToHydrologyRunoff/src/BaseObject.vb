@@ -101,6 +101,17 @@ Public MustInherit Class BaseObject
 
   Public MustOverride Function Copy() As IBaseObject Implements IBaseObject.Copy
 
+  Public MustOverride ReadOnly Property IsCalcolato As Boolean Implements IBaseObject.IsCalcolato
+
+  ''' <summary>
+  ''' Testo con cui l'oggetto compare negli elenchi di selezione (nome e tipo).
+  ''' </summary>
+  Public ReadOnly Property LabelObject As String Implements IBaseObject.LabelObject
+    Get
+      Return NomeCompleto
+    End Get
+  End Property
+
 #End Region
 
   Public ReadOnly Property TipoOggetto As TipoOggetto Implements IOggettoGeneric.TipoOggetto
@@ -109,9 +120,9 @@ Public MustInherit Class BaseObject
       ' passes more than one test. If none matches, the enum's default value is returned.
       If TypeOf Me Is CombinazioneCurve Then Return Enums.TipoOggetto.CombinazioneCurve
 
-      If TypeOf Me Is CurvaPioggia Then Return Enums.TipoOggetto.CurvaPioggia
-
       If TypeOf Me Is CurvaPioggiaStat Then Return Enums.TipoOggetto.CurvaPioggiaDaElaborazione
+
+      If TypeOf Me Is CurvaPioggia Then Return Enums.TipoOggetto.CurvaPioggia
 
       If TypeOf Me Is CurvaPioggiaDiretta Then Return Enums.TipoOggetto.CurvaPioggiaDiretta
 

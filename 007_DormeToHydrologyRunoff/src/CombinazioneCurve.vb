@@ -75,13 +75,13 @@ Public Class CombinazioneCurve
 #Region "Metodi"
   Private Sub ImpostaGestori(rimuovi As Boolean, curva As ICurvaPioggia)
     If rimuovi Then
-      RemoveHandler curva.CurvaPioggiaCalcolata, AddressOf CurvaPioggia_CurvaPioggiaCalcolata
-      RemoveHandler curva.CurvaPioggiaNoncalcolata, AddressOf CurvaPioggia_CurvaNonCalcolata
-      RemoveHandler curva.CurvaPioggiaAzzerata, AddressOf CurvaPioggia_CurvaPioggiaAzzerata
+      curva.CurvaPioggiaCalcolata(True) = AddressOf CurvaPioggia_CurvaPioggiaCalcolata
+      curva.CurvaPioggiaNoncalcolata(True) = AddressOf CurvaPioggia_CurvaNonCalcolata
+      curva.CurvaPioggiaAzzerata(True) = AddressOf CurvaPioggia_CurvaPioggiaAzzerata
     Else
-      AddHandler curva.CurvaPioggiaCalcolata, AddressOf CurvaPioggia_CurvaPioggiaCalcolata
-      AddHandler curva.CurvaPioggiaNoncalcolata, AddressOf CurvaPioggia_CurvaNonCalcolata
-      AddHandler curva.CurvaPioggiaAzzerata, AddressOf CurvaPioggia_CurvaPioggiaAzzerata
+      curva.CurvaPioggiaCalcolata(False) = AddressOf CurvaPioggia_CurvaPioggiaCalcolata
+      curva.CurvaPioggiaNoncalcolata(False) = AddressOf CurvaPioggia_CurvaNonCalcolata
+      curva.CurvaPioggiaAzzerata(False) = AddressOf CurvaPioggia_CurvaPioggiaAzzerata
     End If
   End Sub
 

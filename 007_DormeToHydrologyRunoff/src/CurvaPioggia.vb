@@ -33,7 +33,12 @@ Public Class CurvaPioggia
     Private _n As Double
     Private _r As Double
 
-    Public Shadows ReadOnly Property Nome As String
+    ''' <summary>
+    ''' Impostazioni del grafico della curva.
+    ''' </summary>
+    Protected _impGrafico As Impostazioni
+
+    Public Shadows ReadOnly Property Nome As String Implements IPlottable.Nome
         Get
             Return _nome
         End Get
@@ -42,7 +47,7 @@ Public Class CurvaPioggia
     ''' <summary>
     ''' Primo termine della curva di possibilità pluviometrica
     ''' </summary>
-    Public ReadOnly Property a As Double
+    Public ReadOnly Property a As Double Implements ICurvaPioggia.a
         Get
             Return _a
         End Get
@@ -50,7 +55,7 @@ Public Class CurvaPioggia
     ''' <summary>
     ''' Secondo termine della curva di possibilità pluviometrica
     ''' </summary>
-    Public ReadOnly Property n As Double
+    Public ReadOnly Property n As Double Implements ICurvaPioggia.n
         Get
             Return _n
         End Get
@@ -68,7 +73,7 @@ Public Class CurvaPioggia
     ''' Contiene l'elenco dei punti che sono stati aggiunti e che Costituiscono la curva di possibilità
     ''' pluviometrica.
     ''' </summary>
-    Private _puntiCurva As List(Of Punto)
+    Protected _puntiCurva As List(Of Punto)
 
     ''' <summary>
     ''' Restituisce l'elenco dei punti inseriti.
@@ -96,7 +101,7 @@ Public Class CurvaPioggia
     ''' Indica se la curva di possibilità pluviometrica è stata calcolata.
     ''' </summary>
     ''' <returns>True se la curva è stata calcolata</returns>
-    Public ReadOnly Property CurvaCalcolata As Boolean
+    Public ReadOnly Property CurvaCalcolata As Boolean Implements ICurvaPioggia.CurvaCalcolata
         Get
             ' Only a and n decide this, so r can still be NaN, as after New(a, n), which sets
             ' the parameters with no points.
@@ -132,7 +137,7 @@ Public Class CurvaPioggia
         End Get
     End Property
 
-    Public ReadOnly Property ImpostazioniGrafico As Impostazioni
+    Public ReadOnly Property ImpostazioniGrafico As Impostazioni Implements ICurvaPioggia.ImpostazioniGrafico, IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get
@@ -142,17 +147,73 @@ Public Class CurvaPioggia
 
 #Region "Events"
 
-    Public Event CurvaPioggiaCalcolata As CurvaPioggiaCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaCalcolata
+    ' Each event is a property: assigning adds the handler, assigning with remove = True takes it
+    ' away. Handlers are not saved with the curve.
+    <NonSerialized()> Private _curvaPioggiaCalcolata As CurvaPioggiaCalcolataDelegate
 
-    Public Event CurvaPioggiaNoncalcolata As CurvaPioggiaNonCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaNoncalcolata
+    Public Property CurvaPioggiaCalcolata(Optional remove As Boolean = False) As CurvaPioggiaCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaCalcolata
+        Get
+            Return _curvaPioggiaCalcolata
+        End Get
+        Set(value As CurvaPioggiaCalcolataDelegate)
+            If remove Then _curvaPioggiaCalcolata = CType([Delegate].Remove(_curvaPioggiaCalcolata, value), CurvaPioggiaCalcolataDelegate) Else _curvaPioggiaCalcolata = CType([Delegate].Combine(_curvaPioggiaCalcolata, value), CurvaPioggiaCalcolataDelegate)
+        End Set
+    End Property
 
-    Public Event CurvaPioggiaInsiemeModificato As CurvaPioggiaInsiemeModificatoDelegate Implements ICurvaPioggia.CurvaPioggiaInsiemeModificato
+    <NonSerialized()> Private _curvaPioggiaNoncalcolata As CurvaPioggiaNonCalcolataDelegate
 
-    Public Event CurvaPioggiaErrore As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaErrore
+    Public Property CurvaPioggiaNoncalcolata(Optional remove As Boolean = False) As CurvaPioggiaNonCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaNoncalcolata
+        Get
+            Return _curvaPioggiaNoncalcolata
+        End Get
+        Set(value As CurvaPioggiaNonCalcolataDelegate)
+            If remove Then _curvaPioggiaNoncalcolata = CType([Delegate].Remove(_curvaPioggiaNoncalcolata, value), CurvaPioggiaNonCalcolataDelegate) Else _curvaPioggiaNoncalcolata = CType([Delegate].Combine(_curvaPioggiaNoncalcolata, value), CurvaPioggiaNonCalcolataDelegate)
+        End Set
+    End Property
 
-    Public Event CurvaPioggiaAzzerata As GenericEventDelegate Implements ICurvaPioggia.CurvaPioggiaAzzerata
+    <NonSerialized()> Private _curvaPioggiaInsiemeModificato As CurvaPioggiaInsiemeModificatoDelegate
 
-    Public Event CurvaPioggiaPuntoNonAggiunto As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaPuntoNonAggiunto
+    Public Property CurvaPioggiaInsiemeModificato(Optional remove As Boolean = False) As CurvaPioggiaInsiemeModificatoDelegate Implements ICurvaPioggia.CurvaPioggiaInsiemeModificato
+        Get
+            Return _curvaPioggiaInsiemeModificato
+        End Get
+        Set(value As CurvaPioggiaInsiemeModificatoDelegate)
+            If remove Then _curvaPioggiaInsiemeModificato = CType([Delegate].Remove(_curvaPioggiaInsiemeModificato, value), CurvaPioggiaInsiemeModificatoDelegate) Else _curvaPioggiaInsiemeModificato = CType([Delegate].Combine(_curvaPioggiaInsiemeModificato, value), CurvaPioggiaInsiemeModificatoDelegate)
+        End Set
+    End Property
+
+    <NonSerialized()> Private _curvaPioggiaErrore As CurvaPioggiaErroreDelegate
+
+    Public Property CurvaPioggiaErrore(Optional remove As Boolean = False) As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaErrore
+        Get
+            Return _curvaPioggiaErrore
+        End Get
+        Set(value As CurvaPioggiaErroreDelegate)
+            If remove Then _curvaPioggiaErrore = CType([Delegate].Remove(_curvaPioggiaErrore, value), CurvaPioggiaErroreDelegate) Else _curvaPioggiaErrore = CType([Delegate].Combine(_curvaPioggiaErrore, value), CurvaPioggiaErroreDelegate)
+        End Set
+    End Property
+
+    <NonSerialized()> Private _curvaPioggiaAzzerata As GenericEventDelegate
+
+    Public Property CurvaPioggiaAzzerata(Optional remove As Boolean = False) As GenericEventDelegate Implements ICurvaPioggia.CurvaPioggiaAzzerata
+        Get
+            Return _curvaPioggiaAzzerata
+        End Get
+        Set(value As GenericEventDelegate)
+            If remove Then _curvaPioggiaAzzerata = CType([Delegate].Remove(_curvaPioggiaAzzerata, value), GenericEventDelegate) Else _curvaPioggiaAzzerata = CType([Delegate].Combine(_curvaPioggiaAzzerata, value), GenericEventDelegate)
+        End Set
+    End Property
+
+    <NonSerialized()> Private _curvaPioggiaPuntoNonAggiunto As CurvaPioggiaErroreDelegate
+
+    Public Property CurvaPioggiaPuntoNonAggiunto(Optional remove As Boolean = False) As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaPuntoNonAggiunto
+        Get
+            Return _curvaPioggiaPuntoNonAggiunto
+        End Get
+        Set(value As CurvaPioggiaErroreDelegate)
+            If remove Then _curvaPioggiaPuntoNonAggiunto = CType([Delegate].Remove(_curvaPioggiaPuntoNonAggiunto, value), CurvaPioggiaErroreDelegate) Else _curvaPioggiaPuntoNonAggiunto = CType([Delegate].Combine(_curvaPioggiaPuntoNonAggiunto, value), CurvaPioggiaErroreDelegate)
+        End Set
+    End Property
 
 #End Region
 
@@ -190,7 +251,7 @@ Public Class CurvaPioggia
     Public Function AddPunto(durata As Double, altezza As Double) As Boolean
 
         If Double.IsNaN(durata) OrElse Double.IsNaN(altezza) Then
-            RaiseEvent CurvaPioggiaErrore(Me, New CurvaPioggiaErroreEventArgs("Can't add NaN value"))
+            If CurvaPioggiaErrore IsNot Nothing Then CurvaPioggiaErrore.Invoke(Me, New CurvaPioggiaErroreEventArgs("Can't add NaN value"))
             Return False
         End If
 
@@ -202,7 +263,7 @@ Public Class CurvaPioggia
         ' equality.
         For Each p2 In _puntiCurva
             If p2.Durata = durata Then
-                RaiseEvent CurvaPioggiaPuntoNonAggiunto(Me, New CurvaPioggiaErroreEventArgs("Punto di tempo uguale presente nell'insieme"))
+                If CurvaPioggiaPuntoNonAggiunto IsNot Nothing Then CurvaPioggiaPuntoNonAggiunto.Invoke(Me, New CurvaPioggiaErroreEventArgs("Punto di tempo uguale presente nell'insieme"))
                 Return False
             End If
         Next
@@ -220,7 +281,7 @@ Public Class CurvaPioggia
         ' CurvaCalcolata False. CalcolaCurva then raises either CurvaPioggiaCalcolata or
         ' CurvaPioggiaNoncalcolata.
         ClearCurvaPioggia()
-        RaiseEvent CurvaPioggiaInsiemeModificato(Me, New InsiemeCurvaPioggiaModificatoEventArgs(OpModificaInsieme.Aggiunta, NumeroPunti, p))
+        If CurvaPioggiaInsiemeModificato IsNot Nothing Then CurvaPioggiaInsiemeModificato.Invoke(Me, New InsiemeCurvaPioggiaModificatoEventArgs(OpModificaInsieme.Aggiunta, NumeroPunti, p))
         CalcolaCurva()
 
         Return True
@@ -234,7 +295,7 @@ Public Class CurvaPioggia
     Public Function DelPunto(durata As Double) As Boolean
 
         If Double.IsNaN(durata) Then
-            RaiseEvent CurvaPioggiaErrore(Me, New CurvaPioggiaErroreEventArgs("Can't add NaN value"))
+            If CurvaPioggiaErrore IsNot Nothing Then CurvaPioggiaErrore.Invoke(Me, New CurvaPioggiaErroreEventArgs("Can't add NaN value"))
             Return False
         End If
 
@@ -252,7 +313,7 @@ Public Class CurvaPioggia
 
         ' Raised before the removal. The count passed is the one after removal, while the
         ' point passed is still in the list.
-        RaiseEvent CurvaPioggiaInsiemeModificato(Me, New InsiemeCurvaPioggiaModificatoEventArgs(OpModificaInsieme.Eliminazione, NumeroPunti - 1, _puntiCurva(index)))
+        If CurvaPioggiaInsiemeModificato IsNot Nothing Then CurvaPioggiaInsiemeModificato.Invoke(Me, New InsiemeCurvaPioggiaModificatoEventArgs(OpModificaInsieme.Eliminazione, NumeroPunti - 1, _puntiCurva(index)))
 
         If Not ModifiedData Is Nothing Then
             ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs("Del puntp from " & MyBase.Nome, ChangeType.ChangeItem, "", Mode.DoOperation))
@@ -274,7 +335,7 @@ Public Class CurvaPioggia
         End If
         _puntiCurva.Clear()
         ClearCurvaPioggia()
-        RaiseEvent CurvaPioggiaAzzerata(Me, EventArgs.Empty)
+        If CurvaPioggiaAzzerata IsNot Nothing Then CurvaPioggiaAzzerata.Invoke(Me, EventArgs.Empty)
     End Sub
 
     ''' <summary>
@@ -319,7 +380,7 @@ Public Class CurvaPioggia
         ' At least three points are needed. With fewer, a, n and r stay NaN.
         If NumeroPunti < 3 Then
             ClearCurvaPioggia()
-            RaiseEvent CurvaPioggiaNoncalcolata(Me, New CurvaNonCalcolataEventArgs(NumeroPunti, ""))
+            If CurvaPioggiaNoncalcolata IsNot Nothing Then CurvaPioggiaNoncalcolata.Invoke(Me, New CurvaNonCalcolataEventArgs(NumeroPunti, ""))
             Return
         End If
 
@@ -361,7 +422,7 @@ Public Class CurvaPioggia
         ' does not carry the sign of the slope. A perfect fit gives 1, and heights that are
         ' all equal give 0/0, that is NaN.
         _r = Math.Sqrt((sommaQuadratiTotale - sommaQuadratiResidui) / sommaQuadratiTotale)
-        RaiseEvent CurvaPioggiaCalcolata(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, _r))
+        If CurvaPioggiaCalcolata IsNot Nothing Then CurvaPioggiaCalcolata.Invoke(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, _r))
     End Sub
 
     'Per impostre essendo definite friend nella classe base
@@ -652,7 +713,7 @@ Public Class CurvaPioggia
     ''' </summary>
     ''' <param name="t">Durata dell'evento in ore</param>
     ''' <returns>altezza pioggia in mm</returns>
-    Public Function AltezzaPioggia(t As Double) As Double
+    Public Function AltezzaPioggia(t As Double) As Double Implements ICurvaPioggia.AltezzaPioggia
         If CurvaCalcolata = False Then
             Return Double.NaN
         End If

@@ -32,7 +32,7 @@ Public Class CurvaPioggiaDiretta
     ''' <summary>
     ''' Nome curva 
     ''' </summary>
-    Public ReadOnly Property Nome As String
+    Public ReadOnly Property Nome As String Implements IPlottable.Nome
         Get
             Return _nome
         End Get
@@ -41,12 +41,12 @@ Public Class CurvaPioggiaDiretta
     ''' parametri curva segnalazione piogge a 
     ''' </summary>
     ''' <remarks>h=a*Tr^n</remarks>
-    Public ReadOnly Property a As Double
+    Public ReadOnly Property a As Double Implements ICurvaPioggia.a
         Get
             Return _a
         End Get
     End Property
-    Public ReadOnly Property n As Double
+    Public ReadOnly Property n As Double Implements ICurvaPioggia.n
         Get
             Return _n
         End Get
@@ -55,7 +55,7 @@ Public Class CurvaPioggiaDiretta
     ''' <summary>
     ''' Restituisce True se la curva è stata calcolata
     ''' </summary>
-    Public ReadOnly Property CurvaCalcolata As Boolean
+    Public ReadOnly Property CurvaCalcolata As Boolean Implements ICurvaPioggia.CurvaCalcolata
         Get
             ' Unset parameters are held as NaN, so the curve counts as calculated only once
             ' both a and n hold a number. Setting either one back to NaN makes it incomplete
@@ -74,7 +74,7 @@ Public Class CurvaPioggiaDiretta
 #Region " Proprietà del grafico "
 
 
-    Public ReadOnly Property ImpostazioniGrafico As Impostazioni Implements ICurvaPioggia.ImpostazioniGrafico
+    Public ReadOnly Property ImpostazioniGrafico As Impostazioni Implements ICurvaPioggia.ImpostazioniGrafico, IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get
@@ -87,26 +87,86 @@ Public Class CurvaPioggiaDiretta
 
 #Region " Eventi "
 
+    ' Gli eventi sono proprietà: assegnare aggiunge il gestore, con remove = True lo toglie.
+    ' I gestori non vengono salvati con la curva.
+
+    <NonSerialized()> Private _curvaPioggiaAzzerata As GenericEventDelegate
     ''' <summary>
     ''' Evento generato alla "cancellazione" della curva
     ''' da parte dell'utente.
     ''' </summary>
     ''' <remarks>In particolare è chiamato quando i parametri
     ''' della curva sono modificati manualmente dall'utente</remarks>
-    Public Event CurvaPioggiaAzzerata As GenericEventDelegate Implements ICurvaPioggia.CurvaPioggiaAzzerata
+    Public Property CurvaPioggiaAzzerata(Optional remove As Boolean = False) As GenericEventDelegate Implements ICurvaPioggia.CurvaPioggiaAzzerata
+        Get
+            Return _curvaPioggiaAzzerata
+        End Get
+        Set(value As GenericEventDelegate)
+            If remove Then _curvaPioggiaAzzerata = CType([Delegate].Remove(_curvaPioggiaAzzerata, value), GenericEventDelegate) Else _curvaPioggiaAzzerata = CType([Delegate].Combine(_curvaPioggiaAzzerata, value), GenericEventDelegate)
+        End Set
+    End Property
 
+    <NonSerialized()> Private _curvaPioggiaCalcolata As CurvaPioggiaCalcolataDelegate
     ''' <summary>
     ''' Evento generato alla calcolo della curva
     ''' da parte dell'utente.
     ''' </summary>
-    Public Event CurvaPioggiaCalcolata As CurvaPioggiaCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaCalcolata
+    Public Property CurvaPioggiaCalcolata(Optional remove As Boolean = False) As CurvaPioggiaCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaCalcolata
+        Get
+            Return _curvaPioggiaCalcolata
+        End Get
+        Set(value As CurvaPioggiaCalcolataDelegate)
+            If remove Then _curvaPioggiaCalcolata = CType([Delegate].Remove(_curvaPioggiaCalcolata, value), CurvaPioggiaCalcolataDelegate) Else _curvaPioggiaCalcolata = CType([Delegate].Combine(_curvaPioggiaCalcolata, value), CurvaPioggiaCalcolataDelegate)
+        End Set
+    End Property
 
+    <NonSerialized()> Private _curvaPioggiaNoncalcolata As CurvaPioggiaNonCalcolataDelegate
     ''' <summary>
     ''' Evento generato quando la curva non risulta calcolata.
     ''' </summary>
-    Public Event CurvaPioggiaNoncalcolata As CurvaPioggiaNonCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaNoncalcolata
+    Public Property CurvaPioggiaNoncalcolata(Optional remove As Boolean = False) As CurvaPioggiaNonCalcolataDelegate Implements ICurvaPioggia.CurvaPioggiaNoncalcolata
+        Get
+            Return _curvaPioggiaNoncalcolata
+        End Get
+        Set(value As CurvaPioggiaNonCalcolataDelegate)
+            If remove Then _curvaPioggiaNoncalcolata = CType([Delegate].Remove(_curvaPioggiaNoncalcolata, value), CurvaPioggiaNonCalcolataDelegate) Else _curvaPioggiaNoncalcolata = CType([Delegate].Combine(_curvaPioggiaNoncalcolata, value), CurvaPioggiaNonCalcolataDelegate)
+        End Set
+    End Property
 
+    ' Gli eventi seguenti fanno parte di ICurvaPioggia; i parametri a e n non hanno punti, quindi
+    ' questa curva non li solleva.
+    <NonSerialized()> Private _curvaPioggiaInsiemeModificato As CurvaPioggiaInsiemeModificatoDelegate
 
+    Public Property CurvaPioggiaInsiemeModificato(Optional remove As Boolean = False) As CurvaPioggiaInsiemeModificatoDelegate Implements ICurvaPioggia.CurvaPioggiaInsiemeModificato
+        Get
+            Return _curvaPioggiaInsiemeModificato
+        End Get
+        Set(value As CurvaPioggiaInsiemeModificatoDelegate)
+            If remove Then _curvaPioggiaInsiemeModificato = CType([Delegate].Remove(_curvaPioggiaInsiemeModificato, value), CurvaPioggiaInsiemeModificatoDelegate) Else _curvaPioggiaInsiemeModificato = CType([Delegate].Combine(_curvaPioggiaInsiemeModificato, value), CurvaPioggiaInsiemeModificatoDelegate)
+        End Set
+    End Property
+
+    <NonSerialized()> Private _curvaPioggiaErrore As CurvaPioggiaErroreDelegate
+
+    Public Property CurvaPioggiaErrore(Optional remove As Boolean = False) As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaErrore
+        Get
+            Return _curvaPioggiaErrore
+        End Get
+        Set(value As CurvaPioggiaErroreDelegate)
+            If remove Then _curvaPioggiaErrore = CType([Delegate].Remove(_curvaPioggiaErrore, value), CurvaPioggiaErroreDelegate) Else _curvaPioggiaErrore = CType([Delegate].Combine(_curvaPioggiaErrore, value), CurvaPioggiaErroreDelegate)
+        End Set
+    End Property
+
+    <NonSerialized()> Private _curvaPioggiaPuntoNonAggiunto As CurvaPioggiaErroreDelegate
+
+    Public Property CurvaPioggiaPuntoNonAggiunto(Optional remove As Boolean = False) As CurvaPioggiaErroreDelegate Implements ICurvaPioggia.CurvaPioggiaPuntoNonAggiunto
+        Get
+            Return _curvaPioggiaPuntoNonAggiunto
+        End Get
+        Set(value As CurvaPioggiaErroreDelegate)
+            If remove Then _curvaPioggiaPuntoNonAggiunto = CType([Delegate].Remove(_curvaPioggiaPuntoNonAggiunto, value), CurvaPioggiaErroreDelegate) Else _curvaPioggiaPuntoNonAggiunto = CType([Delegate].Combine(_curvaPioggiaPuntoNonAggiunto, value), CurvaPioggiaErroreDelegate)
+        End Set
+    End Property
 
 #End Region
 
@@ -125,7 +185,7 @@ Public Class CurvaPioggiaDiretta
         _a = Double.NaN
         _n = Double.NaN
 
-        RaiseEvent CurvaPioggiaAzzerata(Me, EventArgs.Empty)
+        If CurvaPioggiaAzzerata IsNot Nothing Then CurvaPioggiaAzzerata.Invoke(Me, EventArgs.Empty)
 
     End Sub
 
@@ -136,26 +196,26 @@ Public Class CurvaPioggiaDiretta
         ' Nothing is raised when the value does not change. ModifiedData fires before the
         ' field is written, so undo listeners still read the old value through a and n.
         If Not MainUndoRedo.PropertyCompare(_a, value) Then
-            RaiseEvent ModifiedData(Me, New UndoEventArgs.ModifiedEventArgs(My.Resources.UndoSetParameterA + MyBase.Nome, UndoEnums.ChangeType.Property, My.Resources.enameA, UndoEnums.Mode.Normal))
+            If ModifiedData IsNot Nothing Then ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs(My.Resources.UndoSetParameterA + MyBase.Nome, UndoEnums.ChangeType.Property, My.Resources.enameA, UndoEnums.Mode.Normal))
             _a = value
             If Me.CurvaCalcolata Then
-                RaiseEvent CurvaPioggiaCalcolata(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, Double.NaN))
+                If CurvaPioggiaCalcolata IsNot Nothing Then CurvaPioggiaCalcolata.Invoke(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, Double.NaN))
             Else
                 ' Raised when the other parameter is still NaN. Listeners get code 0 and the
                 ' "parameters incomplete" message instead of a calculated event.
-                RaiseEvent CurvaPioggiaNoncalcolata(Me, New CurvaNonCalcolataEventArgs(0, My.Resources.ParametersIncomplete))
+                If CurvaPioggiaNoncalcolata IsNot Nothing Then CurvaPioggiaNoncalcolata.Invoke(Me, New CurvaNonCalcolataEventArgs(0, My.Resources.ParametersIncomplete))
             End If
         End If
     End Sub
 
     Public Sub Set_n(value As Double)
         If Not MainUndoRedo.PropertyCompare(_n, value) Then
-            RaiseEvent ModifiedData(Me, New UndoEventArgs.ModifiedEventArgs(My.Resources.UndoSetParameterN + MyBase.Nome, UndoEnums.ChangeType.Property, My.Resources.enameN, UndoEnums.Mode.Normal))
+            If ModifiedData IsNot Nothing Then ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs(My.Resources.UndoSetParameterN + MyBase.Nome, UndoEnums.ChangeType.Property, My.Resources.enameN, UndoEnums.Mode.Normal))
             _n = value
             If Me.CurvaCalcolata Then
-                RaiseEvent CurvaPioggiaCalcolata(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, Double.NaN))
+                If CurvaPioggiaCalcolata IsNot Nothing Then CurvaPioggiaCalcolata.Invoke(Me, New CurvaPioggiaCalcolataEventArgs(_a, _n, Double.NaN))
             Else
-                RaiseEvent CurvaPioggiaNoncalcolata(Me, New CurvaNonCalcolataEventArgs(0, My.Resources.ParametersIncomplete))
+                If CurvaPioggiaNoncalcolata IsNot Nothing Then CurvaPioggiaNoncalcolata.Invoke(Me, New CurvaNonCalcolataEventArgs(0, My.Resources.ParametersIncomplete))
             End If
         End If
     End Sub
@@ -210,7 +270,7 @@ Public Class CurvaPioggiaDiretta
     '
     ' Funzione che calcola l'altezza di pioggia in funzione del tempo di ritorno
     '
-    Public Function AltezzaPioggia(ByVal t As Double) As Double
+    Public Function AltezzaPioggia(ByVal t As Double) As Double Implements ICurvaPioggia.AltezzaPioggia
         If Me.CurvaCalcolata Then
             ' h = a·t^n. For example, a = 30 and n = 0.5 at t = 4 gives 30·2 = 60. When the
             ' curve is incomplete the result is NaN, which callers must handle.

@@ -131,7 +131,7 @@ Public Class ElabTcev_Liv3
     ''' </summary>
     Public Overrides ReadOnly Property StatoElaborazione As String
         Get
-            If ElaborazioneStatisticaValida Then Return "Elaborazione non effettuata"
+            If ElaborazioneStatisticaValida Then Return String.Empty
             Dim el As String = String.Empty
             Dim pr As String = String.Empty
             ' A message is built only when fewer than three analyses are valid, with singular

@@ -37,7 +37,7 @@ Public MustInherit Class Elaborazione
     '''  Delegato impostato per notificare modifiche all'elaborazione corrente
     ''' </summary>
     ''' <remarks>Utilizzato per aggiornare successivamente il nodo nella <see cref="Project">Tree View Elaborazioni</see></remarks>
-    Public Property ElaborazioneModificata(Optional ByVal [remove] As Boolean = False) As Delegates.ElaborazioneModificataDelegate Implements IElaborazione.ElaborazioneModificata
+    Public Property ElaborazioneModificata(ByVal [remove] As Boolean) As Delegates.ElaborazioneModificataDelegate Implements IElaborazione.ElaborazioneModificata
         Get
             Return _elaborazioneModificataDelegate
         End Get
@@ -97,6 +97,36 @@ Public MustInherit Class Elaborazione
     ''' <returns>String</returns>
     ''' <remarks>Dipendentemente dalle caratteristiche della stazione di misura associata, mostra messaggi in base allo scritp seguente.</remarks>
     Public MustOverride ReadOnly Property StatoElaborazione() As String Implements IElaborazione.StatoElaborazione
+
+    ''' <summary>
+    '''  Descrizione del metodo di elaborazione
+    ''' </summary>
+    Public MustOverride ReadOnly Property TipoElaborazione() As String Implements IElaborazione.TipoElaborazione
+
+    ''' <summary>
+    '''  Elenco delle stime effettuate, una per durata
+    ''' </summary>
+    Public MustOverride ReadOnly Property SerieElaborazioni() As IEnumerable Implements IElaborazione.SerieElaborazioni
+
+    ''' <summary>
+    '''  Durate di tutte le stime presenti
+    ''' </summary>
+    Public MustOverride ReadOnly Property DescrElaborazioniPresenti() As String Implements IElaborazione.DescrElaborazioniPresenti
+
+    ''' <summary>
+    '''  Durate delle sole stime calcolate
+    ''' </summary>
+    Public MustOverride ReadOnly Property DescrElaborazioniValide() As String Implements IElaborazione.DescrElaborazioniValide
+
+    ''' <summary>
+    '''  Punti (durata, altezza) della curva di possibilità pluviometrica al tempo di ritorno indicato
+    ''' </summary>
+    Public MustOverride Function PuntiCurva(ByVal periodo As Double) As List(Of CurvaPioggia.Punto) Implements IElaborazione.PuntiCurva
+
+    ''' <summary>
+    '''  Scrive l'elaborazione nel report
+    ''' </summary>
+    Friend MustOverride Sub GenerateReport(ByVal rep As Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean) Implements IElaborazione.GenerateReport
 
 
     ''' <summary>
@@ -215,7 +245,7 @@ Public MustInherit Class ElabStimaMista
             Dim ParameterD As String
             Dim ParameterE As String
             Dim ratio As Integer
-            If ElaborazioneStatisticaValida Then Return "Selezionare almeno 3 piogge o curve Segnalatrici per ogni durata Ripetuta"
+            If ElaborazioneStatisticaValida Then Return String.Empty
             Dim str2 As String = String.Empty
             Dim str As String = String.Empty
             If ElaborazioniValide < 3 Then

@@ -1,6 +1,6 @@
 Imports DormeTo.Common
 Imports DormeTo.Hydrology.Common.HydrologicGraph
-Imports DormeTo.Hydrology.Common.HydrologicGraph.GraphElements
+Imports DormeTo.Hydrology.Hydrology.Common.HydrologicGraph.GraphElements
 
 ''' <summary>
 ''' Classe astratta per il calcolo dei pluviogrammi.
@@ -15,19 +15,19 @@ Public MustInherit Class PluvBase
     ''' <summary>
     ''' Oggetto Impostazioni per il Grafico
     ''' </summary>
-    Protected _impGrafico As Common.HydrologicGraph.Impostazioni
+    Protected _impGrafico As Hydrology.Common.HydrologicGraph.Impostazioni
 
     Public Sub New()
         _pluviogramma = New System.Collections.Generic.List(Of Double)
         _intervallo = My.Settings.default_intPluviogramma
-        _impGrafico = New Common.HydrologicGraph.Impostazioni(Me)
+        _impGrafico = New Hydrology.Common.HydrologicGraph.Impostazioni(Me)
         InizializzaImpostazioniGrafico()
     End Sub
 
     ''' <summary>
     ''' Nome della curva di pioggia.
     ''' </summary>
-    Public ReadOnly Property Nome() As String
+    Public ReadOnly Property Nome() As String Implements Interfaces.IPlottable.Nome
         Get
             Return _nome
         End Get
@@ -46,7 +46,7 @@ Public MustInherit Class PluvBase
                 ' The undo entry is raised before validation and compares the raw value, so an
                 ' entry is recorded even when the value is then stored as NaN.
                 If Not Undo.MainUndoRedo.PropertyCompare(_durata, value) Then _
-                    ModifiedData.Invoke(Me, New Undo.UndoEventArgs.ModifiedEventArgs(Common.My.Resources.Resources.Titolo & NomeCompleto, Undo.Enums.ChangeType.Normal, Common.My.Resources.Resources.ChgDurata, Undo.Enums.Mode.Normal))
+                    ModifiedData.Invoke(Me, New Undo.UndoEventArgs.ModifiedEventArgs(DormeTo.Common.My.Resources.Resources.Titolo & NomeCompleto, Undo.Enums.ChangeType.Normal, DormeTo.Common.My.Resources.Resources.ChgDurata, Undo.Enums.Mode.Normal))
             End If
             ' Zero, negative and NaN durations are all stored as NaN, which makes
             ' CalcolaPuntiPluviogramma return 0 points.
@@ -67,14 +67,14 @@ Public MustInherit Class PluvBase
     ''' <summary>
     ''' Intervallo espresso in secondi.
     ''' </summary>
-    Public Overridable Property Intervallo() As Integer
+    Public Overridable Property Intervallo() As Integer Implements Interfaces.IPluviogramma.Intervallo
         Get
             Return _intervallo
         End Get
         Set(ByVal value As Integer)
             If ModifiedData IsNot Nothing Then
                 If Not Undo.MainUndoRedo.PropertyCompare(_intervallo, value) Then _
-                    ModifiedData.Invoke(Me, New Undo.UndoEventArgs.ModifiedEventArgs(Common.My.Resources.Resources.Intervallo & NomeCompleto, Undo.Enums.ChangeType.Normal, Common.My.Resources.Resources.ChgInt, Undo.Enums.Mode.Normal))
+                    ModifiedData.Invoke(Me, New Undo.UndoEventArgs.ModifiedEventArgs(DormeTo.Common.My.Resources.Resources.Intervallo & NomeCompleto, Undo.Enums.ChangeType.Normal, DormeTo.Common.My.Resources.Resources.ChgInt, Undo.Enums.Mode.Normal))
             End If
 
             If Double.IsNaN(value) Then
@@ -89,7 +89,7 @@ Public MustInherit Class PluvBase
         End Set
     End Property
 
-    Public ReadOnly Property Pluviogramma() As System.Collections.Generic.List(Of Double)
+    Public ReadOnly Property Pluviogramma() As System.Collections.Generic.List(Of Double) Implements Interfaces.IPluviogramma.Pluviogramma
         Get
             Return _pluviogramma
         End Get
@@ -97,11 +97,11 @@ Public MustInherit Class PluvBase
 
     Public ReadOnly Property AltezzaTotale() As Double
         Get
-            Return RunoffBase.jb(Pluviogramma)
+            Return RunoffBase.Somma(Pluviogramma)
         End Get
     End Property
 
-    Public ReadOnly Property IsPluviogrammaCalcolato As Boolean
+    Public ReadOnly Property IsPluviogrammaCalcolato As Boolean Implements Interfaces.IPluviogramma.IsPluviogrammaCalcolato
         Get
             ' All four must hold: a non-empty list with points and interval alone is not
             ' enough if the total depth is zero.
@@ -118,15 +118,34 @@ Public MustInherit Class PluvBase
         End Get
     End Property
 
+    <NonSerialized()> Private _pluviogrammaCalcolato As Delegates.GenericEventDelegate
+    <NonSerialized()> Private _pluviogrammaErrore As Delegates.PluviogrammaErroreDelegate
+
     ''' <summary>
     ''' Questo evento viene scatenato quando è stato Calcolato la curva di pioggia.
+    ''' Assegnare aggiunge il gestore, con remove = True lo toglie.
     ''' </summary>
-    Public Event PluviogrammaCalcolato As Delegates.GenericEventDelegate Implements Interfaces.IPluviogramma.PluviogrammaCalcolato
+    Public Property PluviogrammaCalcolato(Optional remove As Boolean = False) As Delegates.GenericEventDelegate Implements Interfaces.IPluviogramma.PluviogrammaCalcolato
+        Get
+            Return _pluviogrammaCalcolato
+        End Get
+        Set(value As Delegates.GenericEventDelegate)
+            If remove Then _pluviogrammaCalcolato = CType([Delegate].Remove(_pluviogrammaCalcolato, value), Delegates.GenericEventDelegate) Else _pluviogrammaCalcolato = CType([Delegate].Combine(_pluviogrammaCalcolato, value), Delegates.GenericEventDelegate)
+        End Set
+    End Property
 
     ''' <summary>
     ''' Questo evento viene scatenato se ci sono dei problemi nel calcolo della curva di pioggia.
+    ''' Assegnare aggiunge il gestore, con remove = True lo toglie.
     ''' </summary>
-    Public Event PluviogrammaErrore As Delegates.PluviogrammaErroreDelegate Implements Interfaces.IPluviogramma.PluviogrammaErrore
+    Default Public Property PluviogrammaErrore(ByVal remove As Boolean) As Delegates.PluviogrammaErroreDelegate Implements Interfaces.IPluviogramma.PluviogrammaErrore
+        Get
+            Return _pluviogrammaErrore
+        End Get
+        Set(value As Delegates.PluviogrammaErroreDelegate)
+            If remove Then _pluviogrammaErrore = CType([Delegate].Remove(_pluviogrammaErrore, value), Delegates.PluviogrammaErroreDelegate) Else _pluviogrammaErrore = CType([Delegate].Combine(_pluviogrammaErrore, value), Delegates.PluviogrammaErroreDelegate)
+        End Set
+    End Property
 
     Protected _puntiPluviogramma As Integer
 
@@ -144,7 +163,7 @@ Public MustInherit Class PluvBase
     ''' <summary>
     ''' Restituisce la configurazione per i grafici
     ''' </summary>
-    Public ReadOnly Property ImpostazioniGrafico() As Impostazioni
+    Public ReadOnly Property ImpostazioniGrafico() As Impostazioni Implements Interfaces.IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get
@@ -159,7 +178,7 @@ Public MustInherit Class PluvBase
         _pluviogramma.Clear()
         ' Every failed CheckDati ends here, so callers get this error after the specific one
         ' raised in CheckDati.
-        RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametriCurvaPioggiaNonDefiniti, My.Resources.Resources.bea))
+        If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametriCurvaPioggiaNonDefiniti, My.Resources.Resources.bea))
     End Sub
 
     ''' <summary>
@@ -168,12 +187,12 @@ Public MustInherit Class PluvBase
     Friend Overridable Function CheckDati() As Boolean
         Dim out As Boolean = False
         If Double.IsNaN(Durata) OrElse Double.IsNaN(Intervallo) Then
-            RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametroNonDefinito, My.Resources.Resources.bdy))
+            If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametroNonDefinito, My.Resources.Resources.bdy))
         Else
             ' The interval is in seconds and the duration in minutes. For example, a 120 min
             ' storm allows an interval of at most 7200 s.
             If Intervallo > Durata * 60 Then
-                RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametroFuoriDaiLimiti, My.Resources.Resources.bdx))
+                If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametroFuoriDaiLimiti, My.Resources.Resources.bdx))
             Else
                 out = True
             End If
@@ -211,6 +230,11 @@ Public MustInherit Class PluvBase
         r.Close()
     End Sub
 
+    ''' <summary>
+    ''' Scrive il pluviogramma nel report.
+    ''' </summary>
+    Friend MustOverride Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean) Implements Interfaces.IPluviogramma.GenerateReport
+
 #Region " Grafico "
 
     ''' <summary>
@@ -227,10 +251,10 @@ Public MustInherit Class PluvBase
     ''' Crea un grafico da un pannello
     ''' </summary>
     Friend Shared Function CreaGrafico(ByVal pnl As Panel) As Grafico
-        Dim grPluviogramma As New Grafico(Common.HydrologicGraph.Enums.TipoGrafico.Classico, pnl)
-        grPluviogramma.TipoStampa = Common.HydrologicGraph.Enums.ModoStampa.Standard
+        Dim grPluviogramma As New Grafico(Hydrology.Common.HydrologicGraph.Enums.TipoGrafico.Classico, pnl)
+        grPluviogramma.TipoStampa = Hydrology.Common.HydrologicGraph.Enums.ModoStampa.Standard
         ' This is the single series that DisegnaPluviogramma later reads as ElencoSerie(0).
-        Dim srPluviogramma As New Serie(Common.HydrologicGraph.Enums.TipoSerie.Istogramma, False, True, True, True)
+        Dim srPluviogramma As New Serie(Hydrology.Common.HydrologicGraph.Enums.TipoSerie.Istogramma, False, True, True, True)
         srPluviogramma.DrawLabels = True
         grPluviogramma.AddSerie(srPluviogramma)
         Return grPluviogramma
@@ -283,7 +307,7 @@ Public MustInherit Class PluvBase
                 srPluviogramma.DatiSerie.Add(New Punto((count * Intervallo) / 60, Value))
                 count += 1
             Next
-            srPluviogramma.NomeSerie = Common.My.Resources.Resources.Pluviogramma
+            srPluviogramma.NomeSerie = DormeTo.Common.My.Resources.Resources.Pluviogramma
             With g
                 .UpdateSerie(srPluviogramma)
                 ' Settings are applied after the series update so the chart uses this object's

@@ -29,11 +29,11 @@ Public Class PluvOsservato
             MyBase.Intervallo = value
             ' Both events are raised only when PluviogrammaCalcolato has at least one handler. The
             ' error event is also skipped when nobody listens to PluviogrammaCalcolato.
-            If PluviogrammaCalcolatoEvent IsNot Nothing Then
+            If PluviogrammaCalcolato IsNot Nothing Then
                 If IsPluviogrammaCalcolato Then
-                    RaiseEvent PluviogrammaCalcolato(Me, EventArgs.Empty)
+                    If PluviogrammaCalcolato IsNot Nothing Then PluviogrammaCalcolato.Invoke(Me, EventArgs.Empty)
                 Else
-                    RaiseEvent PluviogrammaErrore(Me, New PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroNonDefinito, "Non sono definiti tutti i parametri per la costruzione del pluviogramma"))
+                    If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroNonDefinito, "Non sono definiti tutti i parametri per la costruzione del pluviogramma"))
                 End If
             End If
         End Set
@@ -159,7 +159,7 @@ Public Class PluvOsservato
 
         ' The chart is drawn only when the record is complete, even if a chart was requested.
         If addGraph AndAlso IsPluviogrammaCalcolato Then
-            Dim gf As Grafico = GraficoReport(LarghGraficoReport, AltGraficoReport)
+            Dim gf As Grafico = CreaGrafico(LarghGraficoReport, AltGraficoReport)
 
             DisegnaPluviogramma(gf)
 

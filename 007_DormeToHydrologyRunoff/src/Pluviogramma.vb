@@ -23,6 +23,15 @@ Public Class Pluviogramma
 	Private _posPicco As Integer = -1
 	Private _direzione As Direzione = Enums.Direzione.Destra
 
+	''' <summary>
+	''' Impostazioni del programma (My.Settings).
+	''' </summary>
+	Private Shared ReadOnly Property Impostazioni As My.MySettings
+		Get
+			Return My.Settings
+		End Get
+	End Property
+
 	Sub New()
 		MyBase.New()
 		' Settings values outside 0..4 keep the Centrale default from the field initializer.
@@ -249,7 +258,7 @@ Public Class Pluviogramma
 	''' Calcola il numero di punti e prepara la lista del Pluviogramma.
 	''' </summary>
 	Private Sub CreaListaPluviogramma()
-		_puntiPluviogramma = PluvBase.NumeroPunti(_durata, _intervallo)
+		_puntiPluviogramma = PluvBase.CalcolaPuntiPluviogramma(_durata, _intervallo)
 		AzzeraLista(_pluviogramma)
 	End Sub
 	''' <summary>
@@ -336,7 +345,7 @@ jump:
 					_pluviogramma(ib1) = k2(i)
 				Next
 		End Select
-		RaiseEvent PluviogrammaCalcolato(Me, EventArgs.Empty)
+		If PluviogrammaCalcolato IsNot Nothing Then PluviogrammaCalcolato.Invoke(Me, EventArgs.Empty)
 	End Sub
 	''' <summary>
 	''' Calcolo del Pluviogramma con curva di Chicago.
@@ -388,7 +397,7 @@ jump:
 				j1 = j1 - _intervallo / 60
 			End If
 		Next
-		RaiseEvent PluviogrammaCalcolato(Me, EventArgs.Empty)
+		If PluviogrammaCalcolato IsNot Nothing Then PluviogrammaCalcolato.Invoke(Me, EventArgs.Empty)
 	End Sub
 	''' <summary>
 	''' Caso di Pluviogramma a Posizione Variabile (Picco a posizione fissa, ne seguono uno o due rami decrescenti)
@@ -431,7 +440,7 @@ jump:
 				Exit For
 			End If
 		Next
-		RaiseEvent PluviogrammaCalcolato(Me, EventArgs.Empty)
+		If PluviogrammaCalcolato IsNot Nothing Then PluviogrammaCalcolato.Invoke(Me, EventArgs.Empty)
 	End Sub
 	''' <summary>
 	''' Verifica che siano stati inseriti opportunamente tutti i dati del Pluviogramma
@@ -443,14 +452,14 @@ jump:
 		If MyBase.CheckDati = False Then Return False
 		Dim ris As Boolean = False
 		If _pioggia Is Nothing Then
-			RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.CurvaPioggiaNonAssegnata, My.Resources.lit00102))
+			If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.CurvaPioggiaNonAssegnata, My.Resources.lit00102))
 		Else
 			If _pioggia.CurvaCalcolata = False Then
-				RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametriCurvaPioggiaNonDefiniti, My.Resources.lit00103))
+				If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametriCurvaPioggiaNonDefiniti, My.Resources.lit00103))
 			ElseIf Tipo = PosizionePicco.Chicago AndAlso Double.IsNaN(r) Then
-				RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroNonDefinito, My.Resources.lit00101))
+				If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroNonDefinito, My.Resources.lit00101))
 			ElseIf Tipo = PosizionePicco.PosizionePicco AndAlso _posPicco = -1 Then
-				RaiseEvent PluviogrammaErrore(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroFuoriDaiLimiti, My.Resources.lit00101))
+				If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(ErroriPluviogramma.ParametroFuoriDaiLimiti, My.Resources.lit00101))
 			Else
 				ris = True
 			End If
@@ -549,13 +558,13 @@ jump:
 	Private Sub GestisciEventiPioggia(ByVal rimuovi As Boolean)
 		If _pioggia Is Nothing Then Return
 		If rimuovi Then
-			RemoveHandler _pioggia.CurvaPioggiaCalcolata, AddressOf Pioggia_CurvaPioggiaCalcolata
-			RemoveHandler _pioggia.CurvaPioggiaAzzerata, AddressOf Pioggia_CurvaPioggiaAzzerata
-			RemoveHandler _pioggia.CurvaPioggiaNoncalcolata, AddressOf Pioggia_CurvaPioggiaNonCalcolata
+			_pioggia.CurvaPioggiaCalcolata(True) = AddressOf Pioggia_CurvaPioggiaCalcolata
+			_pioggia.CurvaPioggiaAzzerata(True) = AddressOf Pioggia_CurvaPioggiaAzzerata
+			_pioggia.CurvaPioggiaNoncalcolata(True) = AddressOf Pioggia_CurvaPioggiaNonCalcolata
 		Else
-			AddHandler _pioggia.CurvaPioggiaCalcolata, AddressOf Pioggia_CurvaPioggiaCalcolata
-			AddHandler _pioggia.CurvaPioggiaAzzerata, AddressOf Pioggia_CurvaPioggiaAzzerata
-			AddHandler _pioggia.CurvaPioggiaNoncalcolata, AddressOf Pioggia_CurvaPioggiaNonCalcolata
+			_pioggia.CurvaPioggiaCalcolata(False) = AddressOf Pioggia_CurvaPioggiaCalcolata
+			_pioggia.CurvaPioggiaAzzerata(False) = AddressOf Pioggia_CurvaPioggiaAzzerata
+			_pioggia.CurvaPioggiaNoncalcolata(False) = AddressOf Pioggia_CurvaPioggiaNonCalcolata
 		End If
 	End Sub
 	<System.Runtime.Serialization.OnDeserialized()> _

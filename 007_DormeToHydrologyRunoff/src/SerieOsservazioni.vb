@@ -30,7 +30,7 @@ Imports DormeTo.Common.Undo.UndoEventArgs
 
 #Region "Properties"
 
-	Public ReadOnly Property Nome() As String
+	Public ReadOnly Property Nome() As String Implements IPlottable.Nome
 		Get
 			return _nome
 		End Get
@@ -41,7 +41,7 @@ Imports DormeTo.Common.Undo.UndoEventArgs
 ''' <summary>
 ''' Get or set the SerieOsservazioni duration
 ''' </summary>
-Public Property Durata() As Integer
+Public Property Durata() As Integer Implements ISerie.Durata
   Get
     Return _durata
   End Get
@@ -61,7 +61,7 @@ Public Property Durata() As Integer
     ' invalid; the event below is still raised.
     _durata = Integer.MinValue
   End If
-  RaiseEvent SerieModificata(Me, New RunoffEventArgs.SerieModificataEventArgs(Enums.TipoModificaSerie.DurataModificata))
+  If SerieModificata(False) IsNot Nothing Then SerieModificata(False).Invoke(Me, New RunoffEventArgs.SerieModificataEventArgs(Enums.TipoModificaSerie.DurataModificata))
   End Set
 End Property
 
@@ -69,13 +69,13 @@ End Property
 ''' <summary>
 ''' Get dati in serie
 ''' </summary>
-Public ReadOnly Property Dati() As List(Of Double)
+Public ReadOnly Property Dati() As List(Of Double) Implements ISerie.Dati
   Get
     Return _dati
   End Get
 End Property
 
-Public ReadOnly Property IsSerieValida() As Boolean
+Public ReadOnly Property IsSerieValida() As Boolean Implements ISerie.IsSerieValida
   Get
       ' A series is valid only with at least ccg.minDimSerieDati values and a positive duration.
       If (Dati.Count < ccg.minDimSerieDati) Then
@@ -92,13 +92,27 @@ Public ReadOnly Property StazioneMisura() As StazioneMisura
   End Get
 End Property
 
+<NonSerialized()> _
+Private _serieModificata As Delegates.SerieModificataDelegate
+
 ''' <summary>
 ''' An SerieModificataDelegate delegate that represents the method
 ''' to be invoked to add subscribers to the event 
-''' SerieModificataEvent
+''' SerieModificataEvent: assigning adds the handler, with remove = True it takes it away.
 ''' </summary>
-Public Event SerieModificata As Delegates.SerieModificataDelegate _
+Default Public Property SerieModificata(ByVal remove As Boolean) As Delegates.SerieModificataDelegate _
       Implements ISerie.SerieModificata
+  Get
+    Return _serieModificata
+  End Get
+  Set(value As Delegates.SerieModificataDelegate)
+    If remove Then
+      _serieModificata = CType([Delegate].Remove(_serieModificata, value), Delegates.SerieModificataDelegate)
+    Else
+      _serieModificata = CType([Delegate].Combine(_serieModificata, value), Delegates.SerieModificataDelegate)
+    End If
+  End Set
+End Property
 
 Public Overrides ReadOnly Property IsCalcolato() As Boolean
   Get
@@ -106,7 +120,7 @@ Public Overrides ReadOnly Property IsCalcolato() As Boolean
   End Get
 End Property
 
-Public ReadOnly Property ImpostazioniGrafico() As Impostazioni
+Public ReadOnly Property ImpostazioniGrafico() As Impostazioni Implements IPlottable.ImpostazioniGrafico
   Get
       Return _impGrafico
   End Get

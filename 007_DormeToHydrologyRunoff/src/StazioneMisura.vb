@@ -128,7 +128,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
        ''' A station is valid only with at least three valid series and no two series sharing a
        ''' duration.
        ''' </summary>
-       Public ReadOnly Property IsStazioneValida As Boolean
+       Public ReadOnly Property IsStazioneValida As Boolean Implements IStazioneMisura.IsStazioneValida
            Get
                If SerieValide < 3 OrElse DurateRipetute = True Then
                    Return False
@@ -176,7 +176,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
        Public ReadOnly Property StatoSerie As String
            Get
                If IsStazioneValida = True Then
-                   Return "Stazione non valida"
+                   Return String.Empty
                End If
                Dim scorrimento As String = String.Empty
                Dim errore As String = String.Empty
@@ -212,7 +212,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
        ''' The optional argument chooses between subscribing and unsubscribing. Assigning with
        ''' remove = True takes the handler out of the invocation list. Otherwise it is combined in.
        ''' </summary>
-       Public Property StazioneModificata(Optional ByVal remove As Boolean = False) As StazioneModificataDelegate
+       Public Property StazioneModificata(ByVal remove As Boolean) As StazioneModificataDelegate Implements IStazioneMisura.StazioneModificata
            Get
                Return _stazioneModificata
            End Get
@@ -315,9 +315,9 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            ' SerieModificata notifications.
            addEvent(s, False)
 
-           If StazioneModificata Is Nothing Then
+           If StazioneModificata(False) Is Nothing Then
            Else
-               StazioneModificata.Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieAggiunta, s))
+               StazioneModificata(False).Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieAggiunta, s))
            End If
            Return s
        End Function
@@ -335,9 +335,9 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            ' afterwards.
            addEvent(s, True)
 
-           If StazioneModificata Is Nothing Then
+           If StazioneModificata(False) Is Nothing Then
            Else
-               StazioneModificata.Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieEliminata, s))
+               StazioneModificata(False).Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieEliminata, s))
            End If
        End Sub
 
@@ -451,9 +451,9 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
        ''' carrying that series.
        ''' </summary>
        Private Sub addEvent(ByVal s As Object, ByVal ev As RunoffEventArgs.SerieModificataEventArgs)
-           If StazioneModificata Is Nothing Then
+           If StazioneModificata(False) Is Nothing Then
            Else
-               StazioneModificata.Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieModificata, CType(s, SerieOsservazioni)))
+               StazioneModificata(False).Invoke(Me, New RunoffEventArgs.StazioneModificataEventArgs(TipoModificaStazione.SerieModificata, CType(s, SerieOsservazioni)))
            End If
        End Sub
 #End Region

@@ -54,7 +54,6 @@ Namespace Enums
         ins_curve = CurvaPioggia
         IetoGramma = Pluviogramma
         ins_pluviogrammi = Pluviogramma
-        IdroGramma = Idrogramma
         ins_idrogrammi = Idrogramma
     End Enum
 

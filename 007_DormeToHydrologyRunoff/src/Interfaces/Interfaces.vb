@@ -91,7 +91,7 @@ Namespace Interfaces
         Property Durata As Integer
         ReadOnly Property IsSerieValida As Boolean
         Sub DisegnaSerie(ByVal g As Grafico)
-        Default Property SerieModificata(Optional remove As Boolean = False) As SerieModificataDelegate
+        Default Property SerieModificata(ByVal remove As Boolean) As SerieModificataDelegate
     End Interface
 
     ''' <summary>
@@ -113,7 +113,7 @@ Namespace Interfaces
         Sub RemoveAll()
         Function GetMatchSerie(ByVal s As ISerie) As ISerie
         Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean)
-        Default Property StazioneModificata(Optional remove As Boolean = False) As StazioneModificataDelegate
+        Default Property StazioneModificata(ByVal remove As Boolean) As StazioneModificataDelegate
     End Interface
 
     ''' <summary>
@@ -131,7 +131,7 @@ Namespace Interfaces
         ReadOnly Property DescrElaborazioniValide As String
         Function PuntiCurva(ByVal periodo As Double) As List(Of CurvaPioggia.Punto)
         Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean)
-        Default Property ElaborazioneModificata(Optional remove As Boolean = False) As ElaborazioneModificataDelegate
+        Default Property ElaborazioneModificata(ByVal remove As Boolean) As ElaborazioneModificataDelegate
     End Interface
 
     ''' <summary>
@@ -146,7 +146,7 @@ Namespace Interfaces
         Sub DisegnaPluviogramma(ByVal g As Grafico)
         Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean)
         Property PluviogrammaCalcolato(Optional remove As Boolean = False) As GenericEventDelegate
-        Default Property PluviogrammaErrore(Optional remove As Boolean = False) As PluviogrammaErroreDelegate
+        Default Property PluviogrammaErrore(ByVal remove As Boolean) As PluviogrammaErroreDelegate
     End Interface
 
     ''' <summary>
