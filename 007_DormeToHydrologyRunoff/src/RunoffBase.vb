@@ -57,9 +57,9 @@ Partial Public MustInherit Class RunoffBase
     ''' </summary>
     Protected _impGrafico As Impostazioni
 
-    Private _idrogrammaErrore As IdrogrammaErroreDelegate
-    Private _idrogrammaCalcolato As GenericEventDelegate
-    Private _pluviogrammaModificato As GenericEventDelegate
+    <NonSerialized()> Private _idrogrammaErrore As IdrogrammaErroreDelegate
+    <NonSerialized()> Private _idrogrammaCalcolato As GenericEventDelegate
+    <NonSerialized()> Private _pluviogrammaModificato As GenericEventDelegate
 
 
     Public Sub New()
@@ -84,7 +84,7 @@ Partial Public MustInherit Class RunoffBase
     ''' <summary>
     ''' Nome dell'idrogramma
     ''' </summary>
-    ReadOnly Property Nome() As String
+    ReadOnly Property Nome() As String Implements IPlottable.Nome
         Get
             Return _nome
         End Get
@@ -392,7 +392,7 @@ Partial Public MustInherit Class RunoffBase
             Return False
         End Get
     End Property
-    ReadOnly Property IsCalcolato As Boolean Implements IPlottable.IsCalcolato
+    Public Overrides ReadOnly Property IsCalcolato As Boolean
         Get
             Return IsIdrogrammaCalcolato
         End Get
@@ -402,7 +402,7 @@ Partial Public MustInherit Class RunoffBase
     ''' <summary>
     ''' Impostazioni grafiche
     ''' </summary>
-    ReadOnly Property ImpostazioniGrafico() As DormeTo.Hydrology.Common.HydrologicGraph.Impostazioni Implements Interfaces.IIdrogramma.ImpostazioniGrafico
+    ReadOnly Property ImpostazioniGrafico() As DormeTo.Hydrology.Common.HydrologicGraph.Impostazioni Implements Interfaces.IIdrogramma.ImpostazioniGrafico, IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get
@@ -448,6 +448,16 @@ Partial Public MustInherit Class RunoffBase
         End Set
     End Property
 #End Region
+
+    ''' <summary>
+    ''' Calcola l'idrogramma dal pluviogramma discretizzato e solleva IdrogrammaCalcolato.
+    ''' </summary>
+    Public MustOverride Sub CalcolaIdrogramma()
+
+    ''' <summary>
+    ''' Scrive l'idrogramma nel report.
+    ''' </summary>
+    Friend MustOverride Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean)
 
     Protected Overridable Sub Reset()
         ' _P is not cleared here. Only DiscretizzaPioggia rebuilds it.

@@ -125,7 +125,7 @@ Partial Public Class StatisticaGumbel
             Return Me.calc
         End Get
     End Property
-    Public ReadOnly Property ImpostazioniGrafico As Impostazioni
+    Public ReadOnly Property ImpostazioniGrafico As Impostazioni Implements IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get

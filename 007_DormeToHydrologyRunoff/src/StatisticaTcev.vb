@@ -55,12 +55,12 @@ Partial Public Class StatisticaTcev
 	''' </summary>
 	<NonSerialized()> _
 	Private WithEvents _calcTcev As Tcev
-	Public ReadOnly Property ID() As Guid Implements IBaseObject.ID
+	Public ReadOnly Property ID() As Guid
 		Get
 			Return Me._id
 		End Get
 	End Property
-	Public ReadOnly Property Nome() As String Implements IBaseObject.Nome
+	Public ReadOnly Property Nome() As String Implements IPlottable.Nome
 		Get
 			Return Me._parent.TipoElaborazione + ManagerLanguage.Instance.Lan(11536) + Me._serieDati.Nome
 		End Get
@@ -94,7 +94,7 @@ Partial Public Class StatisticaTcev
 		End Get
 	End Property
 	<NonSerialized()> _
-	Public Event ParametriRicalcolati As GenericEventDelegate Implements IPlottable.ParametriRicalcolati
+	Public Event ParametriRicalcolati As GenericEventDelegate
 	Public ReadOnly Property CalcTcev() As Tcev
 		Get
 			Return Me._calcTcev
@@ -117,7 +117,7 @@ Partial Public Class StatisticaTcev
 			Return Me._datiDistribuzione.IsCalcolato
 		End Get
 	End Property
-	Public ReadOnly Property ImpostazioniGrafico() As Impostazioni
+	Public ReadOnly Property ImpostazioniGrafico() As Impostazioni Implements IPlottable.ImpostazioniGrafico
 		Get
 			Return Me._impGrafico
 		End Get
@@ -142,7 +142,7 @@ Partial Public Class StatisticaTcev
 			Me._undoReference = value
 		End Set
 	End Property
-	Public Sub SetLiv1(ls As Double, ts As Double, descr As String, isParReg As Boolean) Implements IPlottable.SetLiv1
+	Public Sub SetLiv1(ls As Double, ts As Double, descr As String, isParReg As Boolean)
 		' Undo is recorded and the fit rerun only when Ls or Ts actually differ. A call that
 		' changes only descr or isParReg updates nothing.
 		If Not MainUndoRedo.PropertyCompare(Me._datiDistribuzione.Ls, ls) OrElse Not MainUndoRedo.PropertyCompare(Me._datiDistribuzione.Ts, ts) Then
@@ -158,7 +158,7 @@ Partial Public Class StatisticaTcev
 			Me.Elabora()
 		End If
 	End Sub
-	Public Sub SetLiv2(ls As Double, ts As Double, l1 As Double, descr As String, isParReg As Boolean) Implements IPlottable.SetLiv2
+	Public Sub SetLiv2(ls As Double, ts As Double, l1 As Double, descr As String, isParReg As Boolean)
 		' Same rule as SetLiv1, with L1 also compared.
 		If Not MainUndoRedo.PropertyCompare(Me._datiDistribuzione.Ls, ls) OrElse Not MainUndoRedo.PropertyCompare(Me._datiDistribuzione.Ts, ts) OrElse Not MainUndoRedo.PropertyCompare(Me._datiDistribuzione.L1, l1) Then
 			If Me.ModifiedData IsNot Nothing Then

@@ -169,7 +169,7 @@ Partial Public Class StatisticaTcevLiv3
         End Get
 
     End Property
-    Public ReadOnly Property ImpostazioniGrafico As DormeTo.Hydrology.Common.HydrologicGraph.Impostazioni
+    Public ReadOnly Property ImpostazioniGrafico As DormeTo.Hydrology.Common.HydrologicGraph.Impostazioni Implements IPlottable.ImpostazioniGrafico
         Get
             Return _impGrafico
         End Get
