@@ -61,7 +61,7 @@ Public Class Main
         _nav = New Navigation(Me)
         SplitContainer1.Panel1.Controls.Add(_nav)
         Start.SetHelp(HelpProvider1)
-        Helper.SetHelpGraphicsLib()
+        DormeTo.Hydrology.Common.HydrologicGraph.Grafico.HelpFileName = My.Settings.helpFile
         Welcome.CanClose = True
         ' Licence changes reported by Start refresh the status bar through SetStatusBar.
         Start.LicenseAction = New Start.GenericEventDelegate(AddressOf SetStatusBar)
@@ -217,9 +217,9 @@ Public Class Main
             If _nav.IsBaseObjectNodeSelected Then
                 Dim objs As New List(Of Object)
                 objs.Add(_nav.BaseObjectSelected)
-                Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Taglia, objs))
+                Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Taglia, objs)))
             ElseIf ActiveIListControl IsNot Nothing Then
-                Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Taglia, ActiveIListControl.GetSelected))
+                Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Taglia, ActiveIListControl.GetSelected)))
             End If
             'COPIA
         ElseIf sender Is CopyToolStripMenuItem OrElse sender Is CopyToolStripButton Then
@@ -230,9 +230,9 @@ Public Class Main
                 Else
                     objs.Add(_nav.ActiveProject)
                 End If
-                Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Copia, objs))
+                Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Copia, objs)))
             ElseIf ActiveIListControl IsNot Nothing Then
-                Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Copia, ActiveIListControl.GetSelected))
+                Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Copia, ActiveIListControl.GetSelected)))
             End If
             'INCOLLA
         ElseIf sender Is PasteToolStripMenuItem OrElse sender Is PasteToolStripButton Then
@@ -284,11 +284,11 @@ Public Class Main
     Private Sub ParTcevToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ParTcevToolStripMenuItem.Click, _
                         ImportParameterToolStripMenuItem.Click, ExportParameterToolStripMenuItem.Click
         If sender Is ParTcevToolStripMenuItem Then
-            Helper.ShowRegionManager(Me)
+            Call New DormeTo.Hydrology.RegioniTcev.Dialogs.RgnManager().ShowDialog(Me)
         ElseIf sender Is ImportParameterToolStripMenuItem Then
-            Helper.ImportRegionFile()
+            DormeTo.Hydrology.RegioniTcev.Regioni.Import()
         ElseIf sender Is ExportParameterToolStripMenuItem Then
-            Helper.ExportRegionFile()
+            DormeTo.Hydrology.RegioniTcev.Regioni.Export()
         End If
 
     End Sub
@@ -296,7 +296,7 @@ Public Class Main
     Private Sub ToolsMenu_DropDownOpening(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolsMenu.DropDownOpening
         ' Export is offered only when region data is present. Station imports write into the
         ' active project, so they need one.
-        ExportParameterToolStripMenuItem.Enabled = Helper.DatiRegioniPresenti
+        ExportParameterToolStripMenuItem.Enabled = DormeTo.Hydrology.RegioniTcev.Regioni.DatiPresenti
         ToolStripMenuItemImportHydronline.Enabled = (_nav.ActiveProject IsNot Nothing)
         ToolStripMenuItemOpenHydronline.Enabled = (_nav.ActiveProject IsNot Nothing)
     End Sub

@@ -27,15 +27,15 @@ Public Class BaseObjectCollection(Of T As IBaseObject)
             ' TypeOf matches the exact closed generic type. A list declared over a concrete
             ' class instead of the interface falls through to String.Empty, as an ISerie list
             ' also does here.
-            If TypeOf Me Is BaseObjectCollection(Of ICurvaPioggia) Then
+            If TypeOf CObj(Me) Is BaseObjectCollection(Of ICurvaPioggia) Then
                 Return Res("nome_spie")
-            ElseIf TypeOf Me Is BaseObjectCollection(Of IPluviogramma) Then
+            ElseIf TypeOf CObj(Me) Is BaseObjectCollection(Of IPluviogramma) Then
                 Return Res("nome_plg")
-            ElseIf TypeOf Me Is BaseObjectCollection(Of IIdrogramma) Then
+            ElseIf TypeOf CObj(Me) Is BaseObjectCollection(Of IIdrogramma) Then
                 Return Res("nome_idr")
-            ElseIf TypeOf Me Is BaseObjectCollection(Of IStazioneMisura) Then
+            ElseIf TypeOf CObj(Me) Is BaseObjectCollection(Of IStazioneMisura) Then
                 Return Res("nome_serie")
-            ElseIf TypeOf Me Is BaseObjectCollection(Of IElaborazione) Then
+            ElseIf TypeOf CObj(Me) Is BaseObjectCollection(Of IElaborazione) Then
                 Return Res("nome_elab")
             Else
                 Return String.Empty

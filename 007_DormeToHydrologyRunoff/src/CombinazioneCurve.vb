@@ -96,13 +96,13 @@ Public Class CombinazioneCurve
     ' Any source that is no longer computed, or is reset, makes the combined points invalid, so
     ' they are cleared.
     _puntiCurva.Clear()
-    CurvaNoncalcolata()
+    ClearCurvaPioggia()
     If CurvaPioggiaAzzerata IsNot Nothing Then CurvaPioggiaAzzerata.Invoke(Me, EventArgs.Empty)
   End Sub
 
   Private Sub CurvaPioggia_CurvaPioggiaAzzerata(c As Object, e As EventArgs)
     _puntiCurva.Clear()
-    CurvaNoncalcolata()
+    ClearCurvaPioggia()
     If CurvaPioggiaAzzerata IsNot Nothing Then CurvaPioggiaAzzerata.Invoke(Me, EventArgs.Empty)
   End Sub
 #End Region
@@ -112,7 +112,7 @@ Public Class CombinazioneCurve
   Friend Sub CalcolaCurvalaPioggia()
     Dim ls As Boolean = IsValid
     If Not ls Then
-      CurvaNoncalcolata()
+      ClearCurvaPioggia()
       If CurvaPioggiaNoncalcolata IsNot Nothing Then CurvaPioggiaNoncalcolata.Invoke(Me, New CurvaNonCalcolataEventArgs(_puntiCurva.Count, Testi.Leggi(2445)))
       Exit Sub
     End If

@@ -348,7 +348,7 @@ Public Class CurvaPioggia
     End Function
 
     Friend Overloads Shared Function CurvaPioggiaToImage(pannello As Panel) As Grafico
-        Dim g As New Grafico(TipoGrafico.GraficoBase, pannello)
+        Dim g As New Grafico(Hydrology.Common.HydrologicGraph.Enums.TipoGrafico.GraficoBase, pannello)
         g.TipoStampa = ModoStampa.DouoleLog
         g.LegendaGrafico.StartPos = StartPosLeg.BottomStartPos
         Dim serieGrafico As New Serie(TipoSerie.Curve, False, True, True, True)

@@ -36,7 +36,7 @@ Imports System.Threading
             ' An undo entry is recorded only when the value really changes. If both the old
             ' and new values are Nothing, Description stays empty and no entry is made.
             If ModifiedData IsNot Nothing AndAlso Not MainUndoRedo.PropertyCompare(Me._elabPioggia, Value) Then
-                ModifiedData(Me, New UndoEventArgs.ModifiedEventArgs(Description, ChangeType.PropertyChange, "ElabPioggia", Mode.ByMember))
+                ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs(Description, ChangeType.PropertyChange, "ElabPioggia", Mode.ByMember))
             End If
 
             _elabPioggia = Value
@@ -72,7 +72,7 @@ Imports System.Threading
 
             If oldValue = True Then
                 If ModifiedData IsNot Nothing Then
-                    ModifiedData(Me, New UndoEventArgs.ModifiedEventArgs("sostituito _tempoDiRitorno" & " nella " & Nome, ChangeType.PropertyChange, "_tempoDiRitorno"))
+                    ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs("sostituito _tempoDiRitorno" & " nella " & Nome, ChangeType.PropertyChange, "_tempoDiRitorno"))
                 End If
 
                 _tempoDiRitorno = value
@@ -331,7 +331,7 @@ Imports System.Threading
 
         ' The graph is drawn only when it is requested and the curve has been calculated.
         If addGraph AndAlso CurvaCalcolata Then
-            Dim gp As Grafico = CurvaPioggia.CreaGrafico(Common.modGeneral.GeneralVariables.LarghGraficoReport, Common.modGeneral.GeneralVariables.AltGraficoReport)
+            Dim gp As Grafico = CurvaPioggia.CurvaPioggiaToImage(Common.modGeneral.GeneralVariables.LarghGraficoReport, Common.modGeneral.GeneralVariables.AltGraficoReport)
             Me.DisegnaCurva(gp)
             rep.AddImage(CType(gp.GetGrafico, System.Drawing.Image), Nome, 100)
         End If

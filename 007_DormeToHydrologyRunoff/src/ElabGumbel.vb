@@ -18,6 +18,11 @@ Imports ReportHelper = DormeTo.Common.Report.Helper
 ''' <summary>Classe principale che rappresenta e gestice tutte le fasi della stima delle portate di massima piena con Gumbel Wang</summary>
 <Serializable()>
 Partial Public Class ElabGumbel : Inherits ElabStimaMista
+    ''' <summary>Metodo di stima comune a tutte le stime</summary>
+    Private _tipo As TipoStima
+    ''' <summary>Stime di Gumbel, una per serie valida della stazione</summary>
+    Private _elaborazioni As List(Of StatisticaGumbel)
+
     ''' <summary>Costruttore Default</summary>
     Public Sub New()
         MyBase.New()
@@ -234,7 +239,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
                     If st.SerieDati Is e.SerieModificata Then
                         ' The estimate is reset so that it will be computed again from the changed
                         ' data. One modification event is raised per matched series.
-                        st.ResetValue()
+                        st.AggiornaDatiDist()
                         If ElaborazioneModificata(False) IsNot Nothing Then
                             ElaborazioneModificata(False).Invoke(Me, _
                                                New ElaborazioneModificataEventArgs(TipoModificaElaborazione.ModificataElaborazione))
@@ -250,7 +255,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
                     ' The new estimate takes the current Tipo so that it agrees with the others.
                     ' It is reset before it joins the list and before the event is raised.
                     Dim st As New StatisticaGumbel(e.SerieModificata, _tipo, Me)
-                    st.ResetValue()
+                    st.AggiornaDatiDist()
                     _elaborazioni.Add(st)
                     If ElaborazioneModificata(False) IsNot Nothing Then
                         ElaborazioneModificata(False).Invoke(Me, _
@@ -268,7 +273,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
         For Each serieDato As SerieOsservazioni In Dati.SerieDati
             If Not serieDato.IsSerieValida Then Continue For
             Dim st As New StatisticaGumbel(CType(serieDato, SerieOsservazioni), _tipo, Me)
-            st.ResetValue()
+            st.AggiornaDatiDist()
             _elaborazioni.Add(st)
         Next
         ' The invalid-station event is raised after the estimates are built, and those estimates
@@ -673,7 +678,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
 
                 If elab.IsCalcolato Then
                     ' Each computed estimate gets its own chart of the report size.
-                    Dim gr As Grafico = ElabStimaMista.CreaGraficoReport(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+                    Dim gr As Grafico = ElabStimaMista.PrepareChart(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
                     elab.Plot(gr)
                     rep.AddImage(gr.GetGrafico, Nome + vbCrLf + " : " + elab.Nome + " - " + Helper.TestoDurata(elab.SerieDati.Durata), 100)
                     ' A space is added unless the estimate is the last item of the list.

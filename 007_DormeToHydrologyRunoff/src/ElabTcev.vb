@@ -228,7 +228,7 @@ Public MustInherit Class ElabTcev
                        ' keeping its position in the list.
                        For Each el As StatisticaTcev In _elaborazioni
                            If el.SerieDati Is e.SerieModificata Then
-                               el.Ricalcola()
+                               el.Elabora()
                                If Not ElaborazioneModificata(False) Is Nothing Then ElaborazioneModificata(False).Invoke(Me, New RunoffEventArgs.ElaborazioneModificataEventArgs(Enums.TipoModificaElaborazione.ModificataElaborazione))
                                flAgg = True
                                Exit For
@@ -240,7 +240,7 @@ Public MustInherit Class ElabTcev
                            ' from the station's series order, and every report column follows the
                            ' list order. Unlike Calcolo, this path does not check IsSerieValida.
                            Dim se As New StatisticaTcev(e.SerieModificata, _tipo, Me)
-                           se.Ricalcola()
+                           se.Elabora()
                            _elaborazioni.Add(se)
                            ' With no handler attached, nothing is left to do after the estimate
                            ' is added.
@@ -266,7 +266,7 @@ Public MustInherit Class ElabTcev
 		For Each s As SerieOsservazioni In Dati.SerieDati
 			If s.IsSerieValida Then
 				se = New StatisticaTcev(s, _tipo, Me)
-				se.Ricalcola()
+				se.Elabora()
 				_elaborazioni.Add(se)
                End If
 		Next
@@ -950,7 +950,7 @@ Public MustInherit Class ElabTcev
                        ' One chart per calculated estimate, sized with the report constants. Its
                        ' caption concatenates this estimate's name, the estimate name and the
                        ' duration text.
-                       Dim gr As Grafico = ElabStimaMista.CreaGrafico(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+                       Dim gr As Grafico = ElabStimaMista.PrepareChart(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
                        el.Plot(gr)
                        rep.AddImage(gr.GetGrafico, Nome & "" & el.Nome & "" & Common.Helper.TestoDurata(el.SerieDati.Durata), 100)
                        ' Spacing goes between charts but not after the last list element. If the

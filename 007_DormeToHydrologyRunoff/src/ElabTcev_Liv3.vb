@@ -201,7 +201,7 @@ Public Class ElabTcev_Liv3
         If Me.EsisteDurata(durata) Then Return Nothing
 
         ' The undo notification is raised before the list changes.
-        If Not ModifiedData Is Nothing Then ModifiedData(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Aggiunta elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Edit, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
+        If Not ModifiedData Is Nothing Then ModifiedData.Invoke(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Aggiunta elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Edit, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
 
         Dim b As New StatisticaTcevLiv3(durata, Me)
         b.kp()
@@ -222,7 +222,7 @@ Public Class ElabTcev_Liv3
     Friend Sub RimuoviElaborazione(ByVal elab As StatisticaTcevLiv3)
         ' The undo notification comes before the removal, and the change event is raised only
         ' after the list has been updated.
-        If Not ModifiedData Is Nothing Then ModifiedData(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Rimossa elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Remove, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
+        If Not ModifiedData Is Nothing Then ModifiedData.Invoke(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Rimossa elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Remove, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
         _elaborazioni.Remove(elab)
         If Not ElaborazioneModificata(False) Is Nothing Then ElaborazioneModificata(False).Invoke(Me, New ElaborazioneModificataEventArgs(TipoModificaElaborazione.RimossaElaborazione))
     End Sub
@@ -232,7 +232,7 @@ Public Class ElabTcev_Liv3
     ''' </summary>
     Friend Sub RimuoviElaborazioni()
 
-        If Not ModifiedData Is Nothing Then ModifiedData(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Rimossa elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Remove, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
+        If Not ModifiedData Is Nothing Then ModifiedData.Invoke(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Rimossa elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Remove, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
 
         ' History recording is switched off so that the single undo entry raised above stands
         ' for the whole clear-out, and the per-item entries raised by RimuoviElaborazione are
@@ -324,7 +324,7 @@ Public Class ElabTcev_Liv3
     Friend Shared Function CreaGrafico(ByVal panel As System.Windows.Forms.Panel) As Grafico
         ' The chart has a single series named "Dati" at ZOrder 0; each analysis plots its data
         ' into it through Plot.
-        Dim g As New Grafico(TipoGrafico.CurvaDiCrescita, panel)
+        Dim g As New Grafico(Hydrology.Common.HydrologicGraph.Enums.TipoGrafico.CurvaDiCrescita, panel)
         g.TipoStampa = ModoStampa.MigliorRisoluzione
         g.LegendaGrafico.StartPos = StartPosLeg.MinX
         Dim ss As New Serie(TipoSerie.CurvaDiCrescita, True, True, True, False)
@@ -366,7 +366,7 @@ Public Class ElabTcev_Liv3
         End If
         rep.AddSpace(2)
         If theoryRef Then
-            ElabTcev.fm(rep)
+            ElabTcev.Report(rep)
         End If
 
 

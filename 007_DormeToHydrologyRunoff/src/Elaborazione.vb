@@ -325,7 +325,7 @@ Public MustInherit Class ElabStimaMista
     End Sub
 
     Friend Shared Function PrepareChart(ByVal PictureBox As Panel) As Grafico
-        Dim mXY As New Grafico(TipoGrafico.Dispersione, PictureBox)
+        Dim mXY As New Grafico(Hydrology.Common.HydrologicGraph.Enums.TipoGrafico.Dispersione, PictureBox)
         mXY.TipoStampa = ModoStampa.Colore
         mXY.LegendaGrafico.StartPos = StartPosLeg.Destra
         Dim bS As Serie

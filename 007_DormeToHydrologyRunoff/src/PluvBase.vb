@@ -1,6 +1,6 @@
 Imports DormeTo.Common
 Imports DormeTo.Hydrology.Common.HydrologicGraph
-Imports DormeTo.Hydrology.Hydrology.Common.HydrologicGraph.GraphElements
+Imports DormeTo.Hydrology.Common.HydrologicGraph.GraphElements
 
 ''' <summary>
 ''' Classe astratta per il calcolo dei pluviogrammi.
@@ -37,7 +37,7 @@ Public MustInherit Class PluvBase
     ''' <summary>
     ''' Durata del pluviogramma in minuti
     ''' </summary>
-    Public Overridable Property Durata() As Double
+    Public Overridable Property Durata() As Double Implements Interfaces.IPluviogramma.Durata
         Get
             Return _durata
         End Get
@@ -95,7 +95,7 @@ Public MustInherit Class PluvBase
         End Get
     End Property
 
-    Public ReadOnly Property AltezzaTotale() As Double
+    Public ReadOnly Property AltezzaTotale() As Double Implements Interfaces.IPluviogramma.AltezzaTotale
         Get
             Return RunoffBase.Somma(Pluviogramma)
         End Get

@@ -97,7 +97,7 @@ Public Class PluvOsservato
         End If
         rep.AddParagraph("PLUVIOGRAMMA", Report.Enums.StileTesto.Titolo1, Report.Enums.TextAlignment.Left)
         rep.CreateTable(1, 100, 1, 2, 4, 100)
-        rep.AddCell(Nome, 16, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, False, TableGrayLevel, 1, 1)
+        rep.AddCell(Nome, 16, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
         rep.AddTable()
         rep.AddSpace(2)
 
@@ -114,11 +114,11 @@ Public Class PluvOsservato
         rep.AddParagraph()
         rep.CreateParagraph(Report.Enums.TextAlignment.Left)
         rep.AddPhrase("Durata" & vbCrLf, 10, Report.Enums.StileCarattere.Bold)
-        rep.AddPhrase(rep.NumberToString(Durata, nbDecTempi) & " min", 11, Report.Enums.StileCarattere.Normale)
+        rep.AddPhrase(rep.NumberToString(Durata, My.Settings.nbDecTempi) & " min", 11, Report.Enums.StileCarattere.Normale)
         rep.AddParagraph()
         rep.CreateParagraph(Report.Enums.TextAlignment.Left)
         rep.AddPhrase("Pioggia" & vbCrLf, 10, Report.Enums.StileCarattere.Bold)
-        rep.AddPhrase(rep.NumberToString(AltezzaTotale, nbDecPiogge) & " mm Altezza della pioggia", 11, Report.Enums.StileCarattere.Normale)
+        rep.AddPhrase(rep.NumberToString(AltezzaTotale, My.Settings.nbDecPiogge) & " mm Altezza della pioggia", 11, Report.Enums.StileCarattere.Normale)
         rep.AddParagraph()
         rep.CreateParagraph(Report.Enums.TextAlignment.Left)
         rep.AddPhrase("Intervallo", 10, Report.Enums.StileCarattere.Bold)
@@ -131,14 +131,14 @@ Public Class PluvOsservato
         ' Ordinata and Valore span two rows, while Tempo and Intervallo span two columns with
         ' sub-headers.
         rep.CreateTable(6, 85, 0, 2, 2, 10, 16, 16, 16, 16, 26)
-        rep.AddCell("Ordinata", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 2)
-        rep.AddCell("Tempo [min]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 2, 1)
-        rep.AddCell("Intervallo", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 2, 1)
-        rep.AddCell("Valore [mm] su ", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 2)
-        rep.AddCell("n", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 1)
-        rep.AddCell("[mm]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 1)
-        rep.AddCell("n", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 1)
-        rep.AddCell("[mm]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, TableGrayLevel, 1, 1)
+        rep.AddCell("Ordinata", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Tempo [min]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+        rep.AddCell("Intervallo", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+        rep.AddCell("Valore [mm] su ", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("n", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("[mm]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("n", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("[mm]", 8, Report.Enums.StileCarattere.Bold, Report.Enums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         rep.EndTableHeader()
         Dim nr As Integer = PuntiPluviogramma
 
@@ -146,12 +146,12 @@ Public Class PluvOsservato
         ' row 2 shows 5 to 10 min and 300 to 600. An empty record produces a header-only table.
         For i As Integer = 1 To nr
             rep.AddCell(i.ToString, 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
-            rep.AddCell(rep.NumberToString((i - 1) * Intervallo / 60, nbDecTempi), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
-            rep.AddCell(rep.NumberToString(i * Intervallo / 60, nbDecTempi), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
+            rep.AddCell(rep.NumberToString((i - 1) * Intervallo / 60, My.Settings.nbDecTempi), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
+            rep.AddCell(rep.NumberToString(i * Intervallo / 60, My.Settings.nbDecTempi), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
             rep.AddCell(((i - 1) * Intervallo).ToString, 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
             rep.AddCell((i * Intervallo).ToString, 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
             ' Rows are numbered from 1, but the list is zero-based.
-            rep.AddCell(rep.NumberToString(Pluviogramma(i - 1), nbDecPiogge), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
+            rep.AddCell(rep.NumberToString(Pluviogramma(i - 1), My.Settings.nbDecPiogge), 9, Report.Enums.StileCarattere.Normale, Report.Enums.TextAlignment.Center, False, 1, 1, 1)
         Next
         rep.AddTable()
 
@@ -159,7 +159,7 @@ Public Class PluvOsservato
 
         ' The chart is drawn only when the record is complete, even if a chart was requested.
         If addGraph AndAlso IsPluviogrammaCalcolato Then
-            Dim gf As Grafico = CreaGrafico(LarghGraficoReport, AltGraficoReport)
+            Dim gf As Grafico = CreaGrafico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
 
             DisegnaPluviogramma(gf)
 

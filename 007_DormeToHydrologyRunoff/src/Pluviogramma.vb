@@ -581,7 +581,7 @@ jump:
 		Dim myThread As System.Threading.Thread = Nothing
 		' ReportStarted runs only for the main report, and the returned thread is handed back
 		' to ReportCreated at the end.
-		If isMainReport Then myThread = Helper.ReportStarted()
+		If isMainReport Then myThread = DormeTo.Common.Report.Helper.ReportStarted()
 		' Including dependencies reads _pioggia, so a curve must be assigned.
 		If includiDip Then
 			_pioggia.GenerateReport(rep, includiDip, addGraph, theoryRef, False)
@@ -671,6 +671,6 @@ jump:
 			DisegnaPluviogramma(gra1)
 			rep.AddImage(gra1.GetGrafico, Nome, 100)
 		End If
-		If myThread IsNot Nothing Then Helper.ReportCreated(myThread)
+		If myThread IsNot Nothing Then DormeTo.Common.Report.Helper.ReportCreated(myThread)
 	End Sub
 End Class

@@ -23,6 +23,15 @@ Public Class SCSCN
     Private _ia As Double
     Private _cn As Double
     Private _tlag As Double
+    ''' <summary>
+    ''' Idrogramma unitario (m³/s per mm di pioggia netta) a passi di DT
+    ''' </summary>
+    Private _U As List(Of Double)
+    ''' <summary>
+    ''' Costante della portata al colmo dell'idrogramma unitario SCS: qp = 0.208·A/tp
+    ''' (m³/s per mm, A in km², tp in ore)
+    ''' </summary>
+    Private Const cU As Double = 0.208
 
     Public Sub New()
         _ia = Costanti.default_SCS_Ia
@@ -597,7 +606,7 @@ Public Class SCSCN
         ' The graph is drawn only when a hydrograph exists, since the calculation may have
         ' stopped on invalid data.
         If addGraph AndAlso IsIdrogrammaCalcolato Then
-            grafico = DisegnaIdrogramma(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+            grafico = CreaGrafico(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
             DisegnaIdrogramma(grafico)
             rep.AddImage(grafico.GetGrafico(), Nome, 100)
         End If

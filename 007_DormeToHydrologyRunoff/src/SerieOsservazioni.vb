@@ -10,6 +10,7 @@ Imports DormeTo.Hydrology.Runoff.Enums
 Imports DormeTo.Hydrology.Runoff.Interfaces
 Imports DormeTo.Common.Undo.Enums
 Imports DormeTo.Common.Undo.UndoEventArgs
+Imports GraphEnums = DormeTo.Hydrology.Common.HydrologicGraph.Enums
 #End Region
 
 <Serializable()> Public Class SerieOsservazioni
@@ -201,11 +202,11 @@ End Sub
 
 
 Friend Shared Function LoadDefaultChart(g As Panel) As Grafico
-  Dim result As New Grafico(TipoGrafico.Serie, g)
-  result.TipoStampa = ModoStampa.Grafico
-  result.LegendaGrafico.StartPos = StartPosLeg.None
+  Dim result As New Grafico(GraphEnums.TipoGrafico.Serie, g)
+  result.TipoStampa = GraphEnums.ModoStampa.Grafico
+  result.LegendaGrafico.StartPos = GraphEnums.StartPosLeg.None
   '' aggiungo la curva creata al grafico
-  Dim s As New Serie(TipoSerie.Scatter, False, True, True, True)
+  Dim s As New Serie(GraphEnums.TipoSerie.Scatter, False, True, True, True)
   result.AddSerie(s)
   Return result
 End Function

@@ -207,6 +207,16 @@ Partial Public Class StatisticaGumbel
         If Not _parent.ElaborazioneModificata(False) Is Nothing Then _parent.ElaborazioneModificata(False).Invoke(Me, New ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
     End Sub
     ''' <summary>
+    ''' Stores α and ε of the completed estimate and notifies as the invalid-series path does.
+    ''' </summary>
+    Private Sub StimaGumbelCompletata(sender As Object, e As StimaCompletataEventArgs) Handles calc.StimaCompletata
+        Me._datiDistribuzione = New DatiGumbel(calc.Alfa, calc.Epsilon)
+        If Me.ParametriRicalcolati(False) IsNot Nothing Then
+            Me.ParametriRicalcolati(False).Invoke(Me, EventArgs.Empty)
+        End If
+        If Not _parent.ElaborazioneModificata(False) Is Nothing Then _parent.ElaborazioneModificata(False).Invoke(Me, New ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
+    End Sub
+    ''' <summary>
     ''' Unlike the invalid-series path, no listener is notified here.
     ''' </summary>
     Private Sub FrattLogNorma900Fallita(sender As Object, e As StimaFallitaEventArgs) Handles calc.StimaFallita

@@ -173,6 +173,7 @@ Partial Public Class StatisticaTcev
 		End If
 	End Sub
 	Private _parent As IElaborazione
+	Private _serieDati As SerieOsservazioni
 	Private _impGrafico As Impostazioni
 	Private _id As Guid
 	Private _descrReg As String
@@ -190,6 +191,8 @@ Partial Public Class StatisticaTcev
 		' to the new instance.
 		Me._calcTcev = New Tcev()
 		Me._calcTcev.SetParametri(Me._datiDistribuzione.L1, Me._datiDistribuzione.T1, Me._datiDistribuzione.L2, Me._datiDistribuzione.T2)
+		' StimaCompletata has no Handles clause, so it is attached again here as in the constructor.
+		AddHandler Me._calcTcev.StimaCompletata, AddressOf Me.StimaCompletata
 	End Sub
 	Private Sub SerieModificata(sender As Object, e As SerieModificataEventArgs)
 		' Recalculation caused by a series edit is kept out of the undo history. The previous
@@ -260,6 +263,17 @@ Partial Public Class StatisticaTcev
 			End Select
 		Else
 			Me.ValoriNonCalcolabili()
+		End If
+	End Sub
+	''' <summary>
+	''' Stores the parameters estimated by the Tcev and tells the listeners, as
+	''' ValoriNonCalcolabili does for a failed estimate.
+	''' </summary>
+	Private Sub StimaCompletata(sender As Object, e As StimaCompletataEventArgs)
+		Me._datiDistribuzione = New DatiTcev(Me._calcTcev.L1, Me._calcTcev.T1, Me._calcTcev.L2, Me._calcTcev.T2, Me._calcTcev.Ls, Me._calcTcev.Ts, Me._calcTcev.Media)
+		RaiseEvent ParametriRicalcolati(Me, EventArgs.Empty)
+		If Me._parent(False) IsNot Nothing Then
+			Me._parent(False).Invoke(Me, New ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
 		End If
 	End Sub
 	Private Sub ValoriNonCalcolabili(sender As Object, e As StimaFallitaEventArgs) Handles _calcTcev.StimaFallita

@@ -246,9 +246,10 @@ Partial Public Class StatisticaTcevLiv3
     <OnDeserialized()>
     Private Sub deserializedMe(ByVal context As StreamingContext)
         ' _calcTcev is not serialized, so it is Nothing here and must be rebuilt. Assigning
-        ' the WithEvents field re-attaches the Handles handler for StimaFallita. The
-        ' constructor's AddHandler for StimaCompletata does not run on this path.
+        ' the WithEvents field re-attaches the Handles handler for StimaFallita; the handler
+        ' for StimaCompletata is attached again as in the constructor.
         _calcTcev = New Tcev
+        AddHandler _calcTcev.StimaCompletata, AddressOf _calcTcev_StimaCompletata
         ' The stored parameters are loaded directly, without re-estimating from Ls, Ts, L1 and
         ' Media.
         _calcTcev.SetParametri(_datiDistribuzione.L1, _datiDistribuzione.T1, _datiDistribuzione.L2, _datiDistribuzione.T2)
@@ -284,6 +285,26 @@ Partial Public Class StatisticaTcevLiv3
         _calcTcev.StimaTcevLiv3(_datiDistribuzione.Ls, _datiDistribuzione.Ts, _datiDistribuzione.L1, _datiDistribuzione.Media)
     End Sub
 
+    ''' <summary>
+    ''' Prima stima della durata appena aggiunta: finché i parametri regionali e la media non
+    ''' sono assegnati (NaN) la stima fallisce e i dati restano vuoti.
+    ''' </summary>
+    Friend Sub kp()
+        StimaLiv3()
+    End Sub
+
+    ''' <summary>
+    ''' Stores the level 3 parameters estimated by the Tcev and tells the listeners, as
+    ''' ImpostaDatiVuoti does for a failed estimate.
+    ''' </summary>
+    Private Sub _calcTcev_StimaCompletata(sender As Object, e As StimaCompletataEventArgs)
+        _datiDistribuzione = New DatiTcev(_calcTcev.L1, _calcTcev.T1, _calcTcev.L2, _calcTcev.T2, _calcTcev.Ls, _calcTcev.Ts, _calcTcev.Media)
+        RaiseEvent ParametriRicalcolati(Me, EventArgs.Empty)
+        If Not _parent.ElaborazioneModificata(False) Is Nothing Then
+            _parent.ElaborazioneModificata(False).Invoke(Me, New DormeTo.Hydrology.Runoff.RunoffEventArgs.ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
+        End If
+    End Sub
+
     Private Sub _calcTcev_StimaFallita(sender As Object, e As HydrologicRisk.Tcev.TcevEventArgs.StimaFallitaEventArgs) Handles _calcTcev.StimaFallita
         ImpostaDatiVuoti()
     End Sub
@@ -295,8 +316,8 @@ Partial Public Class StatisticaTcevLiv3
 
         RaiseEvent ParametriRicalcolati(Me, EventArgs.Empty)
         ' The parent is notified with this object as sender, and only when it has a listener.
-        If Not _parent.ModifiedData Is Nothing Then
-            _parent.ModifiedData.Invoke(Me, New DormeTo.Hydrology.Runoff.RunoffEventArgs.ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
+        If Not _parent.ElaborazioneModificata(False) Is Nothing Then
+            _parent.ElaborazioneModificata(False).Invoke(Me, New DormeTo.Hydrology.Runoff.RunoffEventArgs.ElaborazioneModificataEventArgs(TipoModificaElaborazione.RicalcolataElaborazione))
         End If
     End Sub
 

@@ -675,7 +675,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
                Dim dg As Grafico
 
                For Each k As ISerie In _serieDati
-                   dg = SerieOsservazioni.CreaGrafico(proprieta.LarghGraficoReport, proprieta.AltGraficoReport)
+                   dg = SerieOsservazioni.LoadDefaultChart(proprieta.LarghGraficoReport, proprieta.AltGraficoReport)
                    DirectCast(k, SerieOsservazioni).DisegnaSerie(dg)
                    rep.AddImage(dg.GetGrafico, Nome & " serie  " & k.Nome & " alla durata " & TestoDurata(k.Durata), 100)
                    ' A space is added after every graph except the last one.

@@ -75,19 +75,19 @@ Public Class Options
             Case "def"
                 u = New Runoff.UserControls.OpzDefaultValue()
             Case "iter"
-                u = Runoff.Common.Helper.GetCalcParamUserControl
+                u = New DormeTo.HydrologicRisk.Tcev.UserControls.OpzioniCalcolo()
             Case "rp_format"
-                u = Runoff.Common.Helper.GetReportOptUserControl
+                u = New DormeTo.Common.Report.Dialogs.optReport()
             Case "rp_rapporti"
                 u = New RunoffLab.UserControls.Options.optReport()
             Case "gr_area"
-                u = Runoff.Common.Helper.GetGraficoOptGrafico
+                u = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.Options.optGrafico()
             Case "gr_legenda"
-                u = Runoff.Common.Helper.GetGraficoOptLegenda
+                u = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.Options.optLegenda()
             Case "gr_assi"
-                u = Runoff.Common.Helper.GetGraficoOptAsse
+                u = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.Options.optAsse()
             Case "gr_serie"
-                u = Runoff.Common.Helper.GetGraficoOptSerie
+                u = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.Options.optSerie()
             Case "gr_stz"
                 u = New Runoff.UserControls.OpzGrafico(TipoGrafico.StazioneMisura)
             Case "gr_prb"

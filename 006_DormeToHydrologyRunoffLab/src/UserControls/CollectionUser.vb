@@ -285,9 +285,9 @@ Friend Class CollectionUser
                 lvItem.SubItems.Add(lvSubItem)
                 lvSubItem = New ListViewItem.ListViewSubItem(lvItem, scsModel.TempoPicco.ToString(Helper.StringaFormato(Helper.nbDecTempi), provider))
                 lvItem.SubItems.Add(lvSubItem)
-                lvSubItem = New ListViewItem.ListViewSubItem(lvItem, scsModel.CoefficienteDeflusso.ToString(Helper.StringaFormato(2), provider))
+                lvSubItem = New ListViewItem.ListViewSubItem(lvItem, scsModel.CoeffDeflusso.ToString(Helper.StringaFormato(2), provider))
                 lvItem.SubItems.Add(lvSubItem)
-                lvSubItem = New ListViewItem.ListViewSubItem(lvItem, scsModel.CoeffUdometrico.ToString(Helper.StringaFormato(2), provider))
+                lvSubItem = New ListViewItem.ListViewSubItem(lvItem, scsModel.CoeffUdom.ToString(Helper.StringaFormato(2), provider))
                 lvItem.SubItems.Add(lvSubItem)
             Else
                 ' Four "-" cells keep a non-SCSCN row aligned with the four SCSCN columns.
@@ -435,7 +435,7 @@ Friend Class CollectionUser
         Helper.DrawWindowTitle(e.Graphics, BaseObjectCollection(Of BaseObject).GetCollectionName(_coll))
     End Sub
     Private Sub ElementoAggiunto(sender As Object, e As RunoffEventArgs.InsiemeModificatoEventArgs)
-        FillSingle(e.Elemento)
+        ListView1.Items.Add(FillSingle(e.Elemento))
         Call SetButtonsState()
     End Sub
     Private Sub ElementoEliminato(sender As Object, e As RunoffEventArgs.InsiemeModificatoEventArgs)
@@ -697,10 +697,10 @@ Friend Class CollectionUser
         ElseIf sender Is TagliaToolStripMenuItem Then
             ' Cut and Copy put the same selection on the clipboard, told apart only by OpType.
             ' CutCopyAction is raised after every clipboard change and after a paste.
-            Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Cut, GetSelectedObjectsList))
+            Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Cut, GetSelectedObjectsList)))
             RaiseEvent CutCopyAction(Me, System.EventArgs.Empty)
         ElseIf sender Is CopiaToolStripMenuItem Then
-            Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Copy, GetSelectedObjectsList))
+            Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Copy, GetSelectedObjectsList)))
             RaiseEvent CutCopyAction(Me, System.EventArgs.Empty)
         ElseIf sender Is IncollaToolStripMenuItem Then
             ' A paste targets this collection's parent project, not the active one.

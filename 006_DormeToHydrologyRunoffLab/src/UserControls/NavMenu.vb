@@ -449,7 +449,7 @@ Namespace UserControls
                 ' without the copy flag does not keep the data after the application exits.
                 Dim opts As New PasteArgs(PasteArgs.OpType.Copy, l)
                 'lo inserisco nella clipboard come testo (ad un oggetto) con un formato particolare
-                Clipboard.SetDataObject(opts)
+                Clipboard.SetDataObject(New DataObject(opts))
                 ' The main form's edit menu is refreshed right after the clipboard changes, so its
                 ' paste entries match the new content.
                 _nav.MainForm.EditMenuState()
@@ -466,7 +466,7 @@ Namespace UserControls
                 ' treat it as a move.
                 Dim opts As New PasteArgs(PasteArgs.OpType.Cut, l)
                 'lo inserisco nella clipboard come testo (ad un oggetto) con un formato particolare
-                Clipboard.SetDataObject(opts)
+                Clipboard.SetDataObject(New DataObject(opts))
                 _nav.MainForm.EditMenuState()
             ElseIf sender Is Me.CopiaElementoStripMenuItem Then
                 'creo un oggetto PasteArgs contenente la stazione selezionata (sellected) in Nav
@@ -474,7 +474,7 @@ Namespace UserControls
                 l.Add(_nav.BaseObjectSelected)
                 Dim opts As New PasteArgs(PasteArgs.OpType.Copy, l)
                 'lo inserisco nella clipboard come testo (ad un oggetto) con un formato particolare
-                Clipboard.SetDataObject(opts)
+                Clipboard.SetDataObject(New DataObject(opts))
                 _nav.MainForm.EditMenuState()
             ElseIf sender Is Me.IncollaElementoStripMenuItem Then
                 ' Pasted elements go into the active project, not into the project they came from.

@@ -68,11 +68,11 @@ Namespace UserControls
             ImageList1.Images.Add("prjopen", My.Resources.prj_open)
             ImageList1.Images.Add("close", My.Resources.closed)
             ImageList1.Images.Add("open", My.Resources.open)
-            ImageList1.Images.Add("curvapioggia", Helper.CurvaPioggia)
-            ImageList1.Images.Add("pluviogramma", Helper.Pluviogramma)
-            ImageList1.Images.Add("idrogramma", Helper.Idrogramma)
-            ImageList1.Images.Add("stazionemisura", Helper.StazioneMisura)
-            ImageList1.Images.Add("elaborazione", Helper.Elaborazione)
+            ImageList1.Images.Add("curvapioggia", My.Resources.CurvaPioggia)
+            ImageList1.Images.Add("pluviogramma", My.Resources.Pluviogramma)
+            ImageList1.Images.Add("idrogramma", My.Resources.Idrogramma)
+            ImageList1.Images.Add("stazionemisura", My.Resources.StazioneMisura)
+            ImageList1.Images.Add("elaborazione", My.Resources.Elaborazione)
 
             ' Tree layout: the root at level 0 holds the workspace, projects are at level 1, their
             ' five group nodes at level 2 and elements at level 3. GetProject and
@@ -501,6 +501,36 @@ Namespace UserControls
         End Sub
 
         ''' <summary>
+        ''' Dopo un annullamento o un ripristino seleziona il nodo dell'oggetto modificato. Le istanze
+        ''' dell'area di lavoro ripristinata sono nuove, per cui l'oggetto si cerca per ID nel suo
+        ''' progetto (per una serie, la sua stazione). Se non c'è più si seleziona il progetto o, in
+        ''' mancanza, la radice.
+        ''' </summary>
+        Private Sub ShowUndoRedoAction(ByVal oggetto As DormeTo.Common.Undo.Interfaces.IRecordable, ByVal e As ModifiedEventArgs)
+            Dim el As IBaseObject = TryCast(oggetto, IBaseObject)
+            Do While el IsNot Nothing AndAlso TypeOf el.Parent Is IBaseObject
+                el = CType(el.Parent, IBaseObject)
+            Loop
+            Dim prj As Project = TryCast(oggetto, Project)
+            If el IsNot Nothing Then prj = TryCast(el.Parent, Project)
+            Dim n As TreeNode = GetProjectNode(prj)
+            If n IsNot Nothing AndAlso el IsNot Nothing Then
+                For Each cn As TreeNode In n.Nodes
+                    For Each en As TreeNode In cn.Nodes
+                        If CType(en.Tag, IBaseObject).ID = el.ID Then n = en
+                    Next
+                Next
+            End If
+            If n Is Nothing Then n = MainNode
+            ' Un nodo già selezionato non genera AfterSelect: l'editor si ricrea qui.
+            If TreeViewNav.SelectedNode Is n Then
+                TreeViewNav_AfterSelect(TreeViewNav, New TreeViewEventArgs(n))
+            Else
+                TreeViewNav.SelectedNode = n
+            End If
+        End Sub
+
+        ''' <summary>
         ''' Questo evento viene scatenato quando l'ultima azione del Redo o Undo change
         ''' </summary>
         ''' <param name="sender"></param>
@@ -698,7 +728,7 @@ Namespace UserControls
                             If Not CType(curva, IBaseObject).Parent Is GetProject(dropNode) Then
                                 curva = _myWorkArea.CopyElement(curva, GetProject(dropNode))
                             End If
-                            CType(dropNode.Tag, CombinazioneCurve).AddCurva(curva)
+                            CType(dropNode.Tag, CombinazioneCurve).AddCurva(CType(curva, ICurvaPioggia))
                             EvidenziaNodo(Me.GetBaseObjectNode(CType(curva, IBaseObject)))
                         Next
                         MainUndoRedo.AddToHistory = prec

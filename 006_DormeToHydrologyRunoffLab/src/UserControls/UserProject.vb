@@ -10,6 +10,8 @@ Namespace UserControls
 Partial Friend Class UserProject
     Implements Runoff.UserControls.ICtrl
 
+    Private _prj As Project
+
     Public Sub New(prj As Project)
 
         ' Chiamata richiesta da Progettazione Windows Form.

@@ -12,6 +12,7 @@ Namespace UserControls
 Friend Class UserWorkArea
     Implements IListControl
     Private _navControl As Navigation
+    Private _myWorkArea As ElencoProgetti
     Private _font As Font
 
     Public Sub New(ByVal nav As Navigation)
@@ -205,7 +206,7 @@ Friend Class UserWorkArea
             _myWorkArea.Save(GetSelectedProjects())
         ElseIf sender Is CopiaToolStripMenuItem Then
             ' The clipboard holds the selected projects as objects, marked as a copy.
-            Clipboard.SetDataObject(New PasteArgs(PasteArgs.OpType.Copy, GetSelectedProjectsObjectList()))
+            Clipboard.SetDataObject(New DataObject(New PasteArgs(PasteArgs.OpType.Copy, GetSelectedProjectsObjectList())))
             RaiseEvent CutCopyAction(Me, EventArgs.Empty)
         ElseIf sender Is IncollaToolStripMenuItem Then
             _myWorkArea.IncollaProgetti()

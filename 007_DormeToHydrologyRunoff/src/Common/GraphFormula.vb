@@ -77,19 +77,14 @@ Namespace Common
 
         ''' <summary>
         ''' Draws once on a hidden 1000x200 panel so the fonts are sized. It then draws again into
-        ''' an EMF tied to that panel's device context and loads the file as a bitmap.
+        ''' a bitmap of the panel's size: libgdiplus (Mono) cannot record a metafile, so the EMF
+        ''' of the panel's device context is not used.
         ''' </summary>
         Public Shared Function CurvaPioggiaToImage(ByVal curva As ICurvaPioggia) As Bitmap
-            Dim tempsFiles As New TempFileCollection
             Dim viewTemp As Panel
             Dim g As Graphics
             Dim img As Bitmap
             Dim gr As Graphics
-            Dim mf As Imaging.Metafile
-            Dim hdc As IntPtr                        ' Handle to a device context.
-            Dim fileName As String
-            ' keepFile is False, so tempsFiles.Delete removes this file.
-            fileName = tempsFiles.AddExtension("emf", False)
 
             viewTemp = New Panel
             viewTemp.Size = New Size(1000, 200)
@@ -97,22 +92,15 @@ Namespace Common
             gr = viewTemp.CreateGraphics()
             DisegnaCurvaPioggia(gr, viewTemp.Size, curva)
 
-            ' The handle must be released before this Graphics is used again.
-            hdc = gr.GetHdc()
-            mf = New Imaging.Metafile(fileName, hdc)
-            gr.ReleaseHdc(hdc)            ' Release the device context.
-            g = Graphics.FromImage(mf)
+            img = New Bitmap(viewTemp.Width, viewTemp.Height)
+            g = Graphics.FromImage(img)
+            g.Clear(Color.White)
 
             DisegnaCurvaPioggia(g, viewTemp.Size, curva)
 
-            mf.Dispose()
             g.Dispose()
-            mf = Nothing
             g = Nothing
             gr = Nothing
-            img = New Bitmap(fileName)
-            tempsFiles.Delete()
-            tempsFiles = Nothing
             Return img
         End Function
 

@@ -29,6 +29,21 @@ Namespace Common
 #End Region
 
         ''' <summary>
+        ''' Cifre decimali di a e dei tempi: le impostazioni del programma (My.Settings).
+        ''' </summary>
+        Public ReadOnly Property nbDecA As Integer
+            Get
+                Return My.Settings.nbDecA
+            End Get
+        End Property
+
+        Public ReadOnly Property nbDecTempi As Integer
+            Get
+                Return My.Settings.nbDecTempi
+            End Get
+        End Property
+
+        ''' <summary>
         ''' Testo di una durata espressa in minuti: 90 dà "90 min", 120 dà "2 h".
         ''' </summary>
         Public Function TestoDurata(ByVal minuti As Integer) As String

@@ -17,7 +17,7 @@ Namespace Dialogs
             Me.InitializeComponent()
             ' One chart window per dialog, reused by every plot.
             _form = New FormGrafico()
-            _graph = CurvaPioggia.ca(_form.PanelGrafico)
+            _graph = CurvaPioggia.CurvaPioggiaToImage(_form.PanelGrafico)
             _form.Graph = _graph
             _elenco = elenco
             _selezione = sel

@@ -142,6 +142,8 @@ Namespace Interfaces
         ReadOnly Property Pluviogramma As List(Of Double)
         ReadOnly Property PuntiPluviogramma As Integer
         Property Intervallo As Integer
+        Property Durata As Double
+        ReadOnly Property AltezzaTotale As Double
         ReadOnly Property IsPluviogrammaCalcolato As Boolean
         Sub DisegnaPluviogramma(ByVal g As Grafico)
         Sub GenerateReport(ByVal rep As DormeTo.Common.Report.Report, ByVal includiDip As Boolean, ByVal addGraph As Boolean, ByVal theoryRef As Boolean, ByVal isMainReport As Boolean)

@@ -64,7 +64,7 @@ Namespace UserControls
 
         Private Sub CreateForm()
             _formgraf = New FormGrafico
-            _grafico = CombinazioneCurve.InitializeGraphic(_formgraf.PanelGrafico)
+            _grafico = CombinazioneCurve.GetGraficoPioggiaGenerico(_formgraf.PanelGrafico)
             _formgraf.Graph = _grafico
         End Sub
 
@@ -96,7 +96,7 @@ Namespace UserControls
                 TextBoxN.Text = _curvasel.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
                 ' The combination is refreshed before the list is built, so the rows show its
                 ' current entries.
-                _curvasel.UpdateCurve()
+                _curvasel.CalcolaCurvalaPioggia()
                 ListView1Refill()
                 ' Links the graph settings of this combination to its undo reference.
                 _curvasel.UndoReference.LinkToUndoMethod(_curvasel.ImpostazioniGrafico)
@@ -165,14 +165,14 @@ Namespace UserControls
             TextBoxN.Text = ""
         End Sub
 
-        Public Sub SetName(ByVal value As String)
+        Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
             TextBoxNome.Text = value
         End Sub
         Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxNome.TextChanged
 
             ' Every keystroke renames the combination immediately, so a combination must be set
             ' before the box can change.
-            _curvasel.Nome = TextBoxNome.Text
+            CType(_curvasel, BaseObject).Nome = TextBoxNome.Text
         End Sub
         Private Sub ListView1_ItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
             _changedcurva()

@@ -46,7 +46,7 @@ Public Class DescrUser
         End If
 
         If (descrizione.IndexOf(System.Environment.NewLine) <> -1) Then
-            Return descrizione.Substring(0, descrizione.IndexOf(System.Environment.NewLine) - 1) + "..."
+            Return descrizione.Substring(0, descrizione.IndexOf(System.Environment.NewLine)) + "..."
         End If
         Return descrizione
     End Function

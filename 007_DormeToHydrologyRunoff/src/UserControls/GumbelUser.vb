@@ -64,7 +64,7 @@ Public Class GumbelUser : Implements ICtrl
     Private Sub GumbelUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Helper.SetHelp(HelpProvider1)
         AddHandler TextBoxNome.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
-        ' The station box only takes numeric keystrokes.
+        ' The station box takes no keystrokes; a station is dropped on it.
         AddHandler ToolStripTextBoxStazione.KeyPress, AddressOf Helper.Numbers_KeyPress
         ToolStripTextBoxStazione.AllowDrop = True
         ' Runs the station-replacement branch once on load so the toolbar buttons, chart menu and
@@ -77,13 +77,13 @@ Public Class GumbelUser : Implements ICtrl
         If Not mOgg Is Nothing Then Helper.DrawWindowTitle(e.Graphics, mOgg.NomeGenerico)
     End Sub
     Private Sub oDati(ByVal value As Boolean)
-        If Not mOgg Is Nothing Then mOgg.ElaborazioneModificata = value
+        If Not mOgg Is Nothing Then mOgg.ElaborazioneModificata(value) = AddressOf oDati
     End Sub
 #End Region
-    Public Sub SetData(ByVal elab As ElabGumbel, ByVal undo As DormeTo.Common.Undo.MainUndoRedo) Implements ICtrl.SetData
+    Public Sub SetData(ByVal elab As ElabGumbel, ByVal undo As DormeTo.Common.Undo.MainUndoRedo)
         mOgg = elab
         oUndo = undo
-        ' Binding clears the modified flag, and the Disposed handler sets it back to True.
+        ' Binding attaches the change handler, and the Disposed handler detaches it.
         oDati(False)
         TextBoxNome.Text = mOgg.Nome
         Dim s As IStazioneMisura = mOgg.Dati
@@ -128,7 +128,7 @@ Public Class GumbelUser : Implements ICtrl
     End Sub
 #End Region
 #Region "Stazioni"
-    Private Sub oDati(ByVal sender As Object, ByVal e As ElaborazioneModificataEventArgs) Handles mOgg.ElaborazioneModificata
+    Private Sub oDati(ByVal sender As Object, ByVal e As ElaborazioneModificataEventArgs)
         Select Case e.Stato
             Case Enums.TipoModificaElaborazione.SostituzioneStazione
                 Dim hasVal As Boolean = Not (DirectCast(sender, ElabStimaMista).Dati Is Nothing)
@@ -193,7 +193,7 @@ Public Class GumbelUser : Implements ICtrl
     End Sub
 #End Region
 
-    Public Sub SetName(ByVal value As String)
+    Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
         TextBoxNome.Text = mOgg.Nome
     End Sub
 
@@ -233,7 +233,7 @@ Public Class GumbelUser : Implements ICtrl
         Dim g As Grafico
         ' Each click opens a separate chart window owned by this control's form.
         Dim fg As New FormGrafico
-        g = SerieOsservazioni.DefaultGrafico(fg.PanelGrafico)
+        g = SerieOsservazioni.LoadDefaultChart(fg.PanelGrafico)
         fg.Graph = g
         DirectCast(CType(sender, ToolStripMenuItem).Tag, SerieOsservazioni).DisegnaSerie(g)
         fg.Show(Me)

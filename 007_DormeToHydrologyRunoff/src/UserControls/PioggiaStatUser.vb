@@ -62,7 +62,7 @@ Public Class PioggiaStatUser
     End Sub
     Private Sub CreaFormGrafico()
         formGrafico = New FormGrafico
-        graficoCurva = CurvaPioggia.CreaGrafico(formGrafico.PanelGrafico)
+        graficoCurva = CurvaPioggia.CurvaPioggiaToImage(formGrafico.PanelGrafico)
         formGrafico.Graph = graficoCurva
     End Sub
     ''' <summary>
@@ -137,14 +137,14 @@ Public Class PioggiaStatUser
                 .CurvaPioggiaErrore(value) = New CurvaPioggiaErroreDelegate(AddressOf CurvaPioggiaErrore)
                 .CurvaPioggiaAzzerata(value) = New GenericEventDelegate(AddressOf CurvaPioggiaStat_Azzerata)
             End With
-            l(value) = New GenericEventDelegate(AddressOf CurvaModificata)
+            l.ElabModificata(value) = New GenericEventDelegate(AddressOf CurvaModificata)
         End If
     End Sub
     ''' <summary>
     ''' The name is written to the curve on every keystroke. SetName goes through this path too.
     ''' </summary>
     Private Sub CurvaPioggiaStat_NomeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNome.TextChanged
-        curvaPioggiaField.Nome = Me.TextBoxNome.Text
+        CType(curvaPioggiaField, BaseObject).Nome = Me.TextBoxNome.Text
     End Sub
     ''' <summary>
     ''' This runs on every text change, including the ones made in code by ScriviTestoUser and the
@@ -337,7 +337,7 @@ Public Class PioggiaStatUser
         Dim statTcev As StatisticaTcev = TryCast(CType(sender, ToolStripMenuItem).Tag, StatisticaTcev)
         Dim grafi As Grafico
         If statGumbel IsNot Nothing OrElse statTcev IsNot Nothing Then
-            grafi = ElabStimaMista.CreaGrafico(formGrafico.PanelGrafico)
+            grafi = ElabStimaMista.PrepareChart(formGrafico.PanelGrafico)
         Else
             grafi = ElabTcev_Liv3.CreaGrafico(formGrafico.PanelGrafico)
         End If

@@ -38,7 +38,7 @@ Public Class PioggiaUser : Implements ICtrl
 
     Private Sub InizializzaGrafico()
         m_Form = New FormGrafico
-        m_Grafico = CurvaPioggia.GeneraGraficoConAssiCurva(m_Form.PanelGrafico)
+        m_Grafico = CurvaPioggia.CurvaPioggiaToImage(m_Form.PanelGrafico)
         m_Form.Graph = m_Grafico
     End Sub
 
@@ -70,7 +70,7 @@ Public Class PioggiaUser : Implements ICtrl
                     TextBoxA.Text = .a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
                     TextBoxN.Text = .n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
                 Else
-                    .CalcolaDefaultValues()
+                    .CalcolaCurva()
                 End If
 
                 .UndoReference.LinkToUndoMethod(.ImpostazioniGrafico)
@@ -241,14 +241,14 @@ Public Class PioggiaUser : Implements ICtrl
         End If
     End Sub
 
-    Public Sub SetName(ByVal value As String)
+    Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
         TextBoxNome.Text = value
     End Sub
 
     Private Sub TextBoxNome_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNome.TextChanged
         ' Each keystroke writes the name into the curve. SetControlData also triggers this when it
         ' fills the box.
-        Curva.Nome = TextBoxNome.Text
+        CType(Curva, BaseObject).Nome = TextBoxNome.Text
     End Sub
 
     Private Sub DeleteToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteToolStripButton.Click

@@ -58,7 +58,7 @@ Partial Public Class PluvOsservUser
         ' Each call builds a new form and chart, and the reset menu calls it again, so this
         ' control's fields then point to the new, not yet visible form.
         Me.UserControlFormGrafico = New FormGrafico()
-        Me.GraficoPluv = PluvBase.NuovoGrafico(Me.UserControlFormGrafico.PanelGrafico)
+        Me.GraficoPluv = PluvBase.CreaGrafico(Me.UserControlFormGrafico.PanelGrafico)
         Me.UserControlFormGrafico.Graph = Me.GraficoPluv
     End Sub
 
@@ -188,14 +188,14 @@ Partial Public Class PluvOsservUser
         Me.ToolStripStatusLabel1.Text = c.Errore.ToString() & Strings.DoubleDot & " " & c.Descrizione
     End Sub
 
-    Public Sub SetName(value As String)
+    Public Sub SetName(value As String) Implements ICtrl.SetName
         ' The parameter is not read; the text is reloaded from Osservato.Nome.
         Me.TextBoxNome.Text = Me.Osservato.Nome
     End Sub
 
     Private Sub TextBoxNome_TextChanged(a As Object, c As EventArgs) Handles TextBoxNome.TextChanged
         ' Expects Osservato to be set; there is no null check.
-        Me.Osservato.Nome = Me.TextBoxNome.Text
+        CType(Me.Osservato, BaseObject).Nome = Me.TextBoxNome.Text
     End Sub
 
     Private Sub IntervalloNumericUpDown_ValueChanged(a As Object, c As EventArgs) Handles IntervalloNumericUpDown.ValueChanged
@@ -223,7 +223,7 @@ Partial Public Class PluvOsservUser
 
     Private Sub RipristinaImpostazioniToolStripMenuItem_Click(a As Object, c As EventArgs) Handles RipristinaImpostazioniToolStripMenuItem.Click
         Me.Osservato.ImpostazioniGrafico.Reset()
-        Me.Osservato.AggiornaImpostazioniGrafico()
+        Me.Osservato.InizializzaImpostazioniGrafico()
         ' Aggiorna il grafico
         Me.InitializeProprieta()
         ' Mostra messaggio

@@ -4,6 +4,14 @@ Imports DormeTo.Hydrology.Common
 Imports DormeTo.Hydrology.Runoff.Interfaces
 Imports DormeTo.Hydrology.Common.HydrologicGraph.UserControls
 Imports DormeTo.Hydrology.Common.HydrologicGraph
+Imports DormeTo.Hydrology.Runoff._Progetto
+Imports DormeTo.Hydrology.Runoff.Common
+Imports DormeTo.Hydrology.Runoff.Enums
+Imports DormeTo.Hydrology.Runoff.Delegates
+Imports DormeTo.Hydrology.Runoff.Dialogs
+Imports DormeTo.Hydrology.Runoff.RunoffEventArgs
+Imports DormeTo.Hydrology.Common.Interfaces
+Imports DormeTo.Hydrology.Runoff.UserControls
 
 Namespace UserControls
     <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -14,64 +22,14 @@ Namespace UserControls
         Private components As System.ComponentModel.IContainer
 
         ''' <summary>
-        ''' With WithEvents, Handles clauses in this class bind to these fields. Assigning a new
-        ''' control to one of them moves its handlers from the old control to the new one.
-        ''' </summary>
-        Friend WithEvents PosPiccoGroupBox As System.Windows.Forms.GroupBox
-        Friend WithEvents Label6 As System.Windows.Forms.Label
-        Friend WithEvents RadioButton2 As System.Windows.Forms.RadioButton
-        Friend WithEvents RadioButton1 As System.Windows.Forms.RadioButton
-        Friend WithEvents Label5 As System.Windows.Forms.Label
-        Friend WithEvents IntPiccoComboBox As System.Windows.Forms.ComboBox
-        Friend WithEvents Label3 As System.Windows.Forms.Label
-        Friend WithEvents TipoPluvComboBox As System.Windows.Forms.ComboBox
-        Friend WithEvents Label2 As System.Windows.Forms.Label
-        Friend WithEvents Label1 As System.Windows.Forms.Label
-        Friend WithEvents DurataTextBox As System.Windows.Forms.TextBox
-        Friend WithEvents TrackBarR As System.Windows.Forms.TrackBar
-        Friend WithEvents ToolStripStatusLabel1 As System.Windows.Forms.ToolStripStatusLabel
-        Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
-        Friend WithEvents LabelPos As System.Windows.Forms.Label
-        Friend WithEvents Panel1 As System.Windows.Forms.Panel
-        Friend WithEvents DecPioggiaButton As System.Windows.Forms.Button
-        Friend WithEvents Panel2 As System.Windows.Forms.Panel
-        Friend WithEvents ListView1 As System.Windows.Forms.ListView
-        Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
-        Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
-        Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
-        Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
-        Friend WithEvents Label7 As System.Windows.Forms.Label
-        Friend WithEvents TextBoxNome As System.Windows.Forms.TextBox
-        Friend WithEvents Panel4 As System.Windows.Forms.Panel
-        Friend WithEvents IntervalloNumericUpDown As System.Windows.Forms.NumericUpDown
-        Friend WithEvents Label10 As System.Windows.Forms.Label
-        Friend WithEvents TextBoxNIntervalli As System.Windows.Forms.TextBox
-        Friend WithEvents TextBoxAltezzaTotale As System.Windows.Forms.TextBox
-        Friend WithEvents DecAltezzaButton As System.Windows.Forms.Button
-        Friend WithEvents Label9 As System.Windows.Forms.Label
-        Friend WithEvents Label11 As System.Windows.Forms.Label
-        Friend WithEvents ToolStripTextBoxCurvaPioggia As System.Windows.Forms.ToolStripTextBox
-        Friend WithEvents ToolStripButtonSelezione As System.Windows.Forms.ToolStripButton
-        Friend WithEvents ToolStripButtonAnnullaSelezione As System.Windows.Forms.ToolStripButton
-        Friend WithEvents ToolStripButtonGoRef As System.Windows.Forms.ToolStripButton
-        Friend WithEvents ToolStripDropDownButtonGrafico As System.Windows.Forms.ToolStripButton
-        Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
-        Friend WithEvents GraficoToolStripButton As System.Windows.Forms.ToolStripSplitButton
-        Friend WithEvents RipristinaImpostazioniToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-        Friend WithEvents HelpToolStripButton As System.Windows.Forms.ToolStripButton
-
-        ''' <summary>
         ''' This format has no group separator and uses the invariant "." decimal separator, so
         ''' 1234.5 is written as "1234.5" in any user culture, never "1,234.5" or "1234,5".
         ''' </summary>
-        Private _myNumberFormat As NumberFormatInfo
-        Private _curveoPluviometriche As BaseObjectCollection(Of ICurvaPioggia)
-        Private _grafico As Grafico
-        Private _FormGrf As FormGrafico
+        Private formatoNumeri As NumberFormatInfo
 
         ''' <summary>
-        ''' InitializeComponent runs first so the controls exist, and _myNumberFormat is set before
-        ''' Inizializza so that call never sees it as Nothing.
+        ''' InitializeComponent runs first so the controls exist, and formatoNumeri is set before
+        ''' SetGraph so that call never sees it as Nothing.
         ''' </summary>
         Public Sub New()
 
@@ -79,12 +37,12 @@ Namespace UserControls
             InitializeComponent()
 
             ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata InitializeComponent().
-            _myNumberFormat = New NumberFormatInfo With {
+            formatoNumeri = New NumberFormatInfo With {
                 .NumberGroupSeparator = "",
                 .NumberDecimalSeparator = NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
             }
             ' This call must stay after both the control setup and the number format assignment.
-            Inizializza()
+            SetGraph()
         End Sub
 
         'UserControl esegue l'override del metodo Dispose per pulire l'elenco dei componenti.
@@ -109,5 +67,490 @@ Namespace UserControls
         Public Event ChangeRef As ICtrl.ChangeRefEventHandler Implements ICtrl.ChangeRef
 
         Public Event RefLinkInvoke As ICtrl.RefLinkInvokeEventHandler Implements ICtrl.RefLinkInvoke
+
+    Private puntipeventi As Pluviogramma
+
+    Public CTCurvePiov As BaseObjectCollection(Of ICurvaPioggia)
+
+    Public Property Pluv() As Pluviogramma
+        Set(ByVal value As Pluviogramma)
+            puntipeventi = value
+            AggiornaInterfaccia()
+        End Set
+        Get
+            Return puntipeventi
+        End Get
+    End Property
+
+    Public Property CurvePioggia() As BaseObjectCollection(Of ICurvaPioggia)
+        Get
+            Return CTCurvePiov
+        End Get
+        Set(ByVal value As BaseObjectCollection(Of ICurvaPioggia))
+            CTCurvePiov = value
+        End Set
+    End Property
+
+    Public ReadOnly Property ToolStripTextBoxPioggiaCalcolo() As System.Windows.Forms.ToolStripTextBox
+        Get
+            Return Me.txtFilePluv
+        End Get
+    End Property
+
+    Private Sub SetGraph()
+        formPluviogramma = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.FormGrafico()
+        graficoPluviogramma = PluvBase.CreaGrafico(formPluviogramma.PanelGrafico)
+        formPluviogramma.Graph = graficoPluviogramma
+    End Sub
+
+    Private Sub PluvUser_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        acu(True)
+    End Sub
+
+    Private Sub PictureBoxHelp_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbxNotefiles.Paint
+        ' Before an element is assigned no title is drawn.
+        If puntipeventi IsNot Nothing Then
+            Helper.DrawWindowTitle(e.Graphics, puntipeventi.NomeGenerico)
+        End If
+    End Sub
+
+#Region "Interfaccia Utente"
+    ''' <summary>
+    ''' Runs from the Pluv setter and on cmbPluvStat.SelectedIndexChanged. Setting SelectedIndex
+    ''' below re-raises this handler only when the index changes, and the second pass sets the same
+    ''' index, so it stops there.
+    ''' </summary>
+    Private Sub AggiornaInterfaccia() Handles cmbPluvStat.SelectedIndexChanged
+        ' The combo can fire before any element is assigned; controls are then left as they are.
+        If puntipeventi Is Nothing Then
+            Exit Sub
+        End If
+
+        ' Attaches the handlers on the element; PluvUser_Disposed detaches them.
+        acu(False)
+        Me.txtPirDes.Text = puntipeventi.Nome
+        If puntipeventi.Pioggia IsNot Nothing Then
+            Me.txtFilePluv.Text = puntipeventi.Pioggia.Nome
+        Else
+            Me.txtFilePluv.Text = "FileNameEmpty"
+        End If
+
+        ' An undefined (NaN) duration shows as an empty box rather than "NaN".
+        If Not Double.IsNaN(puntipeventi.Durata) Then
+            Me.txtAltit.Text = puntipeventi.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
+        Else
+            Me.txtAltit.Text = ""
+        End If
+
+        ' Assigning a Value above the Maximum of a NumericUpDown throws, so the interval is
+        ' clamped first; the clamp is written back to the model, not only shown.
+        If puntipeventi.Intervallo > Me.nudDaysAntProPlu.Maximum Then
+            puntipeventi.Intervallo = Me.nudDaysAntProPlu.Maximum
+        End If
+        Me.nudDaysAntProPlu.Value = puntipeventi.Intervallo
+        Select Case puntipeventi.Tipo
+            Case PosizionePicco.Centrale
+                Me.cmbPluvStat.SelectedIndex = 0
+            Case PosizionePicco.Iniziale
+                Me.cmbPluvStat.SelectedIndex = 1
+            Case PosizionePicco.Finale
+                Me.cmbPluvStat.SelectedIndex = 2
+            Case PosizionePicco.PosizionePicco
+                Me.cmbPluvStat.SelectedIndex = 3
+                ' Cleared before refilling so repeated refreshes do not stack duplicate step
+                ' numbers; with no points the list stays empty.
+                Me.cmbAntProPlu.Items.Clear()
+                Dim idx As Integer
+                ' Peak positions are numbered from 1 up to the number of points.
+                For idx = 1 To puntipeventi.PuntiPluviogramma
+                    Me.cmbAntProPlu.Items.Add(idx)
+                Next
+                Me.cmbAntProPlu.SelectedItem = puntipeventi.PosPicco
+                Me.rdoPR.Checked = puntipeventi.Direzione = Direzione.Destra
+                Me.rdoValue.Checked = puntipeventi.Direzione = Direzione.Sinistra
+            Case PosizionePicco.Chicago
+                Me.cmbPluvStat.SelectedIndex = 4
+                ' The control shows r as a whole percentage, e.g. r = 0.4 gives 40; CInt rounds
+                ' rather than truncates.
+                Me.trkDaysAntProPlu.Value = CInt(puntipeventi.r * 100)
+        End Select
+
+        Me.DescrUser1.Element = puntipeventi
+        ' Relinked on every refresh so undo follows the chart settings of the element currently
+        ' shown.
+        puntipeventi.UndoReference.LinkToUndoMethod(CType(puntipeventi.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
+    End Sub
+
+
+    Private Sub PluvUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Helper.SetHelp(Me.HelpProvider1)
+        AddHandler Me.txtPirDes.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
+        AddHandler Me.txtAltit.KeyPress, AddressOf Helper.Decimal_TextBox_KeyPress
+        AddHandler Me.nudDaysAntProPlu.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler Me.txtFilePluv.KeyPress, AddressOf Helper.FileName_TextBox_KeyPress
+        ' Without AllowDrop the box never gets DragEnter, so no curve could be dropped on it.
+        Me.txtFilePluv.AllowDrop = True
+        adb(puntipeventi, System.EventArgs.Empty)
+        Me.toolEsporta.Enabled = puntipeventi.IsPluviogrammaCalcolato
+    End Sub
+
+#End Region
+
+
+        Private Sub acu(ByVal a As Boolean)
+            If puntipeventi IsNot Nothing Then
+                ' The same flag is passed for all three handlers on puntipeventi. Nothing happens while puntipeventi
+                ' is Nothing.
+                puntipeventi.PluviogrammaErrore(a) = New PluviogrammaErroreDelegate(AddressOf acu)
+                puntipeventi.PluviogrammaCalcolato(a) = New GenericEventDelegate(AddressOf adc)
+                If a Then RemoveHandler puntipeventi.CurvaModificata, AddressOf adb Else AddHandler puntipeventi.CurvaModificata, AddressOf adb
+            End If
+        End Sub
+
+        Private Sub acw(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPluvStat.SelectedIndexChanged
+            Dim posizione As PosizionePicco
+            ' The slider is editable only for Chicago (4) and the step list only for a chosen peak
+            ' position (3). Indexes 0 to 2 are fixed presets.
+            trkDaysAntProPlu.Enabled = cmbPluvStat.SelectedIndex = 4
+            gbxTempCrit.Enabled = cmbPluvStat.SelectedIndex = 3
+            If cmbPluvStat.SelectedIndex = 0 Then
+                trkDaysAntProPlu.Value = 50
+                posizione = PosizionePicco.Centrale
+            ElseIf cmbPluvStat.SelectedIndex = 1 Then
+                trkDaysAntProPlu.Value = 0
+                posizione = PosizionePicco.Iniziale
+            ElseIf cmbPluvStat.SelectedIndex = 2 Then
+                trkDaysAntProPlu.Value = 100
+                posizione = PosizionePicco.Finale
+            ElseIf cmbPluvStat.SelectedIndex = 3 Then
+                acx()
+                If cmbAntProPlu.SelectedIndex <> -1 Then
+                    ' The selected step maps to a percentage, e.g. index 2 of 5 items gives 2 / 4
+                    ' * 100 = 50.
+                    trkDaysAntProPlu.Value = CInt(cmbAntProPlu.SelectedIndex / (cmbAntProPlu.Items.Count - 1) * 100)
+                Else
+                    trkDaysAntProPlu.Value = 0
+                End If
+                posizione = PosizionePicco.PosizionePicco
+                acu(puntipeventi.Durata, puntipeventi.Intervallo)
+                acx(cmbAntProPlu, EventArgs.Empty)
+            ElseIf cmbPluvStat.SelectedIndex = 4 Then
+                If puntipeventi IsNot Nothing AndAlso puntipeventi.Tipo = PosizionePicco.Chicago Then
+                    ' An existing Chicago ratio (0 to 1) is kept only when the type is already
+                    ' Chicago. Otherwise the slider restarts at 0.5.
+                    trkDaysAntProPlu.Value = CInt(puntipeventi.r * 100)
+                Else
+                    trkDaysAntProPlu.Value = 50
+                End If
+                posizione = PosizionePicco.Chicago
+                ' The Scroll handler is called directly because assigning trkDaysAntProPlu.Value does not raise
+                ' Scroll. Without this call puntipeventi.r would keep its previous value.
+                ade(trkDaysAntProPlu, EventArgs.Empty)
+            End If
+            ' This runs for every index; an index outside 0 to 4 stores the default value of
+            ' PosizionePicco.
+            puntipeventi.Tipo = posizione
+        End Sub
+
+        Private Sub acx(ByVal sender As Object, ByVal e As EventArgs) Handles cmbAntProPlu.SelectedIndexChanged
+            Dim verso As Direzione
+            Dim picco As Integer
+            If cmbAntProPlu.SelectedIndex <> -1 Then
+                trkDaysAntProPlu.Value = CInt(cmbAntProPlu.SelectedIndex / (cmbAntProPlu.Items.Count - 1) * 100)
+                verso = CType(IIf(rdoPR.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
+                If cmbAntProPlu.SelectedItem IsNot Nothing Then
+                    ' Items are the step numbers 1 to punti, so picco is 1-based; -1 marks no
+                    ' selection.
+                    picco = CInt(cmbAntProPlu.SelectedItem)
+                Else
+                    picco = -1
+                End If
+                puntipeventi.PosPicco = picco
+                puntipeventi.Direzione = verso
+            End If
+        End Sub
+
+        Private Sub acx()
+            cmbAntProPlu.SelectedItem = puntipeventi.PosPicco
+        End Sub
+
+        Private Sub acy(ByVal sender As Object, ByVal e As EventArgs) Handles rdoPR.CheckedChanged
+            Dim verso As Direzione
+            If puntipeventi IsNot Nothing Then
+                verso = CType(IIf(rdoPR.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
+                puntipeventi.Direzione = verso
+            End If
+        End Sub
+
+        Private Sub acz(ByVal sender As Object, ByVal e As EventArgs) Handles txtAltit.TextChanged
+            ErrorProvider1.Clear()
+            puntipeventi.Durata = Helper.bf(txtAltit, formatoNumeri, ErrorProvider1)
+            ' The duration changes the number of steps, so the list is rebuilt before the stored
+            ' peak position is selected again.
+            acu(puntipeventi.Durata, puntipeventi.Intervallo)
+            acx()
+        End Sub
+
+        Private Sub ada(ByVal sender As Object, ByVal e As EventArgs) Handles nudDaysAntProPlu.ValueChanged
+            If puntipeventi IsNot Nothing Then
+                puntipeventi.Intervallo = CInt(nudDaysAntProPlu.Value)
+                acu(puntipeventi.Durata, puntipeventi.Intervallo)
+                acx()
+            End If
+        End Sub
+
+        Private Sub acu(ByVal durata As Double, ByVal intervallo As Integer)
+            Dim punti As Integer = PluvBase.CalcolaPuntiPluviogramma(durata, intervallo)
+            If punti > 0 Then
+                ' The list is rebuilt only when the point count changes, so an unchanged count
+                ' keeps the current selection. Zero or fewer points leaves the list empty.
+                If cmbAntProPlu.Items.Count <> punti Then
+                    cmbAntProPlu.Items.Clear()
+                    For i As Integer = 1 To punti
+                        cmbAntProPlu.Items.Add(i)
+                    Next
+                End If
+            Else
+                cmbAntProPlu.Items.Clear()
+            End If
+        End Sub
+
+        Private Sub adb(ByVal sender As Object, ByVal e As EventArgs)
+            Dim grafico As DormeTo.Hydrology.Runoff.Interfaces.IPlottable
+            Dim presente As Boolean = CType(sender, Pluviogramma).Pioggia IsNot Nothing
+            If presente Then
+                txtFilePluv.Text = CType(sender, Pluviogramma).Pioggia.Nome
+            Else
+                txtFilePluv.Text = k.aud(28563)
+            End If
+            btnPrint.Enabled = presente
+            btnExport.Enabled = presente AndAlso CType(sender, Pluviogramma).Pioggia.CurvaCalcolata
+            UndoToolStripButton.Enabled = presente
+            ' Only a plottable rainfall links its chart settings to the undo list.
+            If presente AndAlso TypeOf CType(sender, Pluviogramma).Pioggia Is DormeTo.Hydrology.Runoff.Interfaces.IPlottable Then
+                grafico = CType(CType(sender, Pluviogramma).Pioggia, DormeTo.Hydrology.Runoff.Interfaces.IPlottable)
+                puntipeventi.UndoReference.LinkToUndoMethod(CType(grafico.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
+            End If
+            acx()
+        End Sub
+
+        Private Sub adc(ByVal sender As Object, ByVal e As EventArgs)
+            Dim subItem As ListViewItem.ListViewSubItem
+            Dim pluv As Pluviogramma = CType(sender, Pluviogramma)
+            Dim valore As Double
+            lvwPluvCum.Items.Clear()
+            For i As Integer = 1 To pluv.PuntiPluviogramma
+                Dim item As New ListViewItem(i.ToString())
+                ' Each row spans one step: with Intervallo 10, row 3 runs from 20 / 60 = 0.33 to
+                ' 30 / 60 = 0.5.
+                valore = (i - 1) * pluv.Intervallo / 60
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri))
+                item.SubItems.Add(subItem)
+                valore = i * pluv.Intervallo / 60
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri))
+                item.SubItems.Add(subItem)
+                ' Rows are numbered from 1, while the rainfall array is indexed from 0.
+                valore = pluv.Pluviogramma(i - 1)
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri))
+                item.SubItems.Add(subItem)
+                lvwPluvCum.Items.Add(item)
+            Next
+            toolEsporta.Enabled = True
+            ' An open chart is redrawn through the chart button so it matches the new table.
+            If formPluviogramma.Visible Then
+                toolEsporta.PerformButtonClick()
+            End If
+            txtAreaCont.Text = puntipeventi.PuntiPluviogramma.ToString()
+            txtCodPluvSt.Text = puntipeventi.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
+            toolAlarms.Image = My.Resources.beh
+            toolAlarms.Text = k.aud(28019)
+        End Sub
+
+        Private Sub acu(ByVal sender As Object, ByVal e As PluviogrammaErroreEventArgs)
+            lvwPluvCum.Items.Clear()
+            txtAreaCont.Text = ""
+            txtCodPluvSt.Text = ""
+            toolAlarms.Image = My.Resources.bei
+            toolAlarms.Text = e.Errore.ToString() & k.aud(26604) & e.Descrizione
+            ' After an error the chart button is disabled and any open chart is hidden, so no
+            ' chart of the old rainfall stays on screen.
+            toolEsporta.Enabled = False
+            If formPluviogramma.Visible Then
+                formPluviogramma.Hide()
+            End If
+        End Sub
+
+        Private Sub ade(ByVal sender As Object, ByVal e As EventArgs) Handles trkDaysAntProPlu.Scroll
+            lblDaysPluv.Text = k.aud(28583) & (trkDaysAntProPlu.Value / 100).ToString(k.aud(28599))
+            Dim rapporto As Double = trkDaysAntProPlu.Value / 100
+            ' Only the Scroll handler writes puntipeventi.r. The ValueChanged handler in adf refreshes the
+            ' label only, so setting trkDaysAntProPlu.Value in code leaves the ratio unchanged.
+            puntipeventi.r = rapporto
+        End Sub
+
+        Private Sub adf(ByVal sender As Object, ByVal e As EventArgs) Handles trkDaysAntProPlu.ValueChanged
+            lblDaysPluv.Text = k.aud(28583) & (trkDaysAntProPlu.Value / 100).ToString(k.aud(28599))
+        End Sub
+
+        Private Sub adg(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearchStation.Click
+            Dim durata As Double
+            Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.bf(txtAltit, formatoNumeri, ErrorProvider1), formatoNumeri)
+            If dlg IsNot Nothing Then
+                dlg.ShowDialog(Me)
+                If dlg.DialogResult = DialogResult.OK Then
+                    durata = Helper.bf(txtAltit, formatoNumeri, ErrorProvider1)
+                    If Not Double.IsNaN(durata) Then
+                        ' Assigning the text raises TextChanged, so acz recalculates the duration.
+                        ' A NaN parse leaves the text untouched.
+                        txtAltit.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
+                    End If
+                End If
+            End If
+        End Sub
+
+#Region " Fields "
+
+
+    Private graficoPluviogramma As Grafico
+    Private formPluviogramma As FormGrafico
+
+#End Region ' Fields
+
+#Region " Events "
+
+#End Region ' Events
+
+    Private Sub btnDecimali_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearchPluvSt.Click
+        Dim dlgDecimali As Decimali
+        ' The dialog starts from the depth currently in the text box, read with the control's
+        ' number format.
+        Dim nuovoDlg As New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(txtCodPluvSt, formatoNumeri, ErrorProvider1), formatoNumeri)
+
+        dlgDecimali = nuovoDlg
+
+        If dlgDecimali IsNot Nothing Then
+            If dlgDecimali.ShowDialog(Me) = DialogResult.OK Then
+                ' The text box is read again after OK and rewritten with the configured number of
+                ' rain depth decimals; an unreadable value (NaN) leaves the text as typed.
+                Dim valore As Double = Helper.LeggiDouble(txtCodPluvSt, formatoNumeri, ErrorProvider1)
+                If Not Double.IsNaN(valore) Then
+                    txtCodPluvSt.Text = valore.ToString(Helper.StringaFormato(Globali.Opzioni.nbDecPiogge), formatoNumeri)
+                End If
+            End If
+        End If
+    End Sub
+
+    Private Sub btnPluviogramma_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles toolEsporta.ButtonClick
+        ' The panel stays hidden while the chart is redrawn and is shown again once drawing ends.
+        formPluviogramma.PanelGrafico.Hide()
+
+        puntipeventi.DisegnaPluviogramma(graficoPluviogramma)
+
+        formPluviogramma.PanelGrafico.Show()
+
+        ' An already visible chart form is reused; it is only shown when hidden.
+        Select Case True
+            Case formPluviogramma.Visible
+            Case Else
+                formPluviogramma.Show(Me)
+        End Select
+
+        formPluviogramma.UpdateMenu()
+    End Sub
+
+    Private Sub txtNome_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtPirDes.TextChanged
+        CType(puntipeventi, BaseObject).Nome = txtPirDes.Text
+    End Sub
+
+    ''' <summary>
+    ''' The text comes from the element's name, so the TextChanged handler writes the same name
+    ''' back.
+    ''' </summary>
+    Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
+        txtPirDes.Text = puntipeventi.Nome
+    End Sub
+
+    Private Sub txtCurvaPioggia_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles txtFilePluv.DragEnter
+        Dim presente As Boolean = e.Data.GetDataPresent(GetType(List(Of Object)))
+        If presente Then
+            Dim dati As List(Of Object) = DirectCast(e.Data.GetData(GetType(List(Of Object))), List(Of Object))
+            ' Only the first item of the dragged list decides the effect; data of another type
+            ' leaves the effect unchanged.
+            Dim curva As ICurvaPioggia = TryCast(dati(0), ICurvaPioggia)
+            If curva IsNot Nothing Then
+                e.Effect = DragDropEffects.Copy
+            Else
+                e.Effect = DragDropEffects.None
+            End If
+        End If
+    End Sub
+
+    Private Sub btnSelezionaCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+        Dim selezione As SelezioneOggetti
+        selezione = New SelezioneOggetti(CTCurvePiov, puntipeventi.Pioggia)
+        Dim risultato As DialogResult = selezione.ShowDialog(Me)
+        ' Only a non-null selection replaces the curve, updates the text box and raises ChangeRef.
+        If selezione.Selezione IsNot Nothing Then
+            txtFilePluv.Text = selezione.Selezione.Nome
+            puntipeventi.Pioggia = selezione.Selezione
+            RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
+        End If
+
+    End Sub
+
+    Private Sub btnRimuoviCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UndoToolStripButton.Click
+        puntipeventi.Pioggia = Nothing
+        ' ChangeRef is raised with Nothing as sender after clearing.
+        RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
+    End Sub
+
+    Private Sub btnGraficoCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExport.Click
+        Dim graficoCurva As Grafico
+        ' A chart opens only for a set, already calculated curve; each click opens a new form.
+        If puntipeventi.Pioggia IsNot Nothing Then
+            If puntipeventi.Pioggia.CurvaCalcolata Then
+                Dim frm As New FormGrafico
+                Dim curvaDiretta As CurvaPioggiaDiretta = TryCast(puntipeventi.Pioggia, CurvaPioggiaDiretta)
+                If curvaDiretta IsNot Nothing Then
+                    graficoCurva = CurvaPioggiaDiretta.FrmDefaultGHG(frm.PanelGrafico)
+                Else
+                    graficoCurva = CurvaPioggia.CurvaPioggiaToImage(frm.PanelGrafico)
+                End If
+                frm.Graph = graficoCurva
+                puntipeventi.Pioggia.DisegnaCurva(graficoCurva)
+                frm.Show(Me)
+            End If
+        End If
+
+    End Sub
+
+    Private Sub btnApriCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
+
+        If puntipeventi.Pioggia IsNot Nothing Then
+            RaiseEvent RefLinkInvoke(puntipeventi.Pioggia, EventArgs.Empty)
+        End If
+
+    End Sub
+
+    Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles toolNarrative.Click
+        Dim Conf As ConfermaImpGrafico
+        ' Reset, recalculation and control refresh run in this order so the controls show the
+        ' recalculated values.
+        puntipeventi.ImpostazioniGrafico.Reset()
+        puntipeventi.InizializzaImpostazioniGrafico()
+        SetGraph()
+        If Globali.Opzioni.MostraAvvisoRipristinoGrafico = True Then
+            Conf = New ConfermaImpGrafico
+            Conf.ShowDialog(Me)
+        End If
+    End Sub
+
+#Region "Help"
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton3.Click
+        Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic, HelpProvider1.GetHelpKeyword(Me))
+    End Sub
+
+#End Region 'Help
+
     End Class
 End Namespace

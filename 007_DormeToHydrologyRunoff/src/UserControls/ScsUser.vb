@@ -3,6 +3,12 @@ Imports DormeTo.Hydrology.Runoff.Metodi
 Imports DormeTo.Hydrology.Runoff.Interfaces
 Imports DormeTo.Hydrology.Common.HydrologicGraph
 Imports DormeTo.Hydrology.Common.HydrologicGraph.UserControls
+Imports DormeTo.Hydrology.Runoff.Common
+Imports DormeTo.Math
+Imports DormeTo.Hydrology.Runoff.Dialogs
+Imports DormeTo.Hydrology.Runoff.Enums
+Imports DormeTo.Hydrology.Runoff.RunoffEventArgs
+Imports System.Globalization
 
 Namespace UserControls
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
@@ -13,94 +19,14 @@ Partial Public Class ScsUser
     'Required by the Windows Form Designer
     Private components As System.ComponentModel.IContainer
 
-    Friend WithEvents TextBoxNome As TextBox
-    Friend WithEvents TableLayoutPanel1 As TableLayoutPanel
-    Friend WithEvents Label7 As Label
-    Friend WithEvents Label1 As Label
-    Friend WithEvents Panel1 As Panel
-    Friend WithEvents DecSupButton As Button
-    Friend WithEvents SuperficieTextBox As TextBox
-    Friend WithEvents StatusStrip1 As StatusStrip
-    Friend WithEvents ErrorProvider1 As ErrorProvider
-    Friend WithEvents Label2 As Label
-    Friend WithEvents NumericUpDownIA As NumericUpDown
-    Friend WithEvents Label3 As Label
-    Friend WithEvents NumericUpDownCN As NumericUpDown
-    Friend WithEvents Label5 As Label
-    Friend WithEvents Panel2 As Panel
-    Friend WithEvents DecTlagButton As Button
-    Friend WithEvents TlagTextBox As TextBox
-    Friend WithEvents Label6 As Label
-    Friend WithEvents NumericUpDownDt As NumericUpDown
-    Friend WithEvents ToolStripStatusLabel1 As ToolStripStatusLabel
-    Friend WithEvents ListView1 As ListView
-    Friend WithEvents ColumnHeader1 As ColumnHeader
-    Friend WithEvents ColumnHeader2 As ColumnHeader
-    Friend WithEvents ColumnHeader3 As ColumnHeader
-    Friend WithEvents ColumnHeader4 As ColumnHeader
-    Friend WithEvents ColumnHeader5 As ColumnHeader
-    Friend WithEvents ColumnHeader6 As ColumnHeader
-    Friend WithEvents TableLayoutPanel2 As TableLayoutPanel
-    Friend WithEvents Label10 As Label
-    Friend WithEvents Label9 As Label
-    Friend WithEvents TextBoxQmax As TextBox
-    Friend WithEvents DecQButton As Button
-    Friend WithEvents Label11 As Label
-    Friend WithEvents TextBoxVolAfflusso As TextBox
-    Friend WithEvents Label12 As Label
-    Friend WithEvents TextBoxVolDeflusso As TextBox
-    Friend WithEvents DecVolButton1 As Button
-    Friend WithEvents DecVolButton2 As Button
-    Friend WithEvents Label13 As Label
-    Friend WithEvents TextBoxHAfflusso As TextBox
-    Friend WithEvents DecHAfflButton As Button
-    Friend WithEvents Label14 As Label
-    Friend WithEvents TextBoxHDeflusso As TextBox
-    Friend WithEvents DecHDeflButton As Button
-    Friend WithEvents Label15 As Label
-    Friend WithEvents TextBoxCoeffDeflusso As TextBox
-    Friend WithEvents DecCoeffDeflButton As Button
-    Friend WithEvents Label16 As Label
-    Friend WithEvents TextBoxCoeffUdom As TextBox
-    Friend WithEvents DecCoeffUdomButton As Button
-    Friend WithEvents ToolTip1 As ToolTip
-    Friend WithEvents DescrUser1 As DescrUser
-    Friend WithEvents Label17 As Label
-    Friend WithEvents TextBoxTPicco As TextBox
-    Friend WithEvents DecTPiccoButton As Button
-    Friend WithEvents Label18 As Label
-    Friend WithEvents TextBoxDurata As TextBox
-    Friend WithEvents DecDurataButton As Button
-    Friend WithEvents ToolStrip1 As ToolStrip
-    Friend WithEvents ToolStripLabel1 As ToolStripLabel
-    Friend WithEvents ToolStripTextBoxPluviogramma As ToolStripTextBox
-    Friend WithEvents ToolStripSeparator2 As ToolStripSeparator
-    Friend WithEvents ToolStripButtonSelezione As ToolStripButton
-    Friend WithEvents ToolStripButtonAnnullaSelezione As ToolStripButton
-    Friend WithEvents ToolStripButtonGoRef As ToolStripButton
-    Friend WithEvents ToolStripSeparator1 As ToolStripSeparator
-    Friend WithEvents ToolStripDropDownButtonGrafico As ToolStripButton
-    Friend WithEvents TableLayoutPanel3 As TableLayoutPanel
-    Friend WithEvents PictureBox1 As PictureBox
-    Friend WithEvents ToolStrip2 As ToolStrip
-    Friend WithEvents GraficoToolStripButto As ToolStripSplitButton
-    Friend WithEvents RipristinaImpostazioniToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents ToolStripSeparator3 As ToolStripSeparator
-    Friend WithEvents HelpToolStripButton As ToolStripButton
-    Friend WithEvents HelpProvider1 As HelpProvider
 
 #Region "Variabili"
     ''' <summary>
-    ''' Set in the constructor before Inizializza runs, and Nothing until then.
+    ''' Set in the constructor before InizializzaGrafico runs, and Nothing until then.
     ''' </summary>
-    Private numinfo As System.Globalization.NumberFormatInfo
-    ''' <summary>
-    ''' Collection Pluviogramma Interface
-    ''' </summary>
-    ''' <remarks></remarks>
-    Private _IPluviogrammacollection As BaseObjectCollection(Of IPluviogramma)
-    Private myGraph As Grafico
-    Private myGrafico As FormGrafico
+    Private numFormatInfo As System.Globalization.NumberFormatInfo
+    Private _graph As Grafico
+    Private _formGrafico As FormGrafico
 #End Region
 
 #Region "Eventhandler ChangeRef"
@@ -125,16 +51,16 @@ Partial Public Class ScsUser
         InitializeComponent()
         'Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
 
-        Me.numinfo = New System.Globalization.NumberFormatInfo()
-        ' Only the invariant decimal separator is copied in, so numbers formatted with numinfo do
+        Me.numFormatInfo = New System.Globalization.NumberFormatInfo()
+        ' Only the invariant decimal separator is copied in, so numbers formatted with numFormatInfo do
         ' not depend on the user's regional settings.
-        Me.numinfo.NumberDecimalSeparator = System.Globalization.NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
+        Me.numFormatInfo.NumberDecimalSeparator = System.Globalization.NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
         ' An empty group separator keeps thousands separators out of formatted numbers, so a value
-        ' written with numinfo reads back as a single number.
-        numinfo.NumberGroupSeparator = ""
-        ' Runs after InitializeComponent and after numinfo is set, so Inizializza can use both the
+        ' written with numFormatInfo reads back as a single number.
+        numFormatInfo.NumberGroupSeparator = ""
+        ' Runs after InitializeComponent and after numFormatInfo is set, so InizializzaGrafico can use both the
         ' designer-created controls and the number format.
-        Inizializza()
+        InizializzaGrafico()
     End Sub
 
     'UserControl overrides dispose to clean up the component list.
@@ -155,5 +81,492 @@ Partial Public Class ScsUser
         End Try
     End Sub
 
+
+    Public Property ScsCN() As SCSCN
+        Get
+            Return (_scs)
+        End Get
+        Set(ByVal Value As SCSCN)
+            _scs = Value
+            ' Assigning a basin refreshes the whole panel at once.
+            Visualizza()
+        End Set
+    End Property
+
+    Public Property Pluviogrammi As BaseObjectCollection(Of Interfaces.IPluviogramma)
+
+    Public ReadOnly Property ToolStripTextBoxPluviogrammaCalcolo As System.Windows.Forms.ToolStripTextBox
+        Get
+            Return bte
+        End Get
+    End Property
+
+    Private WithEvents _scs As SCSCN
+
+    Private Sub InizializzaGrafico()
+        _formGrafico = New DormeTo.Hydrology.Common.HydrologicGraph.UserControls.FormGrafico
+        ' The graph is created on the form's panel and then handed back to the same form.
+        _graph = RunoffBase.CreaGrafico(_formGrafico.PanelGrafico)
+        _formGrafico.Graph = _graph
+    End Sub
+
+    Private Sub Visualizza(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        Visualizza(True)
+    End Sub
+
+    Private Sub ScsUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        Helper.SetHelp(bts)
+        AddHandler bqw.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
+        AddHandler brc.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
+        AddHandler brm.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
+        AddHandler brg.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler bri.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler bro.KeyPress, AddressOf Helper.PositiveInteger_TextBox_KeyPress
+        ' The rainfall box cannot be typed into but accepts drops.
+        AddHandler bte.KeyPress, AddressOf Helper.NoEdit_TextBox_KeyPress
+        bte.AllowDrop = True
+        ' This is the same routine the basin calls when its rainfall changes. Here the current
+        ' basin is passed as sender.
+        SCSCN_InputPluviogrammaChanged(_scs, EventArgs.Empty)
+    End Sub
+
+    Private Sub ScsUser_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles btm.Paint
+        ' No title is drawn until a basin is assigned.
+        If Not _scs Is Nothing Then
+            Helper.DrawWindowTitle(e.Graphics, _scs.NomeGenerico)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Visualizza le finestre di dialogo 
+    ''' </summary>
+    Private Sub Visualizza()
+        If ScsCN Is Nothing Then Exit Sub
+
+        Visualizza(False)
+        bqw.Text = ScsCN.Nome
+        If ScsCN.InputPioggia IsNot Nothing Then
+            bte.Text = ScsCN.InputPioggia.Nome
+        Else
+            bte.Text = My.Resources.NoPluviogramma
+        End If
+        ' NaN marks an unset value and is shown as an empty box.
+        If Not Double.IsNaN(ScsCN.Area) Then
+            brc.Text = ScsCN.Area.ToString(Helper.StringaFormato(LineeCertificazione.nbDecSuperfici), numFormatInfo)
+        Else
+            brc.Text = ""
+        End If
+        If Not Double.IsNaN(ScsCN.Tlag) Then
+            brm.Text = ScsCN.Tlag.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+        Else
+            brm.Text = ""
+        End If
+        brg.Value = ScsCN.IA
+        bri.Value = ScsCN.CN
+        ' The control only takes values up to its Maximum. A larger DT is written back to the
+        ' basin first, so the basin and the control show the same step.
+        If Decimal.Compare(New Decimal(ScsCN.DT), bro.Maximum) > 0 Then
+            ScsCN.DT = bro.Maximum
+        End If
+        bro.Value = ScsCN.DT
+
+        ' idrogramma
+        Me.bsv.Element = ScsCN
+        ' The hydrograph is recomputed every time a basin is shown, after the table is bound to
+        ' it.
+        ScsCN.CalcolaIdrogramma()
+        ScsCN.UndoReference.LinkToUndoMethod(ScsCN.ImpostazioniGrafico)
+
+    End Sub
+
+    Private Sub Visualizza(ByVal Aggiungi As Boolean)
+        If ScsCN Is Nothing Then Exit Sub
+        ScsCN.IdrogrammaErrore(Aggiungi) = New Runoff.Delegates.IdrogrammaErroreDelegate(AddressOf scs_IdrogrammaError)
+        ' The same flag goes to all three delegate properties, so the error, hydrograph and
+        ' rain-change handlers always switch together.
+        ScsCN.IdrogrammaCalcolato(Aggiungi) = New Runoff.Delegates.GenericEventDelegate(AddressOf VisualizzaIdrogramma)
+        ScsCN.PluviogrammaModificato(Aggiungi) = New Runoff.Delegates.GenericEventDelegate(AddressOf SCSCN_InputPluviogrammaChanged)
+
+    End Sub
+
+    ''' <summary>
+    ''' Visualizza i valori dell'idrogramma di piena.
+    ''' </summary>
+    Private Sub VisualizzaIdrogramma(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The sender must be an SCSCN, or the cast throws.
+        Dim temp As SCSCN = CType(sender, SCSCN)
+        Dim row As ListViewItem
+        Dim r As Integer
+        Dim Rigasub As ListViewItem.ListViewSubItem
+        With brq.Items
+            ' The list is emptied first so a recalculation never appends to old rows.
+            .Clear()
+            With temp
+                For r = 0 To .Portata.Count - 1
+                    row = New ListViewItem((r + 1).ToString())
+                    ' The time column is r * DT / 60 and starts at zero on row 1. With DT = 15,
+                    ' row 5 (r = 4) shows 1.
+                    Rigasub = New ListViewItem.ListViewSubItem(row, ((r * .DT) / 60).ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo))
+                    row.SubItems.Add(Rigasub)
+                    ' Portata can have more steps than PioggiaCalcolo. The later rows get zeros in
+                    ' the three rain columns so every row has the same columns.
+                    ' PioggiaPersaCalcolo and PioggiaNettaCalcolo must be at least as long as
+                    ' PioggiaCalcolo.
+                    If r <= .PioggiaCalcolo.Count - 1 Then
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaPersaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaNettaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                    Else
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        row.SubItems.Add(Rigasub)
+                    End If
+
+                    Rigasub = New ListViewItem.ListViewSubItem(row, ((.Portata(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))))
+                    row.SubItems.Add(Rigasub)
+
+                    brq.Items.Add(row)
+                Next r
+                ' The totals are read from ScsCN, while the rows above come from the sender.
+                bsa.Text = ScsCN.QMax.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo)
+                bsf.Text = ScsCN.VolumeDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
+                bss.Text = ScsCN.CoeffUdom.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffUdometrico), numFormatInfo)
+                bsx.Text = ScsCN.TempoPicco.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+                bsj.Text = ScsCN.AltezzaAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
+                bsp.Text = ScsCN.CoeffDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffDeflusso), numFormatInfo)
+                ' The chart becomes available only once results exist.
+                bto.Enabled = True
+                bsd.Text = ScsCN.VolumeAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
+                bta.Text = ScsCN.Durata.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+                bsm.Text = ScsCN.AltezzaDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
+                ' _formGrafico must already exist here. When the chart window is open, it is
+                ' redrawn with the new results.
+                If _formGrafico.Visible Then bto.PerformButtonClick()
+
+                With brp
+                    .Image = My.Resources.beh
+                    .Text = "Pluviogram"
+                End With
+            End With
+
+        End With
+    End Sub
+
+    Private Sub disegnaGrafico(sender As Object, e As System.EventArgs) Handles bto.ButtonClick
+
+        Me._formGrafico.PanelGrafico.Hide()
+        ' The panel is hidden while the hydrograph is drawn into the shared graph and shown again
+        ' afterwards, so the chart appears only once drawing is complete.
+        Me._scs.DisegnaIdrogramma(Me._graph)
+        Me._formGrafico.PanelGrafico.Show()
+        If Me._formGrafico.Visible = False Then
+            ' The chart form is shown with this control as owner only when it is not already open.
+            ' A second click redraws into the same window.
+            Me._formGrafico.Show(Me)
+        End If
+        ' The menu is refreshed after drawing so it reflects the chart just drawn.
+        Me._formGrafico.UpdateMenu()
+
+    End Sub
+
+    Private Sub scs_IdrogrammaError(sender As Object, e As IdrogrammaErroreEventArgs) 
+        ' On a calculation error every result field is emptied, so values from an earlier run are
+        ' not shown next to the error.
+        brq.Items.Clear()
+        Me.bsa.Text = ""
+        Me.bsx.Text = ""
+        Me.bta.Text = ""
+        Me.bsf.Text = ""
+        Me.bsd.Text = ""
+        Me.bsm.Text = ""
+        Me.bsj.Text = ""
+        Me.bsp.Text = ""
+        Me.bss.Text = ""
+
+        Me.brp.Image = My.Resources.bei
+
+        ' The message reads as the error code, " : ", then its description.
+        Me.brp.Text = e.Errore.ToString() & " : " & e.Descrizione
+
+        ' The hydrograph button stays disabled and any open chart is hidden until a new result
+        ' exists.
+        Me.bto.Enabled = False
+        If Me._formGrafico.Visible = True Then
+            Me._formGrafico.Hide()
+        End If
+    End Sub
+
+    Private Sub SCSCN_InputPluviogrammaChanged(sender As Object, e As EventArgs)
+
+        ' Visible is true only when a rainfall input is linked. It enables the rainfall buttons.
+        Dim visible As Boolean = (CType(sender, SCSCN).InputPioggia IsNot Nothing)
+
+        If visible Then
+            Me.bte.Text = CType(sender, SCSCN).InputPioggia.Nome
+        Else
+            Me.bte.Text = ""
+        End If
+
+        Me.bti.Enabled = visible
+        ' AndAlso keeps IsPluviogrammaCalcolato from being read when no rainfall input is linked.
+        Me.btk.Enabled = visible AndAlso CType(sender, SCSCN).InputPioggia.IsPluviogrammaCalcolato
+
+        Me.bth.Enabled = visible
+
+        If Not visible Then GoTo none
+
+        ' Only a plottable input has chart settings to link to the undo method.
+        If (TypeOf CType(sender, SCSCN).InputPioggia Is IPlottable) Then
+            Me._scs.UndoReference.LinkToUndoMethod(CType(CType(sender, SCSCN).InputPioggia, IPlottable).ImpostazioniGrafico)
+        End If
+
+none:
+    End Sub
+
+    Private Sub scs_UpdateValue(sender As System.Object, e As System.EventArgs) Handles brb.Click, bsh.Click, bsb.Click, bsk.Click, bsn.Click, bsg.Click, bst.Click, bsq.Click, brl.Click, bsy.Click, btb.Click
+
+        ' frm stays Nothing for any sender not listed below, and the handler then does nothing.
+        Dim frm As Decimali = Nothing
+
+        If sender Is Me.brb Then
+            frm = New Decimali(TipoCifreDecimali.Superficie, Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.brl Then
+            ' brm holds the lag time (see tbx_tlag_TextChanged), so it uses the time decimals.
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsb Then
+
+            frm = New Decimali(TipoCifreDecimali.Portata, Helper.LeggiDouble(Me.bsa, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+
+        ElseIf sender Is Me.bsh Then
+
+            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.bsf, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsg Then
+
+            ' Gross rainfall uses the same volume decimals as net volume.
+            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.bsd, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsn Then
+
+            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.bsm, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsk Then
+            ' This field uses the rainfall-height decimals.
+            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.bsj, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsq Then
+            frm = New Decimali(TipoCifreDecimali.CoefficienteDeflusso, Helper.LeggiDouble(Me.bsp, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bst Then
+            frm = New Decimali(TipoCifreDecimali.CoefficienteUdometrico, Helper.LeggiDouble(Me.bss, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.bsy Then
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.bsx, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        ElseIf sender Is Me.btb Then
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.bta, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+        End If
+
+        If frm Is Nothing Then Exit Sub
+
+        frm.ShowDialog(Me)
+
+        ' Cancelling the dialog leaves the field text unchanged.
+        If (frm.DialogResult <> Windows.Forms.DialogResult.OK) Then Exit Sub
+
+        ' After OK, the same field is read again and rewritten with the decimal count stored in
+        ' CommonClassManager.Stai for its category.
+        If sender Is Me.brb Then
+
+            Dim tu As Double = Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre)
+            ' A NaN reading leaves the text as typed rather than writing NaN into the field.
+            If Double.IsNaN(tu) Then Exit Sub
+            ' numFormatInfo is used for both reading and writing, so the decimal separator stays
+            ' consistent.
+            Me.brc.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecSuperfici), Me.numFormatInfo)
+
+        ElseIf sender Is Me.brl Then
+
+
+            Dim tu As Double = Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+
+            Me.brm.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+
+
+        ElseIf sender Is Me.bsb Then
+
+            Dim tu As Double = Helper.LeggiDouble(Me.bsa, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+
+            Me.bsa.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPortate), Me.numFormatInfo)
+
+        ElseIf sender Is Me.bsh Then
+
+            Dim tu As Double = Helper.LeggiDouble(Me.bsf, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+            Me.bsf.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+        ElseIf sender Is Me.bsg Then
+            Dim tu As Double = Helper.LeggiDouble(Me.bsd, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+            Me.bsd.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+
+        ElseIf sender Is Me.bsn Then
+            Dim tu As Double = Helper.LeggiDouble(Me.bsm, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+            Me.bsm.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+
+        ElseIf sender Is Me.bsk Then
+            Dim tu As Double = Helper.LeggiDouble(Me.bsj, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+            Me.bsj.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+        ElseIf sender Is Me.bsq Then
+            Dim tu As Double = Helper.LeggiDouble(Me.bsp, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+            Me.bsp.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffDeflusso), Me.numFormatInfo)
+        ElseIf sender Is Me.bst Then
+
+            Dim tu As Double = Helper.LeggiDouble(Me.bss, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+
+            Me.bss.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffUdometrico), Me.numFormatInfo)
+        ElseIf sender Is Me.bsy Then
+            Dim tu As Double = Helper.LeggiDouble(Me.bsx, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(tu) Then Exit Sub
+
+            Me.bsx.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+        ElseIf sender Is Me.btb Then
+
+            Dim f As Double = Helper.LeggiDouble(Me.bta, Me.numFormatInfo, Me.bre)
+            If Double.IsNaN(f) Then Exit Sub
+            Me.bta.Text = f.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+
+        End If
+
+    End Sub
+
+    Private Sub NomeMetodoCN_textchanged(sender As Object, e As System.EventArgs) Handles bqw.TextChanged
+        ' The model name follows every keystroke.
+        CType(Me._scs, BaseObject).Nome = Me.bqw.Text
+    End Sub
+
+    ''' <summary>
+    ''' Set the name 
+    ''' </summary>
+    Public Overloads Sub SetName(value As String) Implements ICtrl.SetName
+        Me.bqw.Text = Me._scs.Nome
+    End Sub
+
+    Private Sub SelezionaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btg.Click
+        ' The dialog receives the available rainfall inputs and the current link.
+        Dim slp As New SelezioneOggetti(Me.Pluviogrammi, Me._scs.InputPioggia)
+        With slp
+            Dim dlt As DialogResult
+            dlt = slp.ShowDialog(Me)
+            ' Only a non-Nothing Selezione changes the link. The dialog result itself is not
+            ' tested.
+            If (slp.Selezione IsNot Nothing) Then
+                Me.bte.Text = slp.Selezione.Nome
+                Me._scs.InputPioggia = slp.Selezione
+                ' The new input is sent as sender so listeners can update their combos.
+                RaiseEvent ChangeRef(Me._scs.InputPioggia, EventArgs.Empty)
+            End If
+
+        End With
+    End Sub
+
+    Private Sub AssociatoAPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bth.Click
+        ' Unlinking raises the same event with Nothing as sender.
+        Me._scs.InputPioggia = Nothing
+        RaiseEvent ChangeRef(Me._scs.InputPioggia, EventArgs.Empty)
+
+    End Sub
+
+    Private Sub CalcoloIdrogrammaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btk.Click
+
+        Dim p As IPluviogramma = Me._scs.InputPioggia
+        If p Is Nothing Then Exit Sub
+        ' A chart is drawn only for a linked rainfall that has already been calculated.
+        If Not Me._scs.InputPioggia.IsPluviogrammaCalcolato Then Exit Sub
+        ' Each click opens a new chart window, separate from the hydrograph form.
+        Dim frm As New FormGrafico
+        frm.Graph = PluvBase.CreaGrafico(frm.PanelGrafico)
+        Me._scs.InputPioggia.DisegnaPluviogramma(frm.Graph)
+
+        frm.Show(Me)
+
+    End Sub
+
+    Private Sub InDragEnter(sender As System.Object, e As System.Windows.Forms.DragEventArgs) Handles bte.DragEnter
+        ' Only a dragged List(Of Object) is considered, and only its first item decides the drop
+        ' effect.
+        Dim canDragAndDrop As Boolean = e.Data.GetDataPresent(GetType(List(Of Object)))
+        If Not canDragAndDrop Then Exit Sub
+        Dim lst As List(Of Object) = e.Data.GetData(GetType(List(Of Object)))
+        Dim pg As IPluviogramma = TryCast(lst(0), IPluviogramma)
+        If Not pg Is Nothing Then
+            e.Effect = DragDropEffects.Copy
+        Else
+            e.Effect = DragDropEffects.None
+        End If
+    End Sub
+
+    Private Sub tbx_tlag_TextChanged(sender As Object, e As System.EventArgs) Handles brc.TextChanged, brm.TextChanged
+        Dim d As Double
+
+        ' The error marks on all controls are cleared on every edit. Only the field being read can
+        ' be flagged again.
+        Me.bre.Clear()
+
+        If sender Is Me.brc Then
+
+            d = Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre)
+            ' Area and lag time go to the model on every edit, not on leaving the field.
+            Me._scs.Area = d
+
+        Else
+
+            Dim tlag As Double = Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre)
+            Me._scs.Tlag = tlag
+
+        End If
+
+    End Sub
+
+
+	Private Sub ParametroScs_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles brg.ValueChanged, bri.ValueChanged, bro.ValueChanged
+		' ValueChanged can fire before a model is attached; such edits are dropped, not kept.
+		If _scs Is Nothing Then Return
+		If sender Is brg Then
+			_scs.IA = CDbl(brg.Value)
+		ElseIf sender Is bri Then
+			_scs.CN = CDbl(bri.Value)
+		ElseIf sender Is bro Then
+			' CInt rounds to the nearest integer, with halves going to the even value: 2.5 gives 2
+			' and 3.5 gives 4.
+			_scs.DT = CInt(bro.Value)
+		End If
+	End Sub
+
+	Private Sub btnPioggia_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bti.Click
+		If _scs.InputPioggia IsNot Nothing Then
+			' The rainfall input itself is passed as sender, not the button.
+			RaiseEvent RefLinkInvoke(_scs.InputPioggia, EventArgs.Empty)
+		End If
+	End Sub
+
+	Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btp.Click
+		_scs.ImpostazioniGrafico.Reset()
+		_scs.InizializzaImpostazioniGrafico()
+		Me.InizializzaGrafico()
+		' The dialog shows after the reset is done, so it cannot cancel it.
+		If ModuloGlobale.Opzioni.MostraAvvisoRipristinoGrafico Then
+			Dim frm As New ConfermaImpGrafico()
+			frm.ShowDialog(Me)
+		End If
+	End Sub
+
+	Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btr.Click
+		Help.ShowHelp(Me, bts.HelpNamespace, HelpNavigator.Topic, bts.GetHelpKeyword(Me))
+	End Sub
 End Class
 End Namespace

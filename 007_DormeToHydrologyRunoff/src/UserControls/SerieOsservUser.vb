@@ -49,7 +49,7 @@ Public Class SerieOsservUser
     Private Sub InizializzaGrafico()
         'Inizializzo la form Grafico
         formGraf = New FormGrafico
-        graficoSerie = SerieOsservazioni.CreaGrafico(formGraf.PanelGrafico)
+        graficoSerie = SerieOsservazioni.LoadDefaultChart(formGraf.PanelGrafico)
         formGraf.Graph = graficoSerie
 
     End Sub
@@ -85,7 +85,7 @@ Public Class SerieOsservUser
     ''' <param name="serie"></param>
     ''' <param name="undo"></param>
     ''' <remarks></remarks>
-    Public Sub SetData(ByVal serie As SerieOsservazioni, ByVal undo As MainUndoRedo) Implements ICtrl.SetData
+    Public Sub SetData(ByVal serie As SerieOsservazioni, ByVal undo As MainUndoRedo)
 
         ' The field is set before DurataUnitControl, which does nothing while it is Nothing.
         Me.serieOsserv = serie
@@ -182,7 +182,7 @@ Public Class SerieOsservUser
     ''' <remarks></remarks>
     Private Sub TextBoxNome_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNome.TextChanged
 
-        Me.serieOsserv.Nome = Me.TextBoxNome.Text
+        CType(Me.serieOsserv, BaseObject).Nome = Me.TextBoxNome.Text
 
     End Sub
 
@@ -326,7 +326,7 @@ Public Class SerieOsservUser
 
     Private Sub RipristinaImpostazioniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RipristinaImpostazioniToolStripMenuItem.Click
         serieOsserv.ImpostazioniGrafico.Reset()
-        serieOsserv.AggiornaGrafico()
+        serieOsserv.LoadDefaultSettings()
         ' A new FormGrafico and Grafico replace the current ones, so the next Graph click draws
         ' with the reset settings.
         InizializzaGrafico()

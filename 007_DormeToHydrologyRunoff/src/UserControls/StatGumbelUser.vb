@@ -83,7 +83,7 @@ Public Class StatGumbelUser
 
     Private Sub AggiornaGrafico(Optional ByVal isUndo As Boolean = False)
         ' LoadData reruns StringaEnableModifica when invoked through this delegate.
-        _Stat(isUndo) = New Delegates.GenericEventDelegate(AddressOf LoadData)
+        _Stat.ParametriRicalcolati(isUndo) = New Delegates.GenericEventDelegate(AddressOf LoadData)
     End Sub
 
     Private Sub PaintFormulaGumbel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) _
@@ -117,7 +117,7 @@ Public Class StatGumbelUser
                             Handles RipristinaImpostazioniToolStripMenuItem.Click
 
         _Stat.ImpostazioniGrafico.Reset()
-        _Stat.ApplicaImpostazioniGrafico()
+        _Stat.InizializzaImpostazioni()
         ' Replaces frmgrafico and _grafico, so later Grafico clicks plot into a new window.
         GrafAn()
 
@@ -133,7 +133,7 @@ Public Class StatGumbelUser
 
     Private Sub GrafAn()
         frmgrafico = New FormGrafico
-        _grafico = ElabStimaMista.CreaGrafico(frmgrafico.PanelGrafico)
+        _grafico = ElabStimaMista.PrepareChart(frmgrafico.PanelGrafico)
         frmgrafico.Graph = _grafico
 
     End Sub

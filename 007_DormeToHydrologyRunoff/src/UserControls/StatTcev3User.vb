@@ -114,9 +114,9 @@ Public Class StatTcev3User
     End Sub
 
     Private Sub Calculate(Optional ByVal value As Boolean = False)
-        ' The default property of statTcev3 receives the CalcoloCompletato callback. SetData
+        ' ParametriRicalcolati of statTcev3 calls CalcoloCompletato. SetData
         ' passes False and Disposed passes True.
-        statTcev3(value) = New DormeTo.Hydrology.Runoff.Delegates.GenericEventDelegate(AddressOf CalcoloCompletato)
+        If value Then RemoveHandler statTcev3.ParametriRicalcolati, AddressOf CalcoloCompletato Else AddHandler statTcev3.ParametriRicalcolati, AddressOf CalcoloCompletato
     End Sub
 #End Region
 
@@ -124,7 +124,7 @@ Public Class StatTcev3User
 
     Private Sub PlotExecute(ByVal sender As Object, ByVal e As EventArgs) Handles RicalcolaToolStripButton.Click, CalcoliToolStripButton.Click, GraficoToolStripButton.ButtonClick
         If sender Is RicalcolaToolStripButton Then
-            statTcev3.Ricalcola()
+            statTcev3.StimaLiv3()
         ElseIf sender Is CalcoliToolStripButton Then
             Dim dialogCalc As New DormeTo.Hydrology.Runoff.Dialogs.CalcoliStat(_calc)
             dialogCalc.ShowDialog(Me)
@@ -225,7 +225,7 @@ Public Class StatTcev3User
 
     Private Sub RipristinaImpostazioni(ByVal sender As Object, ByVal e As System.EventArgs) Handles RipristinaImpostazioniToolStripMenuItem.Click
         statTcev3.ImpostazioniGrafico.Reset()
-        statTcev3.Registra()
+        statTcev3.ImpostaDefaultGrafico()
         ' Builds a new chart form with the reset settings. The next Grafico click shows this new
         ' form.
         InizializzaGrafico()

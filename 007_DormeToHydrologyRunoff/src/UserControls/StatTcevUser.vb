@@ -35,7 +35,7 @@ Namespace UserControls
 
         Private Sub CreaGrafico()
             _formGrafico = New FormGrafico
-            _grafico = ElabStimaMista.fl(_formGrafico.PanelGrafico)
+            _grafico = ElabStimaMista.PrepareChart(_formGrafico.PanelGrafico)
             _formGrafico.Graph = _grafico
         End Sub
 
@@ -146,7 +146,7 @@ Namespace UserControls
         End Sub
 
         Private Sub ImpostaGestore(Optional ByVal scollega As Boolean = False)
-            _stat(scollega) = New GenericEventDelegate(AddressOf Stat_DatoCambiato)
+            If scollega Then RemoveHandler _stat.ParametriRicalcolati, AddressOf Stat_DatoCambiato Else AddHandler _stat.ParametriRicalcolati, AddressOf Stat_DatoCambiato
         End Sub
 
         Private Sub PanelFormula_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PanelFormula.Paint
@@ -170,7 +170,7 @@ Namespace UserControls
                 ' The progress tab is shown before ki starts. The StimaCompletata handler returns
                 ' to TabPage1 and StimaFallita stays on TabPage2.
                 TabControl1.SelectedTab = TabPage2
-                _stat.ki()
+                _stat.Elabora()
             ElseIf sender Is CalcoliToolStripButton Then
                 Dim fr = New CalcoliStat(_calc)
                 fr.ShowDialog(Me)
@@ -288,7 +288,7 @@ Namespace UserControls
             ' The settings are reset before CreaGrafico replaces both the chart window and its
             ' chart. Later redraws then use the new instances.
             _stat.ImpostazioniGrafico.Reset()
-            _stat.kk()
+            _stat.SetImpostazioniGrafico()
             CreaGrafico()
             If j.ccg.MostraAvvisoRipristinoGrafico Then
                 Dim f As New ConfermaImpGrafico

@@ -32,8 +32,8 @@ Public Class StazUser
 
 #Region " Eventi "
 
-    Public Event ChangeRef(ByVal sender As Object, ByVal e As ChangeRefEventArgs) Implements ICtrl.ChangeRef
-    Public Event RefLinkInvoke(ByVal sender As Object, ByVal e As RefLinkInvokeEventArgs) Implements ICtrl.RefLinkInvoke
+    Public Event ChangeRef(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.ChangeRef
+    Public Event RefLinkInvoke(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.RefLinkInvoke
 
 #End Region
 
@@ -52,7 +52,7 @@ Public Class StazUser
         ' grafico
         Me.FormGrafico = New FormGrafico
         ' con PluvBase.GraficoUndoRedo creo il Grafico
-        Me.grafico = PluvBase.GraficoUndoRedo(Me.FormGrafico.PanelGrafico)
+        Me.grafico = PluvBase.CreaGrafico(Me.FormGrafico.PanelGrafico)
         ' gli passo il grafico da mostrare 
         Me.FormGrafico.Graph = Me.grafico
 
@@ -99,7 +99,7 @@ Public Class StazUser
     ''' <param name="stz">Oggetto Stazione</param>
     ''' <param name="undo">oggetto UndoRedo</param>
     ''' <remarks></remarks>
-    Public Sub SetData(ByVal stz As StazioneMisura, ByVal undo As MainUndoRedo) Implements ICtrl.SetData
+    Public Sub SetData(ByVal stz As StazioneMisura, ByVal undo As MainUndoRedo)
 
         ' The station is assigned before the text boxes are filled, because their TextChanged
         ' handlers write each value straight back into _stz.
@@ -210,7 +210,7 @@ Public Class StazUser
     End Function
 
     Private Sub StazioneModificata(ByVal sender As Object, ByVal c As DormeTo.Hydrology.Runoff.RunoffEventArgs.StazioneModificataEventArgs)
-        If Me._stz.IsStazioneValida Then
+        If Not Me._stz.IsStazioneValida Then
             Me.ToolStripStatusLabel1.Image = My.Resources.bei
         Else
             Me.ToolStripStatusLabel1.Image = My.Resources.beh

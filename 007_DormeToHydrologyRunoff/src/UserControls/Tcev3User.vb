@@ -15,9 +15,9 @@ Public Class Tcev3User
     Dim _undo As MainUndoRedo
 #End Region
 
-    Public Event ChangeRef(ByVal guidRef As Guid) Implements ICtrl.ChangeRef
-    Public Event RefLinkInvoke(ByVal guidRef As Guid) Implements ICtrl.RefLinkInvoke
-    Public Sub SetStartTab(ByVal guidRef As Guid) Implements ICtrl.SetStartTab
+    Public Event ChangeRef(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.ChangeRef
+    Public Event RefLinkInvoke(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.RefLinkInvoke
+    Public Sub SetStartTab(ByVal guidRef As Guid)
         Dim r As TabPage
         r = FindTab(guidRef)
 
@@ -45,6 +45,10 @@ Public Class Tcev3User
         If _genericTcev IsNot Nothing Then
             _genericTcev.ElaborazioneModificata(value) = New ElaborazioneModificataDelegate(AddressOf Tcev3User_ElaborazioneModificata)
         End If
+    End Sub
+
+    Private Sub Tcev3User_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        SetSaveNeeded(True)
     End Sub
 #End Region
 
@@ -143,7 +147,7 @@ Public Class Tcev3User
         Dim tbr As TabPage
         ' The page is found by reference to its Tag, before the item leaves the model.
         tbr = GetTabFromTag(itemToRemove)
-        Me._genericTcev.Remove(itemToRemove)
+        Me._genericTcev.RimuoviElaborazione(itemToRemove)
         Me.TabControl1.TabPages.Remove(tbr)
 
     End Sub
@@ -257,7 +261,7 @@ Public Class Tcev3User
         Dim esa As StatisticaTcevLiv3
 
         ' Returns Nothing when this duration already exists.
-        esa = Me._genericTcev.AddStatistica(Convert.ToInt32(Me.DurataNumericUpDown.Value))
+        esa = Me._genericTcev.AggiungiElaborazione(Convert.ToInt32(Me.DurataNumericUpDown.Value))
         If esa IsNot Nothing Then
             addTab(esa)
         Else
@@ -270,7 +274,7 @@ Public Class Tcev3User
 
     Private Sub RemoveAllToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles RemoveAllToolStripButton.Click
         ' The model is emptied before the pages that show it.
-        Me._genericTcev.Remove()
+        Me._genericTcev.RimuoviElaborazioni()
         Me.TabControl1.TabPages.Clear()
     End Sub
 

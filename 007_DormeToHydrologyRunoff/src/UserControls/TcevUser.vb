@@ -20,8 +20,8 @@ Public Class TcevUser
     ''' SetData already built. After that, a station replacement rebuilds them.
     ''' </summary>
     Private bndAgg As Boolean = True
-    Public Event ChangeRef(ByVal sender As IStazioneMisura, ByVal e As EventArgs) Implements ICtrl.ChangeRef
-    Public Event RefLinkInvoke(ByVal sender As IStazioneMisura, ByVal e As EventArgs) Implements ICtrl.RefLinkInvoke 'Navigazione
+    Public Event ChangeRef(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.ChangeRef
+    Public Event RefLinkInvoke(ByVal sender As Object, ByVal e As EventArgs) Implements ICtrl.RefLinkInvoke 'Navigazione
     Public Event ModifyStation(elab As ElabTcev, staz As IStazioneMisura)
 #End Region
 #Region "Properties"
@@ -39,7 +39,7 @@ Public Class TcevUser
         End Get
     End Property
 
-    Public Property Stazioni As BaseObjectCollection(Of IStazioneMisura) Implements ICtrl.Stazioni
+    Public Property Stazioni As BaseObjectCollection(Of IStazioneMisura)
         Get
             Return _stazioni
         End Get
@@ -158,7 +158,7 @@ Public Class TcevUser
         ' AddtabPage selects each new page, so the last statistic ends up selected. SetData
         ' reselects the first.
         Me.TabControl1.TabPages.Clear()
-        For Each stat In _elaborazione.Elaborazioni
+        For Each stat As StatisticaTcev In _elaborazione.Elaborazioni
             Me.AddtabPage(stat)
         Next
     End Sub
@@ -192,7 +192,7 @@ Public Class TcevUser
         Next
         Return Nothing
     End Function
-    Public Sub SetName(ByVal value As String)
+    Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
         TextBoxNome.Text = _elaborazione.Nome
     End Sub
     Private Sub Modify(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
@@ -237,7 +237,7 @@ Public Class TcevUser
         Dim frm As New FormGrafico()
         ' The graph is bound to the form's panel before the series, held in Tag since the menu was
         ' built, draws into it.
-        gr = SerieOsservazioni.GetGrafico(frm.PanelGrafico)
+        gr = SerieOsservazioni.LoadDefaultChart(frm.PanelGrafico)
         frm.Graph = gr
         CType(CType(sender, ToolStripMenuItem).Tag, SerieOsservazioni).DisegnaSerie(gr)
         frm.Show(Me)

@@ -56,8 +56,8 @@ Public Class optAppGen
         My.Settings.Save()
     End Sub
 
-    Private Sub NomiGruppiTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles NomeStzTextBox.TextChanged, NomePrbTextBox.TextChanged
-        ' Clears the marks on both boxes, so only the sender's error remains.
+    Private Sub NomiGruppiTextBox_TextChanged(sender As Object, e As System.EventArgs) Handles NomeStzTextBox.TextChanged, NomePrbTextBox.TextChanged, NomeCurTextBox.TextChanged, NomePluTextBox.TextChanged, NomeIdrTextBox.TextChanged
+        ' Clears the marks on every box, so only the sender's error remains.
         ErrorProvider1.Clear()
 
         If sender Is NomeStzTextBox Then
@@ -73,6 +73,27 @@ Public Class optAppGen
                 ErrorProvider1.SetError(NomePrbTextBox, "Impossibile inserire un testo nullo")
             Else
                 My.Settings.NomeGruppoPrb = NomePrbTextBox.Text
+            End If
+        End If
+        If sender Is NomeCurTextBox Then
+            If NomeCurTextBox.Text = String.Empty Then
+                ErrorProvider1.SetError(NomeCurTextBox, "Impossibile inserire un testo nullo")
+            Else
+                My.Settings.NomeGruppoCur = NomeCurTextBox.Text
+            End If
+        End If
+        If sender Is NomePluTextBox Then
+            If NomePluTextBox.Text = String.Empty Then
+                ErrorProvider1.SetError(NomePluTextBox, "Impossibile inserire un testo nullo")
+            Else
+                My.Settings.NomeGruppoPlu = NomePluTextBox.Text
+            End If
+        End If
+        If sender Is NomeIdrTextBox Then
+            If NomeIdrTextBox.Text = String.Empty Then
+                ErrorProvider1.SetError(NomeIdrTextBox, "Impossibile inserire un testo nullo")
+            Else
+                My.Settings.NomeGruppoIdr = NomeIdrTextBox.Text
             End If
         End If
 

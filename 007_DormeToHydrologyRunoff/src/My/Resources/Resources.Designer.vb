@@ -814,5 +814,554 @@ Namespace My.Resources
                 Return CType(obj, System.Drawing.Bitmap)
             End Get
         End Property
+
+        ' Risorse aggiunte (testi vuoti e immagini vuote, vedi GUIDE).
+
+        Friend ReadOnly Property bcf() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcf", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcg() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcg", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bch() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bch", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bci() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bci", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcj() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcj", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bck() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bck", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcl() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcl", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcs() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcs", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bct() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bct", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcu() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcu", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcv() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcv", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcw() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcw", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcx() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcx", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcy() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcy", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bcz() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bcz", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bda() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bda", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdb() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdb", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdc() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdc", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdd() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdd", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bde() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bde", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdf() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdf", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdg() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdg", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdh() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("bdh", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdq() As String
+            Get
+                Return ResourceManager.GetString("bdq", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdr() As String
+            Get
+                Return ResourceManager.GetString("bdr", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdr3() As String
+            Get
+                Return ResourceManager.GetString("bdr3", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdr4() As String
+            Get
+                Return ResourceManager.GetString("bdr4", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdr5() As String
+            Get
+                Return ResourceManager.GetString("bdr5", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdr6() As String
+            Get
+                Return ResourceManager.GetString("bdr6", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bds() As String
+            Get
+                Return ResourceManager.GetString("bds", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdx() As String
+            Get
+                Return ResourceManager.GetString("bdx", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bdy() As String
+            Get
+                Return ResourceManager.GetString("bdy", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property bea() As String
+            Get
+                Return ResourceManager.GetString("bea", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property caratteritsici() As String
+            Get
+                Return ResourceManager.GetString("caratteritsici", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property CN() As String
+            Get
+                Return ResourceManager.GetString("CN", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property contr() As String
+            Get
+                Return ResourceManager.GetString("contr", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property CurveNumber() As String
+            Get
+                Return ResourceManager.GetString("CurveNumber", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property descrizione() As String
+            Get
+                Return ResourceManager.GetString("descrizione", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property discharge() As String
+            Get
+                Return ResourceManager.GetString("discharge", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property enameA() As String
+            Get
+                Return ResourceManager.GetString("enameA", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property enameN() As String
+            Get
+                Return ResourceManager.GetString("enameN", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property FluxCoeff() As String
+            Get
+                Return ResourceManager.GetString("FluxCoeff", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property IA() As String
+            Get
+                Return ResourceManager.GetString("IA", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property IDROERR1() As String
+            Get
+                Return ResourceManager.GetString("IDROERR1", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property IdrogrammaUnit() As String
+            Get
+                Return ResourceManager.GetString("IdrogrammaUnit", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property km2() As String
+            Get
+                Return ResourceManager.GetString("km2", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property lagTime() As String
+            Get
+                Return ResourceManager.GetString("lagTime", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property lit00101() As String
+            Get
+                Return ResourceManager.GetString("lit00101", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property lit00102() As String
+            Get
+                Return ResourceManager.GetString("lit00102", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property lit00103() As String
+            Get
+                Return ResourceManager.GetString("lit00103", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property LossInitial() As String
+            Get
+                Return ResourceManager.GetString("LossInitial", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property min() As String
+            Get
+                Return ResourceManager.GetString("min", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property mm() As String
+            Get
+                Return ResourceManager.GetString("mm", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Nu() As String
+            Get
+                Return ResourceManager.GetString("Nu", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ParametersIncomplete() As String
+            Get
+                Return ResourceManager.GetString("ParametersIncomplete", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property parametriuni() As String
+            Get
+                Return ResourceManager.GetString("parametriuni", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property PeakDischarge() As String
+            Get
+                Return ResourceManager.GetString("PeakDischarge", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property PluviogrammaProv() As String
+            Get
+                Return ResourceManager.GetString("PluviogrammaProv", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportAra() As String
+            Get
+                Return ResourceManager.GetString("ReportAra", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportColumn1() As String
+            Get
+                Return ResourceManager.GetString("ReportColumn1", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportColumn2() As String
+            Get
+                Return ResourceManager.GetString("ReportColumn2", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportColumn3() As String
+            Get
+                Return ResourceManager.GetString("ReportColumn3", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportDescription() As String
+            Get
+                Return ResourceManager.GetString("ReportDescription", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportHeaderCell1() As String
+            Get
+                Return ResourceManager.GetString("ReportHeaderCell1", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportHeaderCell2() As String
+            Get
+                Return ResourceManager.GetString("ReportHeaderCell2", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportPhraseLabel() As String
+            Get
+                Return ResourceManager.GetString("ReportPhraseLabel", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportPhraseText() As String
+            Get
+                Return ResourceManager.GetString("ReportPhraseText", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportSectionBoxTitle() As String
+            Get
+                Return ResourceManager.GetString("ReportSectionBoxTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportSectionTitle() As String
+            Get
+                Return ResourceManager.GetString("ReportSectionTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportTable2Title() As String
+            Get
+                Return ResourceManager.GetString("ReportTable2Title", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportTableTitle() As String
+            Get
+                Return ResourceManager.GetString("ReportTableTitle", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ReportTitleCurvePioggia() As String
+            Get
+                Return ResourceManager.GetString("ReportTitleCurvePioggia", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property RunoffDepth() As String
+            Get
+                Return ResourceManager.GetString("RunoffDepth", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula1() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula1", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula2() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula2", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula3() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula3", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula4() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula4", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula5() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula5", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_Formula6() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_Formula6", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCS_IdrogrammaAdimensionale() As System.Drawing.Bitmap
+            Get
+                Return CType(ResourceManager.GetObject("SCS_IdrogrammaAdimensionale", resourceCulture), System.Drawing.Bitmap)
+            End Get
+        End Property
+
+        Friend ReadOnly Property SCSCNReport() As String
+            Get
+                Return ResourceManager.GetString("SCSCNReport", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Time() As String
+            Get
+                Return ResourceManager.GetString("Time", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property TimeToPeak() As String
+            Get
+                Return ResourceManager.GetString("TimeToPeak", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Tlag() As String
+            Get
+                Return ResourceManager.GetString("Tlag", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property UndoSetParameterA() As String
+            Get
+                Return ResourceManager.GetString("UndoSetParameterA", resourceCulture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property UndoSetParameterN() As String
+            Get
+                Return ResourceManager.GetString("UndoSetParameterN", resourceCulture)
+            End Get
+        End Property
+    End Module
+
+    '''<summary>
+    '''  Testi dei messaggi di undo di nome e descrizione (stesse risorse del modulo Resources).
+    '''</summary>
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute()> _
+    Friend Module ModifiedData
+
+        Friend ReadOnly Property NomeModificato() As String
+            Get
+                Return ResourceManager.GetString("NomeModificato", Culture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property Rinomina() As String
+            Get
+                Return ResourceManager.GetString("Rinomina", Culture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property DescrOggModificata() As String
+            Get
+                Return ResourceManager.GetString("DescrOggModificata", Culture)
+            End Get
+        End Property
+
+        Friend ReadOnly Property ModificaDescrizione() As String
+            Get
+                Return ResourceManager.GetString("ModificaDescrizione", Culture)
+            End Get
+        End Property
     End Module
 End Namespace

@@ -1,0 +1,44 @@
+''' <summary>
+''' Risponde, dal ciclo dei messaggi del test, ai dialoghi modali che il programma apre: il file
+''' dato ai dialoghi di file, la risposta data ai MessageBox. Dopo 30 s annulla ogni dialogo, così
+''' il test fallisce invece di bloccarsi.
+''' </summary>
+Friend NotInheritable Class Risponditore
+    Implements IDisposable
+
+    Private WithEvents _timer As New Timer With {.Interval = 200}
+    Private ReadOnly _file As String
+    Private ReadOnly _risposta As DialogResult
+    Private ReadOnly _limite As Date = Date.Now.AddSeconds(30)
+    Private _inAttesa As Boolean
+
+    Friend Sub New(ByVal file As String, Optional ByVal risposta As DialogResult = DialogResult.No)
+        _file = file
+        _risposta = risposta
+        _timer.Start()
+    End Sub
+
+    Private Sub Risponde(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+        If f Is Nothing OrElse _inAttesa Then Return
+        If Date.Now > _limite Then
+            f.DialogResult = DialogResult.Cancel
+        ElseIf f.GetType.Name = "MessageBoxForm" Then
+            f.DialogResult = _risposta
+        ElseIf f.GetType.Name = "DialogForm" Then
+            ' Dialogo di file di Mono: nome del file nella casella e poi il pulsante Apri/Salva,
+            ' premuto dal ciclo dei messaggi perché il tick finisca prima.
+            f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = _file
+            _inAttesa = True
+            f.BeginInvoke(New Action(Sub()
+                                         _inAttesa = False
+                                         CType(f.AcceptButton, Button).PerformClick()
+                                     End Sub))
+        End If
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        _timer.Dispose()
+    End Sub
+
+End Class
