@@ -89,13 +89,13 @@ Namespace Global.GMap.NET.WindowsForms
     End Function
 
     ''' <summary>
-    ''' Area sensibile del marcatore: la sua immagine e l'etichetta del ToolTipText.
+    ''' Area sensibile del marcatore: la sua immagine o l'etichetta del ToolTipText.
     ''' </summary>
-    Private Function Area(ByVal m As GMapMarker, ByVal g As Graphics) As Rectangle
+    Private Function Area(ByVal m As GMapMarker, ByVal g As Graphics, ByVal etichetta As Boolean) As Rectangle
       m.LocalPosition = FromLatLngToLocal(m.Position)
-      Dim r As New Rectangle(m.LocalPosition.X + m.Offset.X, m.LocalPosition.Y + m.Offset.Y, m.Size.Width, m.Size.Height)
-      If String.IsNullOrEmpty(m.ToolTipText) Then Return r
-      Return Rectangle.Union(r, Etichetta(m, g))
+      If Not etichetta Then Return New Rectangle(m.LocalPosition.X + m.Offset.X, m.LocalPosition.Y + m.Offset.Y, m.Size.Width, m.Size.Height)
+      If String.IsNullOrEmpty(m.ToolTipText) Then Return Rectangle.Empty
+      Return Me.Etichetta(m, g)
     End Function
 
     Private Function Etichetta(ByVal m As GMapMarker, ByVal g As Graphics) As Rectangle
@@ -122,12 +122,15 @@ Namespace Global.GMap.NET.WindowsForms
 
     Protected Overrides Sub OnMouseClick(ByVal e As MouseEventArgs)
       Using g As Graphics = CreateGraphics()
-        For Each o As GMapOverlay In Overlays
-          For Each m As GMapMarker In o.Markers
-            If Area(m, g).Contains(e.Location) Then
-              RaiseEvent OnMarkerClick(m, e)
-              Return
-            End If
+        ' Le immagini dei marcatori prima delle etichette, che possono coprire un marcatore vicino.
+        For Each etichetta As Boolean In {False, True}
+          For Each o As GMapOverlay In Overlays
+            For Each m As GMapMarker In o.Markers
+              If Area(m, g, etichetta).Contains(e.Location) Then
+                RaiseEvent OnMarkerClick(m, e)
+                Return
+              End If
+            Next
           Next
         Next
       End Using

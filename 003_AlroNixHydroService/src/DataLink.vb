@@ -126,7 +126,7 @@ Public Class DataLink
       Else
 
         Common.WaitTask.Wait.HideWait(myThread, "Pronto")
-        Dim creds As New Dialogs.Credenziali
+        Dim creds As New Global.AlroNix.Common.Service.Credenziali
         creds.ShowDialog()
         ' Closing the credentials dialog without OK leaves the account invalid and shows no
         ' message.

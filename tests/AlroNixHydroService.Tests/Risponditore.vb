@@ -35,11 +35,11 @@ Friend NotInheritable Class Risponditore
     ElseIf TypeOf f Is CheckOut Then
       Dim co As CheckOut = CType(f, CheckOut)
       Premi(f, If(_premuti.Add(f), co.Button1, co.Button2))
-    ElseIf TypeOf f Is Credenziali Then
-      Dim cr As Credenziali = CType(f, Credenziali)
+    ElseIf TypeOf f Is AlroNix.Common.Service.Credenziali Then
+      Dim cr = CType(f, AlroNix.Common.Service.Credenziali)
       cr.TextBoxUserID.Text = _utente
       cr.TextBoxPassword.Text = "segreta"
-      Premi(f, cr.Button1)
+      Premi(f, cr.OK_Button)
     End If
   End Sub
 

@@ -174,6 +174,9 @@ Public Class EditoriTests
             Assert.Equal("Nuovo", pluv.Nome)
             f.Close()
         End Using
+        ' L'editor chiuso si stacca dal pluviogramma.
+        Assert.Null(pluv.PluviogrammaCalcolato(False))
+        Assert.Null(pluv.PluviogrammaErrore(False))
     End Sub
 
     <Fact>
@@ -183,7 +186,7 @@ Public Class EditoriTests
         Dim su As New ScsUser With {.Pluviogrammi = New BaseObjectCollection(Of IPluviogramma) From {pluv}, .ScsCN = scs}
         Using f = Ospita(su)
             Assert.Equal(scs.Portata.Count, su.brq.Items.Count)
-            Assert.Equal(scs.QMax, Numero(su.bsa), 2)
+            Assert.Equal(scs.QMax.ToString("F" & DormeTo.Hydrology.Runoff.My.MySettings.Default.nbDecPortate.ToString(), CultureInfo.InvariantCulture), su.bsa.Text)
             Assert.Equal(pluv.Nome, su.bte.Text)
             Assert.True(su.bth.Enabled)
             Dim riferimenti As New List(Of Object)
@@ -195,6 +198,7 @@ Public Class EditoriTests
             Assert.False(su.bth.Enabled)
             f.Close()
         End Using
+        Assert.Null(scs.IdrogrammaCalcolato(False))
     End Sub
 
     <Fact>
@@ -305,11 +309,24 @@ Public Class EditoriTests
             Assert.Equal(2, liv3.Elaborazioni.Count)
             f.Close()
         End Using
+        Assert.Null(liv3.ElaborazioneModificata(False))
+    End Sub
+
+    <Fact>
+    Public Sub DescrUser_MostraLaPrimaRigaIntera()
+        Dim st = NuovaStazione()
+        Dim du As New DescrUser
+        st.Descrizione = "Prima riga" & Environment.NewLine & "seconda"
+        du.Element = st
+        Assert.Equal("Prima riga...", du.TextBoxDescrizione.Text)
+        st.Descrizione = Environment.NewLine & "seconda"
+        du.Element = st
+        Assert.Equal("...", du.TextBoxDescrizione.Text)
     End Sub
 
     <Fact>
     Public Sub OpzDefaultValue_SalvaIlValoreCambiato()
-        Dim impostazioni = My.MySettings.Default
+        Dim impostazioni = DormeTo.Hydrology.Runoff.My.MySettings.Default
         Dim prima = impostazioni.default_intPluviogramma
         Try
             Using f = Ospita(New OpzDefaultValue)
@@ -328,7 +345,7 @@ Public Class EditoriTests
 
     <Fact>
     Public Sub Decimali_OK_SalvaIDecimali()
-        Dim impostazioni = My.MySettings.Default
+        Dim impostazioni = DormeTo.Hydrology.Runoff.My.MySettings.Default
         Dim prima = impostazioni.nbDecTempi
         Dim nfi As New NumberFormatInfo With {.NumberDecimalSeparator = "."}
         Try

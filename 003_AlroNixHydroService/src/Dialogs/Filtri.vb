@@ -39,9 +39,10 @@ Namespace Dialogs
                 ' With the default update mode, cnd_diffQuota is written only when the control
                 ' validates, not on every change.
                 NumericUpDownDiffQuota.DataBindings.Add("Value", _criteri, "cnd_diffQuota")
-                ' The boxed Integer is a snapshot, so typed text never flows back to _quota. The
-                ' buttons read TextBoxQuota.Text instead.
-                TextBoxQuota.DataBindings.Add("Text", _quota, "", False, DataSourceUpdateMode.OnPropertyChanged)
+                ' Mono throws on a binding to the boxed Integer itself (empty data member), so the
+                ' text is set once; typed text never flows back to _quota. The buttons read
+                ' TextBoxQuota.Text instead.
+                TextBoxQuota.Text = _quota.ToString
                 CheckBoxEscludiPluviometri.DataBindings.Add("Checked", _criteri, "cnd_escludiPluviometri", False, DataSourceUpdateMode.OnPropertyChanged)
                 CheckBoxEscludiSenzaDati.DataBindings.Add("Checked", _criteri, "cnd_escludiSenzaDati", False, DataSourceUpdateMode.OnPropertyChanged)
                 CheckBoxEscludiSenza124ore.DataBindings.Add("Checked", _criteri, "cnd_soloStazioniSerie1_24", False, DataSourceUpdateMode.OnPropertyChanged)

@@ -116,11 +116,10 @@ Namespace UserControls
 
 #Region "Interfaccia Utente"
     ''' <summary>
-    ''' Runs from the Pluv setter and on cmbPluvStat.SelectedIndexChanged. Setting SelectedIndex
-    ''' below re-raises this handler only when the index changes, and the second pass sets the same
-    ''' index, so it stops there.
+    ''' Runs from the Pluv setter. Setting SelectedIndex below raises the combo's
+    ''' SelectedIndexChanged, whose handler acw stores the same type back.
     ''' </summary>
-    Private Sub AggiornaInterfaccia() Handles cmbPluvStat.SelectedIndexChanged
+    Private Sub AggiornaInterfaccia()
         ' The combo can fire before any element is assigned; controls are then left as they are.
         If puntipeventi Is Nothing Then
             Exit Sub
