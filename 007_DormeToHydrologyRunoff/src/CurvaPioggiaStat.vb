@@ -86,7 +86,7 @@ Imports System.Threading
 
 #Region " Gestione Eventi "
 
-    Private _elabModificata As GenericEventDelegate
+    <NonSerialized()> Private _elabModificata As GenericEventDelegate
 
     ''' <summary>
     ''' Assigning to this property adds the delegate to the list, or removes it when remove is

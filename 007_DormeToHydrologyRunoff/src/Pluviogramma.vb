@@ -253,7 +253,7 @@ Public Class Pluviogramma
 	''' <summary>
 	''' Occorre all'associazione o dissociazione dell'evento riguardante la modifica della Curva di Pioggia associata al Pluviogramma.
 	''' </summary>
-	Public Event CurvaModificata As GenericEventDelegate
+	<NonSerialized()> Public Event CurvaModificata As GenericEventDelegate
 	''' <summary>
 	''' Calcola il numero di punti e prepara la lista del Pluviogramma.
 	''' </summary>

@@ -501,17 +501,17 @@ Namespace UserControls
         End Sub
 
         ''' <summary>
-        ''' Dopo un annullamento o un ripristino seleziona il nodo dell'oggetto modificato. Le istanze
-        ''' dell'area di lavoro ripristinata sono nuove, per cui l'oggetto si cerca per ID nel suo
-        ''' progetto (per una serie, la sua stazione). Se non c'è più si seleziona il progetto o, in
-        ''' mancanza, la radice.
+        ''' Dopo un annullamento o un ripristino seleziona il nodo dell'oggetto modificato, o di
+        ''' quello aggiunto o tolto (il valore della modifica). Le istanze dell'area di lavoro
+        ''' ripristinata sono nuove, per cui l'oggetto si cerca per ID nel suo progetto (per una
+        ''' serie, la sua stazione). Se non c'è più si seleziona il progetto o, in mancanza, la radice.
         ''' </summary>
         Private Sub ShowUndoRedoAction(ByVal oggetto As DormeTo.Common.Undo.Interfaces.IRecordable, ByVal e As ModifiedEventArgs)
-            Dim el As IBaseObject = TryCast(oggetto, IBaseObject)
+            Dim el As IBaseObject = If(TryCast(oggetto, IBaseObject), TryCast(e.Value, IBaseObject))
             Do While el IsNot Nothing AndAlso TypeOf el.Parent Is IBaseObject
                 el = CType(el.Parent, IBaseObject)
             Loop
-            Dim prj As Project = TryCast(oggetto, Project)
+            Dim prj As Project = If(TryCast(oggetto, Project), TryCast(e.Value, Project))
             If el IsNot Nothing Then prj = TryCast(el.Parent, Project)
             Dim n As TreeNode = GetProjectNode(prj)
             If n IsNot Nothing AndAlso el IsNot Nothing Then
