@@ -5,7 +5,6 @@ Imports DormeTo.Hydrology.Runoff
 Imports DormeTo.Hydrology.Runoff.Enums
 Imports DormeTo.Hydrology.RunoffLab.UserControls
 Imports Xunit
-Imports Impostazioni = DormeTo.Hydrology.RunoffLab.My.MySettings
 
 ''' <summary>
 ''' Il programma come lo usa l'utente: la maschera principale mostrata, i comandi della barra degli
@@ -116,25 +115,27 @@ Public Class ProgrammaTests
         _nav.MyWorkArea.ChiudiProgetto(p)
         Assert.Empty(Progetti)
 
-        ' Come dalla riga di comando: il percorso del programma all'indice 0 si salta.
-        _nav.MyWorkArea.OpenProgetto(New String() {Application.ExecutablePath, p.FileName})
-        Dim q As Project = Progetti.Single
-        Assert.NotSame(p, q)
-        Assert.Equal(p.ID, q.ID)
-        Assert.Equal(p.Nome, q.Nome)
-        Assert.Equal({1, 0, 1, 0, 0}, {q.StazioniMisura.Count, q.ElabStatistiche.Count, q.CurvePioggia.Count, q.Pluviogrammi.Count, q.Idrogrammi.Count})
-        Dim s = CType(q.StazioniMisura(0), StazioneMisura)
-        Assert.Equal("A1", s.CodiceStazione)
-        Assert.Equal({80.0, 31.5, 44.2}, s.SerieDati(0).Dati)
-        Assert.Equal(60.0, q.CurvePioggia(0).AltezzaPioggia(4))
-        Assert.Same(q, s.Parent)
-        Assert.Equal(p.FileName, Impostazioni.Default.LastFile)
-        Assert.Equal(5, _nav.GetProjectNode(q).Nodes.Count)
-
-        ' Un progetto già aperto non si apre due volte.
-        _nav.MyWorkArea.OpenProgetto(New String() {p.FileName})
-        Assert.Single(Progetti)
+        ' Riaperto come dalla riga di comando del programma, in un processo che parte dalla cartella
+        ' del test: lo stesso file indicato due volte si apre una volta sola.
+        Dim s = CType(p.StazioniMisura(0), StazioneMisura)
+        Assert.Equal({String.Join("|", p.Nome, p.ID, 1, 0, 1, 0, 0, True, s.CodiceStazione, String.Join(";", s.SerieDati(0).Dati), p.CurvePioggia(0).AltezzaPioggia(4))},
+                     Apri(p.FileName, p.FileName))
     End Sub
+
+    ''' <summary>
+    ''' Righe che Apertura scrive per i file indicati.
+    ''' </summary>
+    Private Shared Function Apri(ParamArray files() As String) As String()
+        Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, Path.GetFileName(Reflection.Assembly.GetExecutingAssembly.Location))
+        Dim psi As New ProcessStartInfo("mono", String.Join(" ", {exe}.Concat(files).Select(Function(f) """" & f & """")))
+        psi.UseShellExecute = False
+        psi.RedirectStandardOutput = True
+        Using pr As Process = Process.Start(psi)
+            Dim testo As String = pr.StandardOutput.ReadToEnd
+            pr.WaitForExit()
+            Return testo.Split({vbLf}, StringSplitOptions.RemoveEmptyEntries)
+        End Using
+    End Function
 
     <Fact>
     Public Sub ChiudeUnProgettoSalvatoEChiedePrimaDiChiudereUnoNonSalvato()

@@ -19,7 +19,7 @@ Friend NotInheritable Class Risponditore
     End Sub
 
     Private Sub Risponde(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
-        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso (x.GetType.Name = "MessageBoxForm" OrElse x.GetType.Name = "DialogForm"))
         If f Is Nothing OrElse _inAttesa Then Return
         If Date.Now > _limite Then
             f.DialogResult = DialogResult.Cancel
