@@ -3,6 +3,7 @@ Imports System.Runtime.Serialization.Formatters.Binary
 Imports AlroNix.HydroService.Service.Stazioni
 Imports DormeTo.Hydrology.Runoff
 Imports DormeTo.Hydrology.Runoff.Enums
+Imports DormeTo.Hydrology.Runoff.Interfaces
 Imports DormeTo.Hydrology.RunoffLab.UserControls
 Imports Xunit
 
@@ -13,14 +14,26 @@ Imports Xunit
 Public Class ProgrammaTests
     Implements IDisposable
 
-    Private ReadOnly _cartella As String = Path.Combine(Path.GetTempPath(), "runofflab-" & Guid.NewGuid.ToString("N"))
+    ''' <summary>
+    ''' I dialoghi di file si aprono sul Desktop, che deve esistere: una cartella per tutti i test,
+    ''' con i file di ogni test in una sua sottocartella.
+    ''' </summary>
+    Private Shared ReadOnly Desktop As String = Path.Combine(Path.GetTempPath(), "runofflab-desktop")
+    Private ReadOnly _cartella As String = Path.Combine(Desktop, Guid.NewGuid.ToString("N"))
     Private ReadOnly _main As Main
     Private ReadOnly _nav As Navigation
 
     Public Sub New()
-        ' I dialoghi di file si aprono sul Desktop, che deve esistere.
         Directory.CreateDirectory(_cartella)
-        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", _cartella)
+        Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Desktop)
+        ' I dialoghi di file di Mono riscrivono ~/.recently-used senza troncarlo e possono lasciarlo
+        ' illeggibile (allora ogni dialogo dà errore): in quel caso si toglie, Mono lo ricrea.
+        Dim recenti As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), ".recently-used")
+        Try
+            If File.Exists(recenti) Then Call New Xml.XmlDocument().Load(recenti)
+        Catch ex As Xml.XmlException
+            File.Delete(recenti)
+        End Try
         _main = New Main
         _main.Show()
         _nav = CType(_main.SplitContainer1.Panel1.Controls(0), Navigation)
@@ -88,20 +101,36 @@ Public Class ProgrammaTests
     End Sub
 
     ''' <summary>
-    ''' Un progetto con una stazione (due serie) e una curva di pioggia diretta calcolata.
+    ''' Un progetto con una stazione (tre serie di 20 massimi annui), la sua elaborazione di
+    ''' Gumbel, una curva di pioggia diretta (a = 30, n = 0,5), un pluviogramma sintetico della curva
+    ''' e un idrogramma SCS del pluviogramma, tutti calcolati.
     ''' </summary>
     Private Function ProgettoConOggetti() As Project
         Dim p As Project = _nav.MyWorkArea.AddProgetto()
         Dim s = CType(p.AddElement(TipoOggetto.Stazione), StazioneMisura)
         s.CodiceStazione = "A1"
-        For Each durata As Integer In {60, 180}
+        For Each durata As Integer In {60, 180, 360}
             Dim serie = s.AddSerie()
             serie.Durata = durata
-            serie.Dati.AddRange({20.0 + durata, 31.5, 44.2})
+            serie.Dati.AddRange(Enumerable.Range(1, 20).Select(Function(i) durata / 10 + (i * 7 Mod 13) * 1.5))
         Next
+        Dim g = CType(p.AddElement(TipoOggetto.ElaborazioneGumbel), ElabGumbel)
         Dim c = CType(p.AddElement(TipoOggetto.CurvaPioggiaDiretta), CurvaPioggiaDiretta)
+        Dim pl = CType(p.AddElement(TipoOggetto.PluviogrammaSintetico), Pluviogramma)
+        Dim scs = CType(p.AddElement(TipoOggetto.IdrogrammaScs), SCSCN)
+        ' I dati si impostano con il progetto selezionato: nessun editor li ridisegna a ogni passo.
+        Seleziona(p)
+        g.Dati = s
         c.Set_a(30)
         c.Set_n(0.5)
+        pl.Pioggia = c
+        pl.Durata = 60
+        pl.Intervallo = 10
+        scs.DT = 10
+        scs.InputPioggia = pl
+        scs.Area = 10
+        scs.CN = 80
+        scs.Tlag = 30
         Return p
     End Function
 
@@ -117,8 +146,9 @@ Public Class ProgrammaTests
 
         ' Riaperto come dalla riga di comando del programma, in un processo che parte dalla cartella
         ' del test: lo stesso file indicato due volte si apre una volta sola.
-        Dim s = CType(p.StazioniMisura(0), StazioneMisura)
-        Assert.Equal({String.Join("|", p.Nome, p.ID, 1, 0, 1, 0, 0, True, s.CodiceStazione, String.Join(";", s.SerieDati(0).Dati), p.CurvePioggia(0).AltezzaPioggia(4))},
+        Dim calcolati = New IBaseObject() {p.StazioniMisura(0), p.ElabStatistiche(0), p.CurvePioggia(0), p.Pluviogrammi(0), p.Idrogrammi(0)}.Select(Function(el) el.IsCalcolato)
+        Assert.DoesNotContain(False, calcolati)
+        Assert.Equal({String.Join("|", p.Nome, p.ID, String.Join(",", calcolati), CType(p.StazioniMisura(0), StazioneMisura).SerieDati(0).Dati.Sum, CType(p.Idrogrammi(0), SCSCN).Qmax)},
                      Apri(p.FileName, p.FileName))
     End Sub
 
@@ -281,22 +311,32 @@ Public Class ProgrammaTests
 
     <Fact>
     Public Sub LeOpzioniMostranoUnaPaginaPerOgniVoce()
-        Using d As New Dialogs.Options
-            d.Show()
-            Dim voci As New List(Of TreeNode)
-            Dim aggiungi As Action(Of TreeNodeCollection) = Sub(nodi)
-                                                               For Each n As TreeNode In nodi
-                                                                   voci.Add(n)
-                                                                   aggiungi(n.Nodes)
-                                                               Next
-                                                           End Sub
-            aggiungi(d.TreeView1.Nodes)
-            For Each n As TreeNode In voci
-                d.TreeView1.SelectedNode = n
-                ' Le voci di gruppo non hanno pagina.
-                Assert.Equal(If(n.Nodes.Count = 0, 1, 0), d.PanelOpt.Controls.Count)
-            Next
-        End Using
+        ' Le eccezioni delle pagine mentre si disegnano si raccolgono qui.
+        Dim errori As New List(Of String)
+        Dim gestore As Threading.ThreadExceptionEventHandler = Sub(o, e) errori.Add(e.Exception.Message)
+        AddHandler Application.ThreadException, gestore
+        Try
+            Using d As New Dialogs.Options
+                d.Show()
+                Dim voci As New List(Of TreeNode)
+                Dim aggiungi As Action(Of TreeNodeCollection) = Sub(nodi)
+                                                                   For Each n As TreeNode In nodi
+                                                                       voci.Add(n)
+                                                                       aggiungi(n.Nodes)
+                                                                   Next
+                                                               End Sub
+                aggiungi(d.TreeView1.Nodes)
+                For Each n As TreeNode In voci
+                    d.TreeView1.SelectedNode = n
+                    Application.DoEvents()
+                    ' Le voci di gruppo non hanno pagina.
+                    Assert.Equal(If(n.Nodes.Count = 0, 1, 0), d.PanelOpt.Controls.Count)
+                Next
+            End Using
+        Finally
+            RemoveHandler Application.ThreadException, gestore
+        End Try
+        Assert.Empty(errori)
     End Sub
 
 End Class

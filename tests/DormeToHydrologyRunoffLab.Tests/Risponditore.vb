@@ -10,7 +10,6 @@ Friend NotInheritable Class Risponditore
     Private ReadOnly _file As String
     Private ReadOnly _risposta As DialogResult
     Private ReadOnly _limite As Date = Date.Now.AddSeconds(30)
-    Private _inAttesa As Boolean
 
     Friend Sub New(ByVal file As String, Optional ByVal risposta As DialogResult = DialogResult.No)
         _file = file
@@ -20,20 +19,15 @@ Friend NotInheritable Class Risponditore
 
     Private Sub Risponde(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
         Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso (x.GetType.Name = "MessageBoxForm" OrElse x.GetType.Name = "DialogForm"))
-        If f Is Nothing OrElse _inAttesa Then Return
+        If f Is Nothing Then Return
         If Date.Now > _limite Then
             f.DialogResult = DialogResult.Cancel
         ElseIf f.GetType.Name = "MessageBoxForm" Then
             f.DialogResult = _risposta
         ElseIf f.GetType.Name = "DialogForm" Then
-            ' Dialogo di file di Mono: nome del file nella casella e poi il pulsante Apri/Salva,
-            ' premuto dal ciclo dei messaggi perché il tick finisca prima.
+            ' Dialogo di file di Mono: nome del file nella casella e poi il pulsante Apri/Salva.
             f.Controls.OfType(Of ComboBox).First(Function(c) c.GetType Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = _file
-            _inAttesa = True
-            f.BeginInvoke(New Action(Sub()
-                                         _inAttesa = False
-                                         CType(f.AcceptButton, Button).PerformClick()
-                                     End Sub))
+            CType(f.AcceptButton, Button).PerformClick()
         End If
     End Sub
 

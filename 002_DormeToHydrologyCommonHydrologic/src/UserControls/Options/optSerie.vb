@@ -50,6 +50,8 @@ Public Class optSerie
     End Sub
     Private Sub ColoreSx_DrawItem(ByVal sender As Object, _
     ByVal e As System.Windows.Forms.DrawItemEventArgs) Handles HatchStyleComboBox.DrawItem
+        ' Mono disegna anche la casella senza voce (Index = -1)
+        If e.Index < 0 Then Exit Sub
 
         Dim rectangolo As Rectangle = e.Bounds
         If (e.State And DrawItemState.Selected) = DrawItemState.Selected Then
