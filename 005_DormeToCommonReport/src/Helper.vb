@@ -130,42 +130,14 @@ Public Module Helper
     ''' va passato a ReportCreated.
     ''' </summary>
     Public Function ReportStarted() As Threading.Thread
-        Dim th As New Threading.Thread(AddressOf MostraAttesa)
-        th.IsBackground = True
-        th.SetApartmentState(Threading.ApartmentState.STA)
-        th.Start()
-        Return th
+        Return Global.AlroNix.Common.WaitTask.Wait.ShowWait(String.Empty)
     End Function
 
     ''' <summary>
     ''' Chiude l'attesa aperta da ReportStarted.
     ''' </summary>
     Public Sub ReportCreated(ByVal th As Threading.Thread)
-        th.Interrupt()
-        th.Join()
-    End Sub
-
-    ''' <summary>
-    ''' La finestra resta aperta finché ReportCreated interrompe il thread.
-    ''' </summary>
-    Private Sub MostraAttesa()
-        Dim frm As New Form()
-        Try
-            frm.FormBorderStyle = FormBorderStyle.FixedToolWindow
-            frm.StartPosition = FormStartPosition.CenterScreen
-            frm.ShowInTaskbar = False
-            frm.TopMost = True
-            frm.ClientSize = New Size(240, 24)
-            frm.Controls.Add(New ProgressBar() With {.Style = ProgressBarStyle.Marquee, .Dock = DockStyle.Fill})
-            frm.Show()
-            Do
-                Application.DoEvents()
-                Threading.Thread.Sleep(50)
-            Loop
-        Catch ex As Threading.ThreadInterruptedException
-        Finally
-            frm.Dispose()
-        End Try
+        Global.AlroNix.Common.WaitTask.Wait.HideWait(th, String.Empty)
     End Sub
 #End Region
 
