@@ -40,7 +40,7 @@ Namespace Common
                 errore.SetError(box, String.Empty)
                 Return valore
             End If
-            errore.SetError(box, "Valore non valido")
+            errore.SetError(box, Double.NaN.ToString(nfi))
             Return Double.NaN
         End Function
         Friend Shared Function ak(ByVal box As TextBox, ByVal nfi As NumberFormatInfo, ByVal errore As ErrorProvider) As Double
