@@ -313,6 +313,48 @@ Public Class EditoriTests
     End Sub
 
     <Fact>
+    Public Sub StatTcev3User_ParametriRegionali_DannoLsTsL1_EStimano()
+        DormeTo.Hydrology.RegioniTcev.Common.Settings.tp("FileDati") = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rgn")
+        Dim r As New DormeTo.Hydrology.RegioniTcev.Regioni
+        Dim z = r.AddZona()
+        z.Nome = "Z1"
+        z.Add_LsTs(60, 0.418, 2.154)
+        z.AddSottozona().Add_L1(60, 24)
+        r.Save()
+        Dim liv3 = Collega(New ElabTcev_Liv3)
+        Dim stat = liv3.AggiungiElaborazione(60)
+        Dim tu As New Tcev3User
+        tu.SetData(liv3, _undo)
+        Using f = Ospita(tu)
+            Dim su = CType(tu.TabControl1.TabPages(0).Controls(0), StatTcev3User)
+            su.MediaTextBox.Text = "40"
+            ' Nella Selezione si sceglie cio' che l'utente puo' scegliere, poi OK.
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each d In Application.OpenForms.OfType(Of DormeTo.Hydrology.RegioniTcev.Dialogs.Selezione)().ToList()
+                                       d.ZonaCombo.SelectedIndex = 0
+                                       If d.SottozonaCombo.Enabled Then d.SottozonaCombo.SelectedIndex = 0
+                                       d.OkButton.PerformClick()
+                                   Next
+                               End Sub
+            t.Start()
+            Try
+                su.SelRegToolStripButton.PerformClick()
+            Finally
+                t.Dispose()
+            End Try
+            Assert.Equal(24, Numero(su.L1TextBox), 3)
+            Assert.True(stat.IsCalcolato)
+            ' Theta1 = media / eta, come al livello 2 con gli stessi parametri.
+            Dim liv2 As New DormeTo.HydrologicRisk.Tcev.Tcev
+            liv2.Campione.AddDato(40)
+            liv2.StimaTcevLiv2(0.418, 2.154, 24)
+            Assert.Equal(liv2.T1, stat.DatiDistribuzione.T1, 9)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub DescrUser_MostraLaPrimaRigaIntera()
         Dim st = NuovaStazione()
         Dim du As New DescrUser

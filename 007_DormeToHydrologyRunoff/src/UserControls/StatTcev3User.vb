@@ -185,7 +185,7 @@ Public Class StatTcev3User
     Private Sub SelRegToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelRegToolStripButton.Click
         Dim L1, Ls, Media, Ts As Double
         If DormeTo.Hydrology.RegioniTcev.Regioni.DatiPresenti Then
-            Dim d As New DormeTo.Hydrology.RegioniTcev.Dialogs.Selezione(DormeTo.Hydrology.RegioniTcev.Enums.NumParametriReg.Due, statTcev3.Durata)
+            Dim d As New DormeTo.Hydrology.RegioniTcev.Dialogs.Selezione(DormeTo.Hydrology.RegioniTcev.Enums.NumParametriReg.TreParametri, statTcev3.Durata)
             d.ShowDialog(Me)
             If d.DialogResult = System.Windows.Forms.DialogResult.OK Then
                 Ls = d.RetLs
