@@ -16,29 +16,4 @@ Friend Module Cartella
         Return cartella
     End Function
 
-    ''' <summary>
-    ''' Risponde alle finestre modali che un lavoro apre, perche' non blocchino: nella finestra dei
-    ''' file (Mono) scrive il nome e preme il pulsante Apri/Salva, i messaggi li chiude.
-    ''' </summary>
-    Friend Sub RispondiDialoghi(ByVal nomeFile As String, ByVal lavoro As Action)
-        Dim risposta As EventHandler =
-            Sub()
-                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                    If Not f.Modal Then Continue For
-                    Dim nome = f.Controls.OfType(Of ComboBox).FirstOrDefault(Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList)
-                    If nome Is Nothing Then
-                        f.Close()
-                    Else
-                        nome.Text = nomeFile
-                        f.Controls.OfType(Of Button)()(1).PerformClick()
-                    End If
-                Next
-            End Sub
-        AddHandler Application.Idle, risposta
-        Try
-            lavoro()
-        Finally
-            RemoveHandler Application.Idle, risposta
-        End Try
-    End Sub
 End Module

@@ -66,12 +66,16 @@ Public Class RegioniTests
         Dim cartella = NuovoFileDati()
         Esempio().Save()
         Dim esportato = Path.Combine(cartella, "esportato.rgn")
-        RispondiDialoghi(esportato, AddressOf Regioni.Export)
+        Using New Risponditore(esportato)
+            Regioni.Export()
+        End Using
         Assert.True(File.Exists(esportato))
 
         File.Delete(Regioni.Percorso)
         Assert.False(Regioni.DatiPresenti)
-        RispondiDialoghi(esportato, AddressOf Regioni.Import)
+        Using New Risponditore(esportato)
+            Regioni.Import()
+        End Using
 
         Assert.True(Regioni.DatiPresenti)
         VerificaEsempio(Regioni.Dati)

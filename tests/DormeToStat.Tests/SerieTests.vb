@@ -61,34 +61,18 @@ Public Class SerieTests
         Dim nome As String = Path.Combine(Path.GetTempPath(), "serie" & Guid.NewGuid().ToString("N") & ".txt")
         Try
             Dim s As New Serie(New List(Of Double) From {1.5, 0, 2.25}, Nothing)
-            ScegliFile(nome)
-            s.SalvaTxt()
-            Assert.Equal({"1.5", "0", "2.25"}, File.ReadAllLines(nome))
             Dim letta As New Serie(New List(Of Double) From {9}, Nothing)
-            ScegliFile(nome)
-            letta.LeggiTxt()
+            Using New Risponditore(nome)
+                s.SalvaTxt()
+                Assert.Equal({"1.5", "0", "2.25"}, File.ReadAllLines(nome))
+                letta.LeggiTxt()
+            End Using
             ' Lo zero non viene riletto.
             Assert.Equal({1.5, 2.25}, letta.Campione)
             Assert.Equal(1.875, letta.Media, 10)
         Finally
             If File.Exists(nome) Then File.Delete(nome)
         End Try
-    End Sub
-
-    ''' <summary>
-    ''' Risponde alla finestra di scelta file che la serie aprirà: scrive il nome e conferma.
-    ''' </summary>
-    Private Shared Sub ScegliFile(nome As String)
-        Dim t As New Timer With {.Interval = 100}
-        AddHandler t.Tick, Sub()
-                               Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Modal)
-                               If f Is Nothing Then Return
-                               t.Stop()
-                               Dim casella = f.Controls.OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown)
-                               casella.Text = nome
-                               f.AcceptButton.PerformClick()
-                           End Sub
-        t.Start()
     End Sub
 
 End Class

@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Risponde, dal ciclo dei messaggi del test, ai dialoghi modali che il programma apre: il file
-''' dato ai dialoghi di file, la risposta data ai MessageBox. Dopo 30 s annulla ogni dialogo, così
-''' il test fallisce invece di bloccarsi.
+''' dato ai dialoghi di file, la risposta data ai MessageBox. Dopo 30 s annulla ogni dialogo modale,
+''' anche uno che non conosce, così il test fallisce invece di bloccarsi. Lo usano i progetti di
+''' test che rispondono ai dialoghi di file di Mono.
 ''' </summary>
 Friend NotInheritable Class Risponditore
     Implements IDisposable
@@ -14,11 +15,15 @@ Friend NotInheritable Class Risponditore
     Friend Sub New(ByVal file As String, Optional ByVal risposta As DialogResult = DialogResult.No)
         _file = file
         _risposta = risposta
+        ' Se la cartella dell'ultimo dialogo non c'e' piu', Mono apre il Desktop, che deve esistere.
+        If Not IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop)) Then
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", IO.Path.GetTempPath())
+        End If
         _timer.Start()
     End Sub
 
     Private Sub Risponde(ByVal sender As Object, ByVal e As EventArgs) Handles _timer.Tick
-        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal AndAlso (x.GetType.Name = "MessageBoxForm" OrElse x.GetType.Name = "DialogForm"))
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(x) x.Visible AndAlso x.Modal)
         If f Is Nothing Then Return
         If Date.Now > _limite Then
             f.DialogResult = DialogResult.Cancel
