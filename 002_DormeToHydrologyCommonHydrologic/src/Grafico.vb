@@ -1179,9 +1179,9 @@ Public Class Grafico
                 Dim immagine As Bitmap = Me.GetGrafico()
 
                 ' FilterIndex is 1-based and must follow the filter order in the dialog string.
-                ' Any other index saves nothing.
+                ' Mono gives 0 when the filter is empty, where Windows keeps 1: both save BMP.
                 Select Case .FilterIndex
-                    Case 1
+                    Case 0, 1
                         immagine.Save(.FileName, ImageFormat.Bmp)
 
                     Case 2

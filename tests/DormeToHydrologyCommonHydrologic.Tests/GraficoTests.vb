@@ -82,6 +82,25 @@ Public Class GraficoTests
     End Sub
 
     <Fact>
+    Public Sub SalvaRasterWritesTheChartAsBmp()
+        Dim g = NuovoGrafico(TipoGrafico.Lineare)
+        g.AddSerie(Quadrati())
+        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bmp")
+        Try
+            ' The dialog's filter is a hidden text, so no format is chosen: the first one, BMP.
+            Using New Risponditore(file)
+                g.SalvaRaster()
+            End Using
+            Using img = Image.FromFile(file)
+                Assert.Equal(Imaging.ImageFormat.Bmp, img.RawFormat)
+                Assert.Equal(New Size(640, 480), img.Size)
+            End Using
+        Finally
+            IO.File.Delete(file)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub TwelfthSeriesCanBeAdded()
         Dim g = NuovoGrafico(TipoGrafico.Lineare)
         For i = 1 To Serie.MaxNumSerie
