@@ -181,6 +181,25 @@ Public Class ProgrammaTests
     End Sub
 
     <Fact>
+    Public Sub ChiusoIlProgettoSelezionatoSiVedeIlDesktop()
+        Dim a As Project = ProgettoConOggetti()
+        Dim p As Project = _nav.MyWorkArea.AddProgetto()
+        Seleziona(p)
+        p.Saved = True
+        _main.ChiudiToolStripMenuItem.PerformClick()
+        Assert.Same(_nav.MainNode, _nav.TreeViewNav.SelectedNode)
+        Assert.IsType(Of UserWorkArea)(_main.MainPanel.Controls(0))
+        Assert.Equal("1 Progetto aperto", _main.ToolStripStatusLabel.Text)
+        ' Anche con un elemento del progetto selezionato, dal pulsante dell'albero.
+        Seleziona(a.StazioniMisura(0))
+        a.Saved = True
+        _nav.ToolStripButtonChiudiProgetto.PerformClick()
+        Assert.Same(_nav.MainNode, _nav.TreeViewNav.SelectedNode)
+        Assert.Equal("0 Progetti aperti", _main.ToolStripStatusLabel.Text)
+        Assert.False(_main.SaveToolStripButton.Enabled)
+    End Sub
+
+    <Fact>
     Public Sub CopiaEIncollaUnProgettoETagliaEIncollaUnElemento()
         Dim a As Project = ProgettoConOggetti()
         Seleziona(a)

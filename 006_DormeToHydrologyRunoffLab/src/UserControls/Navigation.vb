@@ -170,6 +170,9 @@ Namespace UserControls
             For Each node In _mainNode.Nodes
                 If node.Tag Is e.Progetto Then node.Remove()
             Next
+            ' Mono's tree, unlike Windows', selects no other node when the selected one goes: the
+            ' root is selected, and AfterSelect shows the work area.
+            If TreeViewNav.SelectedNode Is Nothing OrElse TreeViewNav.SelectedNode.TreeView Is Nothing Then TreeViewNav.SelectedNode = _mainNode
             _mainForm.SaveButtonState()
         End Sub
 
