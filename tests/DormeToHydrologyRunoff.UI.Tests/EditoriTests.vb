@@ -352,6 +352,7 @@ Public Class EditoriTests
             Assert.Equal(liv2.T1, stat.DatiDistribuzione.T1, 9)
             f.Close()
         End Using
+        IO.File.Delete(DormeTo.Hydrology.RegioniTcev.Regioni.Percorso)
     End Sub
 
     <Fact>
