@@ -12,12 +12,18 @@ Friend NotInheritable Class Risponditore
     Private ReadOnly _risposta As DialogResult
     Private ReadOnly _limite As Date = Date.Now.AddSeconds(30)
 
+    ''' <summary>
+    ''' Cartella per i file dei test, che restano pochi: il dialogo di Mono si apre sull'ultima
+    ''' cartella usata e puo' bloccarsi elencandone una piena come /tmp.
+    ''' </summary>
+    Friend Shared ReadOnly Cartella As String = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "test-desktop")).FullName
+
     Friend Sub New(ByVal file As String, Optional ByVal risposta As DialogResult = DialogResult.No)
         _file = file
         _risposta = risposta
         ' Se la cartella dell'ultimo dialogo non c'e' piu', Mono apre il Desktop, che deve esistere.
         If Not IO.Directory.Exists(Environment.GetFolderPath(Environment.SpecialFolder.Desktop)) Then
-            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", IO.Path.GetTempPath())
+            Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", Cartella)
         End If
         _timer.Start()
     End Sub

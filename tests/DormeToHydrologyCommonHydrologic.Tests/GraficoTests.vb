@@ -85,7 +85,7 @@ Public Class GraficoTests
     Public Sub SalvaRasterWritesTheChartAsBmp()
         Dim g = NuovoGrafico(TipoGrafico.Lineare)
         g.AddSerie(Quadrati())
-        Dim file = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".bmp")
+        Dim file = IO.Path.Combine(Risponditore.Cartella, Guid.NewGuid().ToString("N") & ".bmp")
         Try
             ' The dialog's filter is a hidden text, so no format is chosen: the first one, BMP.
             Using New Risponditore(file)

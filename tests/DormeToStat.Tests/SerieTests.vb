@@ -58,7 +58,7 @@ Public Class SerieTests
 
     <Fact>
     Public Sub SalvaTxtLeggiTxt_AndataERitornoDaFile()
-        Dim nome As String = Path.Combine(Path.GetTempPath(), "serie" & Guid.NewGuid().ToString("N") & ".txt")
+        Dim nome As String = Path.Combine(Risponditore.Cartella, "serie" & Guid.NewGuid().ToString("N") & ".txt")
         Try
             Dim s As New Serie(New List(Of Double) From {1.5, 0, 2.25}, Nothing)
             Dim letta As New Serie(New List(Of Double) From {9}, Nothing)
