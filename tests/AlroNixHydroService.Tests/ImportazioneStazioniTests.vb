@@ -21,6 +21,8 @@ Public Class ImportazioneStazioniTests
     ' The .szn dialogs open on the Desktop, which must exist.
     Directory.CreateDirectory(_cartella)
     Environment.SetEnvironmentVariable("XDG_DESKTOP_DIR", _cartella)
+    ' DataLink's one-time settings upgrade reloads the settings: it runs before the test sets its own.
+    Dim aggiornamento As New DataLink
     Impostazioni.Default.MostraAvvisoStato = False
     Impostazioni.Default.Credentials = New Crypto().EncodeData(7, "utente", "segreta")
     Servizio.ImpostaCrediti(0)
@@ -48,7 +50,10 @@ Public Class ImportazioneStazioniTests
     Dim ws As New Servizio
     Servizio.ImpostaCrediti(3 * ws.GetCreditiStazioneRunoff)
     Dim dl As New DataLink
-    Assert.True(dl.CheckAccount())
+    ' An empty user name answers an unexpected credentials dialog, so the check fails instead of waiting.
+    Using New Risponditore(utente:=String.Empty)
+      Assert.True(dl.CheckAccount())
+    End Using
 
     Using f As New MainForm(dl)
       f.Show()
@@ -92,7 +97,9 @@ Public Class ImportazioneStazioniTests
   <Fact>
   Public Sub SenzaCreditiIlPagamentoERifiutato()
     Dim dl As New DataLink
-    Assert.True(dl.CheckAccount())
+    Using New Risponditore(utente:=String.Empty)
+      Assert.True(dl.CheckAccount())
+    End Using
     Using f As New MainForm(dl)
       f.Show()
       Clic(f, 1001)
