@@ -62,6 +62,10 @@ Public Class Download
     End Sub
 
     Private Sub BackgroundWorker2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker2.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            Label1.Text = "Impossibile verificare l'ultima versione disponibile"
+            Return
+        End If
         Dim data As ArrayList = CType(e.Result, ArrayList)
         Dim verificaAggiornamento As Boolean = CBool(data.Item(0))
         _url = data.Item(1).ToString
@@ -79,7 +83,7 @@ Public Class Download
     End Sub
 
     Private Sub BackgroundWorker3_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles BackgroundWorker3.RunWorkerCompleted
-        If Not CBool(e.Result) Then
+        If e.Error IsNot Nothing OrElse Not CBool(e.Result) Then
             Label1.Text = "Lo stato della licenza non consente di aggiornare il software"
         Else
             Label1.Text = String.Format("Aggiornamento disponibile{2}Versione corrente: {0}{2}Versione disponibile: {1}", _currVersion, _lastVersion, Environment.NewLine)
@@ -98,7 +102,9 @@ Public Class Download
             Dim p As New DownloadProgress(AddressOf DownloadCompletato)
             p.Download(_url, fDest)
             p.ShowDialog(Me)
+            p.Dispose()
         End If
+        dialog.Dispose()
     End Sub
 
     Private Sub DownloadCompletato(ByVal [file] As String)
