@@ -121,7 +121,10 @@ Public Class DownloadProgress
 
 #Region "Eventi"
     Private Sub DownloadClient_DownloadFileCompleted(sender As Object, e As System.ComponentModel.AsyncCompletedEventArgs) Handles DownloadClient.DownloadFileCompleted
-        If Not e.Cancelled Then
+        If Not e.Cancelled AndAlso e.Error IsNot Nothing Then
+            MessageBox.Show("Download non riuscito: " & e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            File.Delete(Me.FileDest)
+        ElseIf Not e.Cancelled Then
             If Me._showMessage Then MessageBox.Show("Download completato", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.EndAction.Invoke(Me.FileDest)
         Else
@@ -183,7 +186,9 @@ Public Class DownloadProgress
     End Sub
 
     Private Sub DownloadClient_UploadFileCompleted(sender As Object, e As System.Net.UploadFileCompletedEventArgs) Handles DownloadClient.UploadFileCompleted
-        If Not e.Cancelled Then
+        If Not e.Cancelled AndAlso e.Error IsNot Nothing Then
+            MessageBox.Show("Upload non riuscito: " & e.Error.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+        ElseIf Not e.Cancelled Then
             If Me._showMessage Then MessageBox.Show("Download completato", "Messaggio", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Me.EndAction.Invoke(Me.FileDest)
         Else
