@@ -15,7 +15,9 @@ Public Class ProxyServer
                 binding.ProxyAddress = New Uri(String.Format("{0}:{1}", My.Settings.ProxyHost, My.Settings.ProxyPort))
                 binding.UseDefaultWebProxy = False
                 'Impostazione dei parametri di autenicazione proxy
-                binding.Security.Transport.ProxyCredentialType = System.ServiceModel.HttpProxyCredentialType.Windows
+                If binding.Security.Transport.ProxyCredentialType = System.ServiceModel.HttpProxyCredentialType.None Then
+                    binding.Security.Transport.ProxyCredentialType = System.ServiceModel.HttpProxyCredentialType.Windows
+                End If
                 If binding.Security.Transport.ProxyCredentialType = System.ServiceModel.HttpProxyCredentialType.Basic Then
                     If My.Settings.UseCredentials = False Then
                         client.ClientCredentials.UserName.UserName = My.Settings.ProxyUser
