@@ -35,7 +35,7 @@ Friend Class SilentUpdates
         e.Result = _sm.ConnessioneDisponibile
     End Sub
     Private Sub b1_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles b1.RunWorkerCompleted
-        If System.Convert.ToBoolean(e.Result) Then
+        If e.Error Is Nothing AndAlso System.Convert.ToBoolean(e.Result) Then
             b2.RunWorkerAsync()
         End If
     End Sub
@@ -46,7 +46,7 @@ Friend Class SilentUpdates
     End Sub
     Private Sub b2_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles b2.RunWorkerCompleted
         ' A Nothing result converts to False, so no notice is shown.
-        If System.Convert.ToBoolean(e.Result) Then
+        If e.Error Is Nothing AndAlso System.Convert.ToBoolean(e.Result) Then
             ' abbiamo un aggiornamento: advertise
             _sm.ShowVersioneDisponibile(_currVersion)
         End If
