@@ -90,7 +90,7 @@ Class DiskDrive
     Public Shared Function GetData() As List(Of DiskDrive)
         Dim retList As New List(Of DiskDrive)
         Try
-            Dim query As New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_DiskDrive")
+            Using query As New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_DiskDrive")
             ' ... recupero dei dati
             Dim data As ManagementObjectCollection = Nothing
             Try
@@ -99,7 +99,9 @@ Class DiskDrive
 
             End Try
             ' ... processing dei risultati
+            Try
             For Each valore As ManagementObject In data
+                Using valore
                 Dim currDiskDrive As New DiskDrive
                 ' GetString maps Nothing to an empty string, so MediaType.IndexOf below never sees
                 ' Nothing.
@@ -119,7 +121,12 @@ Class DiskDrive
                         retList.Add(currDiskDrive)
                     End If
                 End If
+                End Using
             Next
+            Finally
+                If data IsNot Nothing Then data.Dispose()
+            End Try
+            End Using
         Catch ex As ManagementException
             Return retList
         Catch ex As System.Exception
