@@ -56,7 +56,7 @@ Friend Class LogicalDisk
     Public Shared Function GetData() As List(Of LogicalDisk)
         Dim datiDischi As New List(Of LogicalDisk)
         Try
-            Dim query = New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_LogicalDisk")
+            Using query As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_LogicalDisk")
             Dim queryCollection As Management.ManagementObjectCollection = Nothing
             ' If the query fails, queryCollection stays Nothing. The For Each below then throws,
             ' and the outer Catch returns the empty list.
@@ -65,7 +65,9 @@ Friend Class LogicalDisk
             Catch ex As Exception 'Errore accesso disco
             End Try
 
+            Using queryCollection
             For Each disco As Management.ManagementObject In queryCollection
+                Using disco
                 Dim dati As New LogicalDisk
                 dati._caption = Sistema.GetString(disco("Caption"))
                 dati._description = Sistema.GetString(disco("Description"))
@@ -80,7 +82,10 @@ Friend Class LogicalDisk
                 If dati.FreeSpace <> 0 AndAlso dati.Size <> 0 AndAlso dati.VolumeSerialNumber <> String.Empty Then
                     datiDischi.Add(dati)
                 End If
+                End Using
             Next
+            End Using
+            End Using
         Catch ex As Management.ManagementException
             ' Both Catch branches return the partial list in the same way. An error partway
             ' through the loop keeps the disks already added.
@@ -169,13 +174,14 @@ Friend Class NetworkAdapter
     Public Shared Function GetData() As List(Of NetworkAdapter)
         Dim datiSchede As New List(Of NetworkAdapter)
         Try
-            Dim query = New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_NetworkAdapter")
+            Using query As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_NetworkAdapter")
             Dim queryCollection As Management.ManagementObjectCollection = Nothing
             Try
                 queryCollection = query.Get()
             Catch ex As Exception 'Errore accesso scheda
             End Try
 
+            Using queryCollection
             For Each scheda As Management.ManagementObject In queryCollection
                 Dim dati As New NetworkAdapter
                 dati._caption = Sistema.GetString(scheda("Caption"))
@@ -196,6 +202,8 @@ Friend Class NetworkAdapter
                     datiSchede.Add(dati)
                 End If
             Next
+            End Using
+            End Using
         Catch ex As Management.ManagementException
             Return datiSchede
         Catch ex As Exception
@@ -260,13 +268,14 @@ Friend Class Processor
     Public Shared Function GetData() As List(Of Processor)
         Dim datiProc As New List(Of Processor)
         Try
-            Dim query = New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Processor")
+            Using query As New System.Management.ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_Processor")
             Dim queryCollection As Management.ManagementObjectCollection = Nothing
             Try
                 queryCollection = query.Get()
             Catch ex As Exception 'Errore accesso proc
             End Try
 
+            Using queryCollection
             For Each proc As Management.ManagementObject In queryCollection
                 Dim dati As New Processor
                 dati._caption = Sistema.GetString(proc("Caption"))
@@ -284,6 +293,8 @@ Friend Class Processor
                     datiProc.Add(dati)
                 End If
             Next
+            End Using
+            End Using
         Catch ex As Management.ManagementException
             Return datiProc
         Catch ex As Exception
