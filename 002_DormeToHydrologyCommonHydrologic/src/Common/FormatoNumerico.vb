@@ -105,10 +105,12 @@ Public Class FormatoNumerico
         Select Case _Formato
             Case FormatoNumero.Grado
                 ' Degrees and minutes: 12.5 gives 12 and 30, and -12.25 gives -13 and 45 because
-                ' Floor rounds down. Minutes are rounded half to even and never carried into
-                ' degrees, so 12.9999 gives 12 and 60.
-                Dim con1 As Double = (n - Math.Floor(n)) * 60.0R
-                Return Math.Floor(n).ToString & StringLookup.GetString(413) & Math.Round(con1).ToString(StringLookup.GetString(415))
+                ' Floor rounds down. Minutes are rounded half to even and 60 is carried into
+                ' degrees, so 12.9999 gives 13 and 0.
+                Dim gradi As Double = Math.Floor(n)
+                Dim con1 As Double = Math.Round((n - gradi) * 60.0R)
+                If con1 >= 60.0R Then gradi += 1.0R : con1 = 0.0R
+                Return gradi.ToString & StringLookup.GetString(413) & con1.ToString(StringLookup.GetString(415))
 
             Case Else
                 Return n.ToString(_GetFormat, _Provider)
@@ -118,8 +120,10 @@ Public Class FormatoNumerico
     Public Function GetFormatoNoExp(ByVal n As Double) As String
         Select Case _Formato
             Case FormatoNumero.Grado
-                Dim con1 As Double = (n - Math.Floor(n)) * 60.0R
-                Return Math.Floor(n).ToString & StringLookup.GetString(413) & Math.Round(con1).ToString(StringLookup.GetString(415))
+                Dim gradi As Double = Math.Floor(n)
+                Dim con1 As Double = Math.Round((n - gradi) * 60.0R)
+                If con1 >= 60.0R Then gradi += 1.0R : con1 = 0.0R
+                Return gradi.ToString & StringLookup.GetString(413) & con1.ToString(StringLookup.GetString(415))
 
             Case Else
                 Return n.ToString(_GetFormatNoExp, _Provider)
