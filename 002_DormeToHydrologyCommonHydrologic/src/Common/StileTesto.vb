@@ -76,7 +76,9 @@ Public Class StileTesto
 
 			' Only the name is carried over, so the rebuilt font always uses points and picks up
 			' the current style.
-			Me._carattere = New Font(Me._carattere.Name, Me._dimCarattere, Me._stileCarattere)
+			Dim oldCarattere As Font = Me._carattere
+			Me._carattere = New Font(oldCarattere.Name, Me._dimCarattere, Me._stileCarattere)
+			oldCarattere.Dispose()
 
 			RaiseEvent RescaleGraph(Me, EventArgs.Empty)
 		End Set
@@ -95,7 +97,9 @@ Public Class StileTesto
 		Set(ByVal Value As FontStyle)
 			Me._stileCarattere = Value
 
-			Me._carattere = New Font(Me._carattere.Name, Me._dimCarattere, Me._stileCarattere)
+			Dim oldCarattere As Font = Me._carattere
+			Me._carattere = New Font(oldCarattere.Name, Me._dimCarattere, Me._stileCarattere)
+			oldCarattere.Dispose()
 
 			RaiseEvent RescaleGraph(Me, EventArgs.Empty)
 		End Set
