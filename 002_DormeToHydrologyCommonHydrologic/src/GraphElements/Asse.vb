@@ -653,7 +653,7 @@ Public Class Asse
             End If
             ' Gumbel ticks come from the fixed tables, so unset spacing does not matter for them.
             If _scala <> ScalaAsse.Gumbel Then
-                If Double.IsNaN(_tickP) OrElse Double.IsNaN(_tickS) Then
+                If Double.IsNaN(_tickP) OrElse Double.IsNaN(_tickS) OrElse _tickP = 0 Then
                     'manca la spaziatura dei tick principali o secondari
                     Return False
                 End If
@@ -835,10 +835,10 @@ Public Class Asse
 
     ''' <summary>
     ''' Output units per axis unit, e.g. a length of 500 over the range 0..400 gives 1.25. Skipped
-    ''' while the bounds still hold their unset sentinels.
+    ''' while the bounds still hold their unset sentinels or are equal.
     ''' </summary>
     Friend Sub UpdateScaleFactor(ByVal dimensione As Single)
-        If Not Double.IsNegativeInfinity(Max) AndAlso Not Double.IsPositiveInfinity(Min) Then
+        If Not Double.IsNegativeInfinity(Max) AndAlso Not Double.IsPositiveInfinity(Min) AndAlso _max <> _min Then
             _fattoreDiScala = dimensione / (_max - _min)
         End If
     End Sub
@@ -849,9 +849,9 @@ Public Class Asse
     Friend Sub UpdateFromSeries(ByVal datiSerie As Serie)
         If _tipo = Enums.Asse.Assex Then
             If Scala = ScalaAsse.Lineare Then
-                ' Pulls the lower bound to zero when the series asks for it and its data are all
-                ' positive.
-                If datiSerie.MinXToZero AndAlso datiSerie.MinX > 0 Then
+                ' Pulls a positive lower bound down to zero when the series asks for it and its
+                ' data are all positive.
+                If datiSerie.MinXToZero AndAlso datiSerie.MinX > 0 AndAlso _min > 0 Then
                     Min = 0
                 ElseIf _min > datiSerie.MinX Then
                     Min = datiSerie.MinX
@@ -874,7 +874,7 @@ Public Class Asse
                 If 10 ^ _max < datiSerie.MaxX Then Max = datiSerie.MaxX
             End If
         ElseIf Scala = ScalaAsse.Lineare Then
-            If datiSerie.MinYToZero AndAlso datiSerie.MinY > 0 Then
+            If datiSerie.MinYToZero AndAlso datiSerie.MinY > 0 AndAlso _min > 0 Then
                 Min = 0
             ElseIf _min > datiSerie.MinY Then
                 Min = datiSerie.MinY
@@ -920,6 +920,8 @@ Public Class Asse
     ''' </summary>
     Friend Sub DrawTickMarks(ByVal g As Graphics, ByVal posxy As Single)
         If Not (AsseImpostato AndAlso _tickPpresenti) Then Exit Sub
+        Dim pennaP As New Pen(_colTickP, 0.1 / g.DpiX)
+        Dim pennaS As New Pen(_colTickS, 0.1 / g.DpiX)
         If _scala = ScalaAsse.Lineare Then
             If _tipo = Enums.Asse.Assex Then
                 Dim val As Double
@@ -928,14 +930,14 @@ Public Class Asse
                 For index As Integer = 1 To Math.Round((_max - _min) / _tickP) + 1
                     val = _min + (index - 1) * _tickP
                     If val <= _max Then
-                        g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), CSng(val), posxy, CSng(val), posxy + _lenTickP)
+                        g.DrawLine(pennaP, CSng(val), posxy, CSng(val), posxy + _lenTickP)
                     End If
                     If Not _tickSpresenti Then Continue For
                     ' Round(tickP / tickS) - 1 secondary ticks between primaries, e.g. 40 / 8
                     ' gives 4.
                     For i As Integer = 1 To Math.Round(_tickP / _tickS, 0) - 1
                         If CSng(val + i * _tickS) <= _max Then
-                            g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), CSng(val + i * _tickS), posxy, CSng(val + i * _tickS), posxy + _lenTickS)
+                            g.DrawLine(pennaS, CSng(val + i * _tickS), posxy, CSng(val + i * _tickS), posxy + _lenTickS)
                         End If
                     Next
                 Next
@@ -946,12 +948,12 @@ Public Class Asse
                     ' surface. Ticks point left on Y and right on Y2.
                     val = -(_min + (index - 1) * _tickP)
                     If -val < _max Then
-                        g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
+                        g.DrawLine(pennaP, posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
                     End If
                     If Not _tickSpresenti Then Continue For
                     For i As Integer = 1 To Math.Round(_tickP / _tickS, 0) - 1
                         If -CSng(val - i * _tickS) < _max Then
-                            g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), posxy, CSng(val - i * _tickS), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val - i * _tickS))
+                            g.DrawLine(pennaS, posxy, CSng(val - i * _tickS), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val - i * _tickS))
                         End If
                     Next
                 Next
@@ -961,12 +963,12 @@ Public Class Asse
                 For index As Integer = 1 To Math.Round((_max - _min) / _tickP) + 1
                     val = _min + (index - 1) * _tickP
                     If val < _max Then
-                        g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
+                        g.DrawLine(pennaP, posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
                     End If
                     If Not _tickSpresenti Then Continue For
                     For i As Integer = 1 To Math.Round(_tickP / _tickS, 0) - 1
                         If CSng(val + i * _tickS) < _max Then
-                            g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), posxy, CSng(val + i * _tickS), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val + i * _tickS))
+                            g.DrawLine(pennaS, posxy, CSng(val + i * _tickS), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val + i * _tickS))
                         End If
                     Next
                 Next
@@ -974,7 +976,7 @@ Public Class Asse
         ElseIf Scala = ScalaAsse.Logaritmica Then
             If _tipo = Enums.Asse.Assex Then
                 For val As Double = _min To _max Step _tickP
-                    g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), CSng(val), posxy, CSng(val), posxy + _lenTickP)
+                    g.DrawLine(pennaP, CSng(val), posxy, CSng(val), posxy + _lenTickP)
                     ' No secondary ticks are drawn above the top decade.
                     If Not (val < _max) Then Continue For
                     ' Secondary ticks inside a decade run from 2·10^val to 9·10^val in steps of
@@ -984,29 +986,29 @@ Public Class Asse
                     Dim step2 As Double = 10 ^ (val + _tickP) - 10 ^ val
                     If Not _tickSpresenti Then Continue For
                     For start As Double = val2 To step2 Step 10 ^ val
-                        g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), CSng(Math.Log10(start)), posxy, CSng(Math.Log10(start)), posxy + _lenTickS)
+                        g.DrawLine(pennaS, CSng(Math.Log10(start)), posxy, CSng(Math.Log10(start)), posxy + _lenTickS)
                     Next
                 Next
             ElseIf _tipo = Enums.Asse.Assey OrElse (_tipo = Enums.Asse.Assey2 AndAlso Not _invertito) Then
                 For val As Double = -_min To -_max Step -_tickP
-                    g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
+                    g.DrawLine(pennaP, posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
                     If Not _tickSpresenti Then Continue For
                     If Not (-val < _max) Then Continue For
                     Dim val2 As Double = 10 ^ -val * 2
                     Dim step2 As Double = 10 ^ (-val + _tickP) - 10 ^ -val
                     For start As Double = val2 To step2 Step 10 ^ -val
-                        g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), posxy, -CSng(Math.Log10(start)), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), -CSng(Math.Log10(start)))
+                        g.DrawLine(pennaS, posxy, -CSng(Math.Log10(start)), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), -CSng(Math.Log10(start)))
                     Next
                 Next
             Else
                 For val As Double = _min To _max Step _tickP
-                    g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
+                    g.DrawLine(pennaP, posxy, CSng(val), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(val))
                     If Not (val < _max) Then Continue For
                     Dim val2 As Double = 10 ^ val * 2
                     Dim step2 As Double = 10 ^ (val + _tickP) - 10 ^ val
                     If Not _tickSpresenti Then Continue For
                     For start As Double = val2 To step2 Step 10 ^ val
-                        g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), posxy, CSng(Math.Log10(start)), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log10(start)))
+                        g.DrawLine(pennaS, posxy, CSng(Math.Log10(start)), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log10(start)))
                     Next
                 Next
             End If
@@ -1019,7 +1021,7 @@ Public Class Asse
                     ' ln(ln(1/p)), the negated variate, following the same upward convention as
                     ' the other vertical axes.
                     If -Math.Log(Math.Log(1 / val)) + 0.0001 >= Min And -Math.Log(Math.Log(1 / val)) - 0.0001 <= Max Then
-                        g.DrawLine(New Pen(_colTickS, 0.1 / g.DpiX), posxy, CSng(Math.Log(Math.Log(1 / val))), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log(Math.Log(1 / val))))
+                        g.DrawLine(pennaS, posxy, CSng(Math.Log(Math.Log(1 / val))), posxy + _lenTickS * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log(Math.Log(1 / val))))
                     End If
                 Next
             End If
@@ -1028,10 +1030,12 @@ Public Class Asse
                 ' is listed in GumbelReturnPeriods.
                 If Not (_tipo = Enums.Asse.Assey OrElse (_tipo = Enums.Asse.Assey2 AndAlso Array.IndexOf(GumbelReturnPeriods, CInt(1 / (1 - val))) <> -1)) Then Continue For
                 If -Math.Log(Math.Log(1 / val)) + 0.0001 >= Min And -Math.Log(Math.Log(1 / val)) - 0.0001 <= Max Then
-                    g.DrawLine(New Pen(_colTickP, 0.1 / g.DpiX), posxy, CSng(Math.Log(Math.Log(1 / val))), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log(Math.Log(1 / val))))
+                    g.DrawLine(pennaP, posxy, CSng(Math.Log(Math.Log(1 / val))), posxy + _lenTickP * CInt(IIf(_tipo = Enums.Asse.Assey, -1, 1)), CSng(Math.Log(Math.Log(1 / val))))
                 End If
             Next
         End If
+        pennaP.Dispose()
+        pennaS.Dispose()
 
     End Sub
 
