@@ -102,7 +102,9 @@ Namespace GraphElements
             graphics.ResetTransform()
 
             ' At 96 DPI the pen is about 0.001 wide, far below one pixel.
-            graphics.DrawRectangle(New Pen(borderColor, CSng(0.1 / graphics.DpiX)), ClientArea.X, ClientArea.Y, ClientArea.Width, ClientArea.Height)
+            Using borderPen As New Pen(borderColor, CSng(0.1 / graphics.DpiX))
+                graphics.DrawRectangle(borderPen, ClientArea.X, ClientArea.Y, ClientArea.Width, ClientArea.Height)
+            End Using
 
 
         End Sub
