@@ -215,15 +215,16 @@ Namespace GraphElements
         ''' <remarks></remarks>
         Public ReadOnly Property AreaLegenda As RectangleF
             Get
-                Dim g As Graphics
-                Dim p As Panel = New Panel
-                g = p.CreateGraphics()
+                Using p As Panel = New Panel
+                Using g As Graphics = p.CreateGraphics()
                 ' The position is computed from freshly measured sizes, but the returned width and
                 ' height are the values cached by the last Draw. Before the first Draw both are 0,
                 ' and while the origin is NaN the whole rectangle is NaN. Example: GraphArea Left
                 ' 50, Bottom 350, Width 400, Height 300, origin (0.5, 0.5), legend 80×60 gives
                 ' (210, 170, 80, 60). Y is measured upward from the bottom edge.
                 Return New RectangleF(_area.GraphArea.Left + _origX * _area.GraphArea.Width - Me.LarghezzaLegenda(g) / 2, _area.GraphArea.Bottom - _origY * _area.GraphArea.Height - Me.AltezzaLegenda(g) / 2, _larghezza, _altezza)
+                End Using
+                End Using
             End Get
         End Property
 
@@ -587,7 +588,8 @@ Namespace GraphElements
         ''' <param name="newPos">Il nuovo punto di origine con cui viene riportata la legenda.</param>
         ''' <remarks></remarks>
         Public Sub ResetPosition(newPos As Enums.StartPosLeg)
-            Dim tmpPanel As Panel = New Panel
+            Using tmpPanel As Panel = New Panel
+            Using tmpG As Graphics = tmpPanel.CreateGraphics()
 
             Dim marginX As Integer = 5
             Dim marginY As Integer = 10
@@ -599,20 +601,22 @@ Namespace GraphElements
                     ' Example: width 500 and legend width 100 give (500 - 5 - 50) / 500 = 0.89.
                     ' The assignment goes through the setter, so clamping applies. The result is
                     ' saved only once auto-positioning has ended.
-                    Me.Orig_X = (_area.GraphArea.Width - marginX - (Me.LarghezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Width
-                    Me.Orig_Y = (_area.GraphArea.Height - marginY - (Me.AltezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Height
+                    Me.Orig_X = (_area.GraphArea.Width - marginX - (Me.LarghezzaLegenda(tmpG) / 2)) / _area.GraphArea.Width
+                    Me.Orig_Y = (_area.GraphArea.Height - marginY - (Me.AltezzaLegenda(tmpG) / 2)) / _area.GraphArea.Height
                 Case StartPosLeg.LowerRight
-                    Me.Orig_X = (_area.GraphArea.Width - marginX - (Me.LarghezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Width
+                    Me.Orig_X = (_area.GraphArea.Width - marginX - (Me.LarghezzaLegenda(tmpG) / 2)) / _area.GraphArea.Width
                     ' Y counts from the bottom, so a lower corner adds the margin and half the
                     ' height instead of subtracting them.
-                    Me.Orig_Y = (marginY + (Me.AltezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Height
+                    Me.Orig_Y = (marginY + (Me.AltezzaLegenda(tmpG) / 2)) / _area.GraphArea.Height
                 Case StartPosLeg.UpperLeft
-                    Me.Orig_X = (marginX + (Me.LarghezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Width
-                    Me.Orig_Y = (_area.GraphArea.Height - marginY - (Me.AltezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Height
+                    Me.Orig_X = (marginX + (Me.LarghezzaLegenda(tmpG) / 2)) / _area.GraphArea.Width
+                    Me.Orig_Y = (_area.GraphArea.Height - marginY - (Me.AltezzaLegenda(tmpG) / 2)) / _area.GraphArea.Height
                 Case StartPosLeg.LowerLeft
-                    Me.Orig_X = (marginX + (Me.LarghezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Width
-                    Me.Orig_Y = (marginY + (Me.AltezzaLegenda(tmpPanel.CreateGraphics()) / 2)) / _area.GraphArea.Height
+                    Me.Orig_X = (marginX + (Me.LarghezzaLegenda(tmpG) / 2)) / _area.GraphArea.Width
+                    Me.Orig_Y = (marginY + (Me.AltezzaLegenda(tmpG) / 2)) / _area.GraphArea.Height
             End Select
+            End Using
+            End Using
         End Sub
 
         ''' <summary>
