@@ -445,7 +445,9 @@ Public Class Serie
             Next
 
             Dim contorno As New GraphicsPath()
-            contorno.AddLines(points.ToArray())
+            If points.Count > 0 Then
+                contorno.AddLines(points.ToArray())
+            End If
             Return New Region(contorno)
         End Get
     End Property
@@ -515,15 +517,20 @@ Public Class Serie
         f.DrawString(_nomeSerie, legendaGrafico.StileVoceLegenda.Carattere, legendaGrafico.StileVoceLegenda.Brush, x + legendaGrafico.SpazioSimboli, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F) - (dimTesto.Height / 2.0F))
         Select Case _tipo
             Case TipoSerie.Istogramma
-                Dim pennello As New HatchBrush(_motivo, _colPrimoPiano, _colSfondo)
-                f.FillRectangle(pennello, x + marginGap, y + semialtezza, larghezzaSimbolo, altezzaSimbolo)
-                f.DrawRectangle(New Pen(Color.Black, CSng((0.1 / f.DpiX))), x + marginGap, y + semialtezza, larghezzaSimbolo, altezzaSimbolo)
+                Using pennello As New HatchBrush(_motivo, _colPrimoPiano, _colSfondo), bordo As New Pen(Color.Black, CSng((0.1 / f.DpiX)))
+                    f.FillRectangle(pennello, x + marginGap, y + semialtezza, larghezzaSimbolo, altezzaSimbolo)
+                    f.DrawRectangle(bordo, x + marginGap, y + semialtezza, larghezzaSimbolo, altezzaSimbolo)
+                End Using
             Case TipoSerie.Punti
                 DisegnaSimbolo(f, CSng(x + (legendaGrafico.SpazioSimboli / 2.0)), y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
             Case TipoSerie.Linee
-                f.DrawLine(New Pen(_colPrimoPiano, _spessoreLinea), x + marginGap, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F), x + marginGap + larghezzaSimbolo, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
+                Using penna As New Pen(_colPrimoPiano, _spessoreLinea)
+                    f.DrawLine(penna, x + marginGap, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F), x + marginGap + larghezzaSimbolo, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
+                End Using
             Case TipoSerie.LineeConIndicatori
-                f.DrawLine(New Pen(_colPrimoPiano, _spessoreLinea), x + marginGap, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F), x + marginGap + larghezzaSimbolo, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
+                Using penna As New Pen(_colPrimoPiano, _spessoreLinea)
+                    f.DrawLine(penna, x + marginGap, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F), x + marginGap + larghezzaSimbolo, y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
+                End Using
                 DisegnaSimbolo(f, CSng(x + (legendaGrafico.SpazioSimboli / 2.0)), y + (legendaGrafico.AltezzaVoceLegenda(f) / 2.0F))
         End Select
 
@@ -547,6 +554,8 @@ Public Class Serie
             primoPianoSerie = System.Drawing.Color.Black
         End If
 
+        Dim pennaBordo As New Pen(primoPianoSerie, CSng(0.1 / f.DpiX))
+
         Dim larghezzaIstogramma As Single = CSng(IntervalloIstogramma)
 
         ' scala is the drawn bar width, a percentage of the spacing, and the bar is centred in its
@@ -561,7 +570,7 @@ Public Class Serie
                     Dim value As Double = punto(assY.Scala)
                     If Not assY.ReverseOrder Then
                         f.FillRectangle(pennello, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-value) * assY.ScaleFactor, scala * ass.ScaleFactor, CSng(value * assY.ScaleFactor))
-                        f.DrawRectangle(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-value) * assY.ScaleFactor, scala * ass.ScaleFactor, CSng(value) * assY.ScaleFactor)
+                        f.DrawRectangle(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-value) * assY.ScaleFactor, scala * ass.ScaleFactor, CSng(value) * assY.ScaleFactor)
                         Dim dimensioniValore As SizeF = f.MeasureString(testoValore, _stileEtichette.Carattere)
                         ' This checks whether the bar top plus the label height, converted from
                         ' pixels to axis units, would pass MaxValue. If it would, the label moves
@@ -570,7 +579,7 @@ Public Class Serie
                         DisegnaEtichetta(f, testoValore, CSng(punto.X + larghezzaIstogramma / 2.0F) * ass.ScaleFactor, CSng(-value * assY.ScaleFactor), CType(IIf(algViolata, Direzione.Down, Direzione.Center), Direzione))
                     Else
                         f.FillRectangle(pennello, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(0), scala * ass.ScaleFactor, CSng(value) * assY.ScaleFactor)
-                        f.DrawRectangle(New Pen(primoPianoSerie, CSng((0.1 / f.DpiX))), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(0), scala * ass.ScaleFactor, CSng(value) * assY.ScaleFactor)
+                        f.DrawRectangle(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(0), scala * ass.ScaleFactor, CSng(value) * assY.ScaleFactor)
                         Dim dimensioniValore As SizeF = f.MeasureString(testoValore, _stileEtichette.Carattere)
                         Dim algViolata As Boolean = punto.Y + dimensioniValore.Height / assY.ScaleFactor > assY.MaxValue
                         DisegnaEtichetta(f, testoValore, CSng(punto.X + larghezzaIstogramma / 2.0F) * ass.ScaleFactor, CSng(value * assY.ScaleFactor), CType(IIf(algViolata, Direzione.Down, Direzione.Center), Direzione))
@@ -583,21 +592,23 @@ Public Class Serie
                     Dim spessoreBordo As Integer = 2
                     If Not assY.ReverseOrder Then
                         f.FillRectangle(pennello, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-valore - spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor, scala * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
-                        f.DrawLine(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-valore - spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
-                        f.DrawLine(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(-valore - spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
+                        f.DrawLine(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(-valore - spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
+                        f.DrawLine(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(-valore - spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
 
                         DisegnaEtichetta(f, testoValore, CSng(punto.X + larghezzaIstogramma / 2.0F) * ass.ScaleFactor, CSng(-valore * assY.ScaleFactor), Direzione.Down)
                     Else
                         f.FillRectangle(pennello, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), scala * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
-                        f.DrawLine(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
-                        f.DrawLine(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
-                        f.DrawLine(New Pen(primoPianoSerie, CSng(0.1 / f.DpiX)), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
+                        f.DrawLine(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
+                        f.DrawLine(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(valore + spessoreBordo / assY.ScaleFactor) * assY.ScaleFactor)
+                        f.DrawLine(pennaBordo, CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor), CSng(punto.X + (larghezzaIstogramma - scala) / 2.0F + scala) * ass.ScaleFactor, CSng(assY.Min * assY.ScaleFactor))
                         DisegnaEtichetta(f, testoValore, CSng(punto.X + larghezzaIstogramma / 2.0F) * ass.ScaleFactor, CSng(valore * assY.ScaleFactor), Direzione.Up)
                     End If
 
                 End If
             End If
         Next
+        pennaBordo.Dispose()
+        pennello.Dispose()
     End Sub
 
     ''' <summary>
@@ -635,17 +646,21 @@ Public Class Serie
             punto2 = _datiSerie(i + 1)
             ClipSegmento(punto1, punto2, x1, y1, x2, y2)
             If _graphContext IsNot Nothing AndAlso _graphContext.IsSelected(Me) Then
-                f.DrawLine(New Pen(System.Drawing.Color.Red, 1.0F), x1, y1, x2, y2)
+                Using penna As New Pen(System.Drawing.Color.Red, 1.0F)
+                    f.DrawLine(penna, x1, y1, x2, y2)
+                End Using
             Else
-                f.DrawLine(New Pen(_colPrimoPiano, _spessoreLinea), x1, y1, x2, y2)
+                Using penna As New Pen(_colPrimoPiano, _spessoreLinea)
+                    f.DrawLine(penna, x1, y1, x2, y2)
+                End Using
             End If
         Next
     End Sub
 
     ''' <summary>
     ''' The outputs are pixel offsets from the axis origin, with Y multiplied by _segnoY. When both
-    ''' ends lie outside, no branch assigns them, so the ByRef variables keep the values the caller
-    ''' passed in.
+    ''' ends lie outside and the segment misses the axis rectangle, nothing is assigned, so the
+    ''' ByRef variables keep the values the caller passed in.
     ''' </summary>
     Private Sub ClipSegmento(ByVal punto1 As Punto, ByVal punto2 As Punto, ByRef x1 As Single, ByRef y1 As Single, ByRef x2 As Single, ByRef y2 As Single)
         Dim px1 As Double = punto1.TransfX(AsseX_Serie.Scala)
@@ -698,6 +713,29 @@ Public Class Serie
                 x1 = CSng((xSuYMin * AsseX_Serie.ScaleFactor))
                 y1 = CSng((_segnoY * yMin * AsseY_Serie.ScaleFactor))
             End If
+        Else
+            Dim dx As Double = px2 - px1
+            Dim dy As Double = py2 - py1
+            Dim p() As Double = {-dx, dx, -dy, dy}
+            Dim q() As Double = {px1 - xMin, xMax - px1, py1 - yMin, yMax - py1}
+            Dim t0 As Double = 0.0
+            Dim t1 As Double = 1.0
+            Dim visibile As Boolean = True
+            For k As Integer = 0 To 3
+                If p(k) = 0 Then
+                    If q(k) < 0 Then visibile = False
+                ElseIf p(k) < 0 Then
+                    t0 = Math.Max(t0, q(k) / p(k))
+                Else
+                    t1 = Math.Min(t1, q(k) / p(k))
+                End If
+            Next
+            If visibile AndAlso t0 < t1 Then
+                x1 = CSng(((px1 + t0 * dx) * AsseX_Serie.ScaleFactor))
+                y1 = CSng((_segnoY * (py1 + t0 * dy) * AsseY_Serie.ScaleFactor))
+                x2 = CSng(((px1 + t1 * dx) * AsseX_Serie.ScaleFactor))
+                y2 = CSng((_segnoY * (py1 + t1 * dy) * AsseY_Serie.ScaleFactor))
+            End If
         End If
     End Sub
 
@@ -725,6 +763,7 @@ Public Class Serie
                 f.FillRectangle(pennello, rect)
                 f.DrawRectangle(Pens.Black, rect.X, rect.Y, rect.Width, rect.Height)
         End Select
+        pennello.Dispose()
     End Sub
 
     ''' <summary>
