@@ -208,6 +208,9 @@ Public Class Impostazioni
         End Get
         Set(ByVal value As Single)
             If Not (DormeTo.Common.Undo.MainUndoRedo.PropertyCompare(value, _legenda_posX)) Then
+                If ModifiedData IsNot Nothing Then
+                    ModifiedData.Invoke(_parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(My.Resources.strings.Legenda_posX, 1, _parent))
+                End If
                 _legenda_posX = value
             End If
         End Set

@@ -63,6 +63,12 @@ Namespace My.Resources
             End Get
         End Property
 
+        Friend Shared ReadOnly Property Legenda_posX() As String
+            Get
+                Return ResourceManager.GetString("Legenda_posX", resourceCulture)
+            End Get
+        End Property
+
         Friend Shared ReadOnly Property Legenda_posY() As String
             Get
                 Return ResourceManager.GetString("Legenda_posY", resourceCulture)
