@@ -245,7 +245,10 @@ Public Class ContextMenu
         End If
         ' With no element, a click on the Serie parent matches no branch and opens nothing. Its
         ' children handle the series.
-        If Form IsNot Nothing Then Form.ShowDialog()
+        If Form IsNot Nothing Then
+            Form.ShowDialog()
+            Form.Dispose()
+        End If
     End Sub
     Private Sub SerieSubMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Form As FormContainer
@@ -253,6 +256,7 @@ Public Class ContextMenu
         ' The Tag is always a Serie here, because it is set for each child when the menu is built.
         Form = New FormContainer(MIt.Tag)
         Form.ShowDialog()
+        Form.Dispose()
     End Sub
     ''' <summary>
     ''' The two export items share this handler, and the sender picks the format.
