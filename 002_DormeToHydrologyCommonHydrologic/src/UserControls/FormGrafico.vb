@@ -56,6 +56,7 @@ Public Class FormGrafico
 				' order of ElencoSerie. An empty list adds no items.
 				aa(value.ElencoSerie.IndexOf(s)) = tmp
 			Next
+			Me.SeriesDropDownButton.DropDownItems.Clear()
 			Me.SeriesDropDownButton.DropDownItems.AddRange(aa)
 			' Preview, setup and print all go through this object, so Graph must be assigned
 			' before those buttons are used.
@@ -112,6 +113,7 @@ Public Class FormGrafico
 		End If
 
 		fc.ShowDialog(Me)
+		fc.Dispose()
 	End Sub
 	Private Sub MostraProprietaSerie(ByVal sender As Object, ByVal e As EventArgs)
 		Dim fc As FormContainer
@@ -119,6 +121,7 @@ Public Class FormGrafico
 
 		fc = New FormContainer(rs.Tag)
 		fc.ShowDialog()
+		fc.Dispose()
 	End Sub
 	Private Sub partial_ClosePrp(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
 
