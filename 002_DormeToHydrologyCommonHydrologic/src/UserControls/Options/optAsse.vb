@@ -26,7 +26,7 @@ Public Class optAsse
         PrimaryTickPanel.BackColor = SettingsAccess.Settings.AsseColoreTickP
         SecondaryTickCheck.Checked = SettingsAccess.Settings.AsseTickS_presenti
         SecondaryTickPanel.BackColor = SettingsAccess.Settings.AsseColoreTickS
-        SecondaryTickButton.Enabled = SecondaryTickCheck.Enabled
+        SecondaryTickButton.Enabled = SecondaryTickCheck.Checked
         ' The stored value must lie within 0 to 6, the range set in the designer, or NumericUpDown
         ' throws.
         DecimalsUpDown.Value = SettingsAccess.Settings.AsseNumDecimali
