@@ -200,7 +200,7 @@ Partial Class optLegenda
         Me.ButtonVoiceStyle.Name = "ButtonStileVoci"
         Me.ButtonVoiceStyle.Size = New System.Drawing.Size(113, 23)
         Me.ButtonVoiceStyle.TabIndex = 4
-        Me.ButtonVoiceStyle.Text = "Stile Titolo"
+        Me.ButtonVoiceStyle.Text = "Stile Voci"
         Me.ButtonVoiceStyle.UseVisualStyleBackColor = True
         '
         'ResetButton
