@@ -40,6 +40,7 @@ Public Class optSerie
         aNomiStiliTratt = System.Enum.GetNames(GetType(System.Drawing.Drawing2D.HatchStyle))
         HatchStyleComboBox.ItemHeight = 24
         iUBound = UBound(aNomiStiliTratt)
+        HatchStyleComboBox.Items.Clear()
         For i = 0 To iUBound
             HatchStyleComboBox.Items.Add(aNomiStiliTratt(i))
         Next i
@@ -65,6 +66,7 @@ Public Class optSerie
         ' tall and 32 px narrower than the row.
         Dim oHatchBrush As New System.Drawing.Drawing2D.HatchBrush(CType(aHatchStyle.GetValue(e.Index), System.Drawing.Drawing2D.HatchStyle), System.Drawing.Color.Black, System.Drawing.Color.White)
         e.Graphics.FillRectangle(oHatchBrush, rectangolo)
+        oHatchBrush.Dispose()
         e.Graphics.DrawRectangle(Pens.Black, rectangolo)
     End Sub
 
