@@ -31,6 +31,12 @@ Public Class UsrFormatoNum
 #Region " NESTED METHODS "
 
     Private Sub RefreshControls()
+        RemoveHandler DecimalsUpDown.ValueChanged, AddressOf DecimalsUpDown_ValueChanged
+        RemoveHandler VirgolaRadio.CheckedChanged, AddressOf VirgolaRadio_CheckedChanged
+        RemoveHandler TempoRadio.CheckedChanged, AddressOf VirgolaRadio_CheckedChanged
+        RemoveHandler EsponenzialeRadio.CheckedChanged, AddressOf VirgolaRadio_CheckedChanged
+        RemoveHandler RaggrCifreCheck.CheckedChanged, AddressOf RaggrCifreCheck_CheckedChanged
+
         ' With no Formato, no handler is hooked.
         If Me.Formato Is Nothing Then Return
 
@@ -47,6 +53,8 @@ Public Class UsrFormatoNum
         End Select
 
         RaggrCifreCheck.Checked = Me.Formato.UsaRaggrCifre
+        RaggrCifreCheck.Enabled = (Me.Formato.Formato = FormatoNumero.VirgolaFissa)
+        DecimalsUpDown.Enabled = (Me.Formato.Formato <> FormatoNumero.Tempo)
 
         ' Handlers are hooked only after the controls are loaded, so loading the values does not
         ' write them straight back into Formato.
