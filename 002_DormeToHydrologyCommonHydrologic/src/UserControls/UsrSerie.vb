@@ -38,6 +38,7 @@ Namespace UserControls
             Dim vArNames() As String = System.Enum.GetNames(GetType(System.Drawing.Drawing2D.HatchStyle))
             ' Items are added in the order Enum.GetNames returns them. GetValues returns the
             ' values in that same order, which keeps combo index i matched to _HStyles(i).
+            HatchStyleBox.Items.Clear()
             For i As Int32 = 0 To UBound(vArNames)
                 HatchStyleBox.Items.Add(vArNames(i))
             Next
@@ -61,6 +62,19 @@ Namespace UserControls
         Private Sub _UpdateConRoba()
             'If there aren't associated data, exit
             If _sDati Is Nothing Then Exit Sub
+
+            ' Detach the handlers so that filling the controls does not write back to the series.
+            RemoveHandler NameBox.TextChanged, AddressOf Me.NameBox_TextChanged
+            RemoveHandler HatchStyleBox.SelectedIndexChanged, AddressOf Me.ComboBoxHatchStyle_SelectedIndexChanged
+            RemoveHandler LabelsCheckBox.CheckedChanged, AddressOf Me.CheckBoxLabels_CheckedChanged
+            RemoveHandler CircleRadioButton.CheckedChanged, AddressOf Me.RadioButtonSymbol_CheckedChanged
+            RemoveHandler SquareRadioButton.CheckedChanged, AddressOf Me.RadioButtonSymbol_CheckedChanged
+            RemoveHandler IndicatorSizeUpDown.ValueChanged, AddressOf Me.NumericUpDownDimIndicatore_ValueChanged
+            RemoveHandler LineWidthUpDown.ValueChanged, AddressOf Me.NumericUpDownLineThickness_ValueChanged
+            RemoveHandler BarWidthUpDown.Scroll, AddressOf Me.NumericUpDownLarghIstogramma_Scroll
+            RemoveHandler MarkersRadio.CheckedChanged, AddressOf Me.RadioButtonType_CheckedChanged
+            RemoveHandler LinesRadio.CheckedChanged, AddressOf Me.RadioButtonType_CheckedChanged
+            RemoveHandler LinesWithMarkersRadio.CheckedChanged, AddressOf Me.RadioButtonType_CheckedChanged
 
             'Update hatchstyle controls
             Me._InitializeHStiles()
@@ -98,8 +112,8 @@ Namespace UserControls
             End If
 
             Me._UpdateGroupBoxLineaSpt()
-            ' On the first assignment these handlers are attached only after the controls are
-            ' filled, so filling them does not write back to the series through these handlers.
+            ' These handlers are attached only after the controls are filled, so filling them
+            ' does not write back to the series through these handlers.
             AddHandler NameBox.TextChanged, AddressOf Me.NameBox_TextChanged
             AddHandler HatchStyleBox.SelectedIndexChanged, AddressOf Me.ComboBoxHatchStyle_SelectedIndexChanged
             AddHandler LabelsCheckBox.CheckedChanged, AddressOf Me.CheckBoxLabels_CheckedChanged
@@ -141,6 +155,7 @@ Namespace UserControls
             ' must be repainted when either colour changes.
             anExampleBrush = New System.Drawing.Drawing2D.HatchBrush(CType(CInt(_HStyles.GetValue(e.Index)), System.Drawing.Drawing2D.HatchStyle), _sDati.ColPrimoPiano, _sDati.ColSfondo)
             e.Graphics.FillRectangle(anExampleBrush, r)
+            anExampleBrush.Dispose()
 
             'Draw rectangle
             e.Graphics.DrawRectangle(Pens.Black, r)
@@ -267,10 +282,10 @@ Namespace UserControls
 
         Private Sub RadioButtonType_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
             'If there aren't associated data, exit
-            If Not _sDati Is Nothing Then
+            If Not _sDati Is Nothing AndAlso CType(sender, RadioButton).Checked Then
                 Select Case True
-                    ' The handler does not test Checked, so it also runs for the radio being
-                    ' cleared, not only for the one being checked.
+                    ' The handler tests Checked, so it acts only for the radio being checked,
+                    ' not for the one being cleared.
                     Case sender Is MarkersRadio
                         _sDati.CambiaTipo(TipoSerie.Punti)
                     Case sender Is LinesRadio
