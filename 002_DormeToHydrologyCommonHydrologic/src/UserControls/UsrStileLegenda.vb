@@ -29,13 +29,16 @@ Public Class UsrStileLegenda
         ' handler.
         Me.LegendaCheckBox.Checked = Me.LegendaGrafico.DrawLegenda
 
+        RemoveHandler Me.LegendaCheckBox.CheckedChanged, AddressOf CheckedChanged_DrawLegenda
         AddHandler Me.LegendaCheckBox.CheckedChanged, AddressOf CheckedChanged_DrawLegenda
 
         Me.TitleCheckBox.Checked = Me.LegendaGrafico.DrawTitoloLegenda
 
+        RemoveHandler Me.TitleCheckBox.CheckedChanged, AddressOf CheckedChanged_DrawTitoloLegenda
         AddHandler Me.TitleCheckBox.CheckedChanged, AddressOf CheckedChanged_DrawTitoloLegenda
 
         Me.TitleTextBox.Text = Me.LegendaGrafico.TitoloLegenda
+        RemoveHandler Me.TitleTextBox.TextChanged, AddressOf TextChanged_TitoloLegenda
         AddHandler Me.TitleTextBox.TextChanged, AddressOf TextChanged_TitoloLegenda
 
         Me.TitleStyleDescLabel.Text = "Descr. stile" + Me.LegendaGrafico.StileTitoloLegenda.DescrizioneStile
@@ -48,15 +51,23 @@ Public Class UsrStileLegenda
         ' limits are 1 to 20 here, 15 to 60 for the line spacing, and 40 to 100 for the symbol
         ' spacing.
         Me.DeltaSpin.Value = Me.LegendaGrafico.DeltaSpostamento
+        RemoveHandler Me.DeltaSpin.ValueChanged, AddressOf ValueChanged_Delta
         AddHandler Me.DeltaSpin.ValueChanged, AddressOf ValueChanged_Delta
 
 
         Me.InterasseSpin.Value = Me.LegendaGrafico.InterasseVoceLegenda
+        RemoveHandler Me.InterasseSpin.ValueChanged, AddressOf ValueChanged_Interasse
         AddHandler Me.InterasseSpin.ValueChanged, AddressOf ValueChanged_Interasse
 
         Me.SymbolSpacingSpin.Value = Me.LegendaGrafico.SpazioSimboli
+        RemoveHandler Me.SymbolSpacingSpin.ValueChanged, AddressOf ValueChanged_SpazioSimboli
         AddHandler Me.SymbolSpacingSpin.ValueChanged, AddressOf ValueChanged_SpazioSimboli
 
+        RemoveHandler Me.UpButton.Click, AddressOf Click_CambiaPosizione
+        RemoveHandler Me.CenterButton.Click, AddressOf Click_CambiaPosizione
+        RemoveHandler Me.LeftButton.Click, AddressOf Click_CambiaPosizione
+        RemoveHandler Me.DownButton.Click, AddressOf Click_CambiaPosizione
+        RemoveHandler Me.RightButton.Click, AddressOf Click_CambiaPosizione
         AddHandler Me.UpButton.Click, AddressOf Click_CambiaPosizione
         AddHandler Me.CenterButton.Click, AddressOf Click_CambiaPosizione
         AddHandler Me.LeftButton.Click, AddressOf Click_CambiaPosizione
