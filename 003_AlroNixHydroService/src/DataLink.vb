@@ -121,8 +121,11 @@ Public Class DataLink
         _idUtente = cryptoData.IdUtente
         _userID = cryptoData.UserID
         _password = cryptoData.Password
-        _accountValido = ws.IsAccountValido(_userID, _password)
-        Common.WaitTask.Wait.HideWait(myThread, "Pronto")
+        Try
+          _accountValido = ws.IsAccountValido(_userID, _password)
+        Finally
+          Common.WaitTask.Wait.HideWait(myThread, "Pronto")
+        End Try
       Else
 
         Common.WaitTask.Wait.HideWait(myThread, "Pronto")
@@ -150,6 +153,7 @@ Public Class DataLink
                             My.Settings.AppName, MessageBoxButtons.OK, MessageBoxIcon.Stop)
           End If
         End If
+        creds.Dispose()
 
       End If
 
