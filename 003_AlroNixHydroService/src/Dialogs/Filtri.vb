@@ -64,9 +64,9 @@ Namespace Dialogs
         ''' Chiude la Form. La proprietà DialogResult viene impostata su "OK". I valori sono validati esternamente.
         ''' </summary>
         Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-            ' Empty text throws FormatException, and a value beyond Int32 throws
-            ' OverflowException.
-            _quota = Convert.ToInt32(TextBoxQuota.Text)
+            ' Empty text, or a value beyond Int32, keeps the previous quota.
+            Dim q As Integer
+            If Integer.TryParse(TextBoxQuota.Text, q) Then _quota = q
             ' On a modal form this closes the dialog.
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End Sub
@@ -75,7 +75,8 @@ Namespace Dialogs
         ''' Notifica l'applicazione dei filtri.
         ''' </summary>
         Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-            _quota = Convert.ToInt32(TextBoxQuota.Text)
+            Dim q As Integer
+            If Integer.TryParse(TextBoxQuota.Text, q) Then _quota = q
             ' The dialog stays open; handlers read Quota and the bound criteria.
             RaiseEvent UpdateSearch(Me, EventArgs.Empty)
         End Sub
