@@ -45,7 +45,7 @@ Public Class SelezionePluviografi : Inherits List(Of Pluviografo)
         With dlg
             .Filter = "Dati stazioni di misura (*.szn)|*.szn"
             .Title = "Apri dati stazioni"
-            .Multiselect = True
+            .Multiselect = False
             .InitialDirectory = My.Computer.FileSystem.SpecialDirectories.Desktop
         End With
 
