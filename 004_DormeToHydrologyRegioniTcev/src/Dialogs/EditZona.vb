@@ -255,12 +255,13 @@ Public Class EditZona
                                                                MessageBoxIcon.Question,
                                                                MessageBoxDefaultButton.Button1)
                 If risposta = DialogResult.Yes Then
-                    ' ListView1 has MultiSelect off, so index 0 is the only selection. The row
-                    ' goes only if the zone accepted the removal.
+                    ' ListView1 has MultiSelect off, so index 0 is the only selection. The list
+                    ' is rebuilt only if the zone accepted the removal.
                     durata = CInt(ListView1.SelectedItems(0).Tag)
 
                     If m_Zona.RemoveParameters(durata) Then
-                        ListView1.SelectedItems(0).Remove()
+                        ListView1.Items.Clear()
+                        RiempiParametri()
                     End If
                 End If
             End If
@@ -301,6 +302,7 @@ Public Class EditZona
 
             dlg = New EditSottozona(nuova)
             dlg.ShowDialog(Me)
+            dlg.Dispose()
 
             ' Rebuilt after the dialog so the list shows the name set there.
             RiempiSottozone()
@@ -402,6 +404,7 @@ Public Class EditZona
     Private Sub ModificaSottozona(ByVal sz As Sottozona)
         Dim dlg As New EditSottozona(sz)
         dlg.ShowDialog(Me)
+        dlg.Dispose()
 
         RiempiSottozone() 'Annidamento routine di inserimento dati in lista
         SelezionaSottozona(sz) 'Selezione della Sottozona inserita
@@ -414,6 +417,7 @@ Public Class EditZona
     Private Sub Button2_Click(ByVal sender As Object, ByVal e As EventArgs) Handles Button2.Click
         Dim dlg As New Mappa(m_Zona)
         dlg.ShowDialog(Me)
+        dlg.Dispose()
     End Sub
 
 End Class
