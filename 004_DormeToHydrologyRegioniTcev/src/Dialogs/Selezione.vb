@@ -104,8 +104,8 @@ Public Class Selezione
             OkButton.Enabled = (Not Double.IsNaN(_l1))
         End If
 
-        ' The box is enabled only when this zone has both values for duration 0.
-        SingleDurationCheck.Enabled = ((Not Double.IsNaN(Zona(0))) AndAlso (Not Double.IsNaN(Zona.Ts(0))))
+        ' The box is enabled when this zone has both values for duration 0, or while it is checked.
+        SingleDurationCheck.Enabled = SingleDurationCheck.Checked OrElse ((Not Double.IsNaN(Zona(0))) AndAlso (Not Double.IsNaN(Zona.Ts(0))))
 
     End Sub
 
@@ -118,8 +118,9 @@ Public Class Selezione
 
         Me.L1Input.Text = (_l1.ToString(Helper.StringaFormato(5), Me.nfi))
 
-        Me.OkButton.Enabled = (Not Double.IsNaN(_l1))
-        Me.SingleDurationCheck.Enabled = (Not Double.IsNaN(Sottozona(0)))
+        Me.OkButton.Enabled = (Not Double.IsNaN(_ls)) AndAlso (Not Double.IsNaN(_ts)) AndAlso (Not Double.IsNaN(_l1))
+        Dim zonaSel As Zona = CType(Me.ZonaCombo.SelectedItem, Zona)
+        Me.SingleDurationCheck.Enabled = Me.SingleDurationCheck.Checked OrElse ((Not Double.IsNaN(zonaSel(0))) AndAlso (Not Double.IsNaN(zonaSel.Ts(0))) AndAlso (Not Double.IsNaN(Sottozona(0))))
 
     End Sub
 
