@@ -79,7 +79,7 @@ Public Class Regioni
 
 #Region " Methods "
     Friend Function Save() As Boolean
-        Using fs As Stream = File.Open(Percorso, FileMode.OpenOrCreate, FileAccess.Write, FileShare.None)
+        Using fs As Stream = File.Open(Percorso, FileMode.Create, FileAccess.Write, FileShare.None)
             Try
                 Dim formatter As New BinaryFormatter
 
