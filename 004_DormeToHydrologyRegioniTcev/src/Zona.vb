@@ -223,8 +223,10 @@ Public Class Zona
         Af.Title = "Import bitmap"
         ' The map changes only on OK; cancelling keeps the current map.
         If Af.ShowDialog = DialogResult.OK Then
-            Dim bmp = New Bitmap(Af.FileName)
+            Dim bmp = New Bitmap(New IO.MemoryStream(IO.File.ReadAllBytes(Af.FileName)))
+            Dim old = _mappa
             _mappa = bmp
+            If old IsNot Nothing Then old.Dispose()
         End If
     End Sub
 
@@ -233,8 +235,10 @@ Public Class Zona
         Af.Filter = My.DormeTo_Hydrology_RegioniTcev.My.Resources.RegioniTcev.strListaMetafile
         Af.Title = "Import metafile"
         If Af.ShowDialog = DialogResult.OK Then
-            Dim mf = New Metafile(Af.FileName)
+            Dim mf = New Metafile(New IO.MemoryStream(IO.File.ReadAllBytes(Af.FileName)))
+            Dim old = _mappa
             _mappa = mf
+            If old IsNot Nothing Then old.Dispose()
         End If
     End Sub
 
