@@ -67,7 +67,12 @@ Public Class Options
     Private Sub TreeView1_AfterSelect(sender As Object, e As System.Windows.Forms.TreeViewEventArgs) Handles TreeView1.AfterSelect
         ' Only one page is hosted at a time; the previous page is removed before the new one is
         ' added.
+        Dim previous(PanelOpt.Controls.Count - 1) As Control
+        PanelOpt.Controls.CopyTo(previous, 0)
         PanelOpt.Controls.Clear()
+        For Each pc As Control In previous
+            pc.Dispose()
+        Next
         Dim u As UserControl = Nothing
         Select Case e.Node.Name
             Case "gen"
