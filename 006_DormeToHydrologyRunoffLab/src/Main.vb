@@ -14,7 +14,7 @@ Public Class Main
     ''' </summary>
     Friend ReadOnly Property ActiveIControl() As Runoff.UserControls.ICtrl
         Get
-            If TypeOf MainPanel.Controls(0) Is Runoff.UserControls.ICtrl Then
+            If MainPanel.Controls.Count > 0 AndAlso TypeOf MainPanel.Controls(0) Is Runoff.UserControls.ICtrl Then
                 Return MainPanel.Controls(0)
             End If
             Return Nothing
