@@ -249,9 +249,9 @@ Partial Class CollectionUser
         '
         'ToolStripButtonGriglia
         '
-        Me.ToolStripButtonGriglia.Checked = My.MySettings.Default.ShowListViewGridLines
         Me.ToolStripButtonGriglia.CheckOnClick = True
         Me.ToolStripButtonGriglia.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.ToolStripButtonGriglia.Checked = My.MySettings.Default.ShowListViewGridLines
         Me.ToolStripButtonGriglia.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
         Me.ToolStripButtonGriglia.Image = My.Resources.Resources.grid
         Me.ToolStripButtonGriglia.ImageTransparentColor = System.Drawing.Color.Magenta
