@@ -233,7 +233,7 @@ Namespace UserControls
                                     )
             End If
             'inserisci il separatore SOLO se ci sta davvero
-            If Not _nav.ActiveCollectionType = 0 AndAlso Me._nav.ActiveProject(Me._nav.ObjectSelected) > 0 Then
+            If Not _nav.ActiveCollectionType = 0 AndAlso _nav.IsCollectionNodeSelected AndAlso Me._nav.ActiveProject(Me._nav.ObjectSelected) > 0 Then
                 ' This separator goes in only under the same condition that later adds
                 ' RimuoviTutto, so no separator is left dangling after the add or paste items.
                 _menu.Items.Add(sep2)
