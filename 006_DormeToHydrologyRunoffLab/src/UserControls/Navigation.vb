@@ -451,6 +451,7 @@ Namespace UserControls
             For Each n As TreeNode In _selNode
                 n.ForeColor = Color.Black
             Next
+            _selNode.Clear()
         End Sub
 
         Private Sub CambiaRifOggetti(ByVal sender As Object, ByVal e As EventArgs)
@@ -1134,6 +1135,7 @@ Namespace UserControls
                     Return -1
                 End If
             End If
+            Return -1
         End Function
 
         Private Sub NodeUpToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NodeUpToolStripButton.Click, NodeDownToolStripButton.Click
