@@ -155,6 +155,7 @@ Public Class CombinazioneCurve
         For Each p As Punto In nuoviPunti
           puntiTemp.Add(p)
         Next
+        If puntiTemp.Count = 0 Then Exit For
       End If
     Next
     For Each p As Punto In puntiTemp
@@ -274,7 +275,7 @@ Public Class CombinazioneCurve
       rep.AddCell(curva.Curva.NomeGenerico, 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
       rep.AddCell(curva.Peso.ToString(), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
       rep.AddCell(rep.NumberToString(curva.Curva.a, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-      rep.AddCell(rep.NumberToString(curva.Curva.n, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+      rep.AddCell(rep.NumberToString(curva.Curva.n, ccg.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
     Next
     rep.AddTable()
 
@@ -287,7 +288,7 @@ Public Class CombinazioneCurve
     rep.AddCell(Testi.Leggi(1423), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
     rep.EndTableHeader()
     rep.AddCell(rep.NumberToString(a, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-    rep.AddCell(rep.NumberToString(n, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+    rep.AddCell(rep.NumberToString(n, ccg.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
     rep.AddCell(Common.GraphFormula.CurvaPioggiaToImage(Me), 16, 1, 1, 1, TextAlignment.Center)
     rep.AddTable()
     rep.AddSpace(2)
