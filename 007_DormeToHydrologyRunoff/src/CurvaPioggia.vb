@@ -259,10 +259,14 @@ Public Class CurvaPioggia
         ' even, so 0.25 h becomes 15 min and 1.004 h becomes 60 min.
         Dim p As New Punto(CInt(durata * 60), altezza)
 
-        ' Compares against the stored hours, which are minutes / 60, using exact Double
-        ' equality.
+        If p.DurataMinuti <= 0 OrElse altezza <= 0 Then
+            If CurvaPioggiaErrore IsNot Nothing Then CurvaPioggiaErrore.Invoke(Me, New CurvaPioggiaErroreEventArgs("Can't add non-positive value"))
+            Return False
+        End If
+
+        ' Compares against the stored whole minutes.
         For Each p2 In _puntiCurva
-            If p2.Durata = durata Then
+            If p2.DurataMinuti = p.DurataMinuti Then
                 If CurvaPioggiaPuntoNonAggiunto IsNot Nothing Then CurvaPioggiaPuntoNonAggiunto.Invoke(Me, New CurvaPioggiaErroreEventArgs("Punto di tempo uguale presente nell'insieme"))
                 Return False
             End If
@@ -556,7 +560,7 @@ Public Class CurvaPioggia
             Dim cp As CurvaPioggia = el
 
             ' Only a, n and the point count are compared, not the individual points.
-            If cp.a <> a OrElse cp.n <> n OrElse cp.NumeroPunti <> NumeroPunti Then
+            If Not cp.a.Equals(a) OrElse Not cp.n.Equals(n) OrElse cp.NumeroPunti <> NumeroPunti Then
                 Return False
             End If
 
@@ -658,7 +662,7 @@ Public Class CurvaPioggia
         rep.EndTableHeader()
 
         rep.AddCell(rep.NumberToString(a, My.Settings.nbDecA), 9, StileCarattere.Normal, TextAlignment.Center, False, 1, 1, 1)
-        rep.AddCell(rep.NumberToString(n, My.Settings.nbDecA), 9, StileCarattere.Normal, TextAlignment.Center, False, 1, 1, 1)
+        rep.AddCell(rep.NumberToString(n, My.Settings.nbDecN), 9, StileCarattere.Normal, TextAlignment.Center, False, 1, 1, 1)
         rep.AddCell(rep.NumberToString(r, My.Settings.nbDecA), 9, StileCarattere.Normal, TextAlignment.Center, False, 1, 1, 1)
         rep.AddCell(Common.GraphFormula.CurvaPioggiaToImage(Me), 16, 1.0F, 1, 1, TextAlignment.Center)
         rep.AddTable()
