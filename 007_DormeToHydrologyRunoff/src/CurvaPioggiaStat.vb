@@ -222,7 +222,7 @@ Imports System.Threading
 
         ' When dependencies are included, the analysis report comes first, followed by a page
         ' break.
-        If includiDip Then
+        If includiDip AndAlso Me._elabPioggia IsNot Nothing Then
             Me._elabPioggia.GenerateReport(rep, includiDip, addGraph, theoryRef, False)
             rep.NewPage()
         End If
@@ -249,7 +249,7 @@ Imports System.Threading
         rep.AddParagraph()
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase("Serie:", 10, StileCarattere.Bold)
-        rep.AddPhrase(Me._elabPioggia.Nome, 11)
+        rep.AddPhrase(If(Me._elabPioggia IsNot Nothing, Me._elabPioggia.Nome, String.Empty), 11)
         rep.AddParagraph()
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase("Tempo di ritorno pari a ", 10, StileCarattere.Bold)
@@ -294,7 +294,7 @@ Imports System.Threading
         rep.AddCell("Coefficiente di determinazione R^2 della serie", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
         rep.EndTableHeader()
         rep.AddCell(rep.NumberToString(Me.a, Common.modGeneral.GeneralVariables.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
-        rep.AddCell(rep.NumberToString(Me.n, Common.modGeneral.GeneralVariables.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
+        rep.AddCell(rep.NumberToString(Me.n, Common.modGeneral.GeneralVariables.nbDecN), 9, StileCarattere.Regular, TextAlignment.Center)
         rep.AddCell(rep.NumberToString(Me.r, Common.modGeneral.GeneralVariables.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
         rep.AddCell(CType(Common.GraphFormula.CurvaPioggiaToImage(Me), System.Drawing.Image), 16, 1.0F, 1, 1, TextAlignment.Center)
         rep.AddTable()
