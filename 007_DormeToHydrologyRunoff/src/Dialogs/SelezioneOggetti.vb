@@ -62,6 +62,12 @@ Namespace Dialogs
 
         End Sub
 
+        Private Sub SelezioneOggetti_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Disposed
+
+            If _form IsNot Nothing AndAlso Not _form.IsDisposed Then _form.Dispose()
+
+        End Sub
+
         Private Sub ListBox1_DoubleClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListBox1.DoubleClick
 
             OK_Button.PerformClick()
