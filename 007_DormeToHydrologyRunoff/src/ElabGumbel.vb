@@ -657,7 +657,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
         Next
         rep.EndTableHeader()
         For i As Integer = 0 To rit.Length - 1
-            rep.AddCell(rit(i).ToString + System.Text.Encoding.ASCII.GetChars(New Byte() {173}), 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+            rep.AddCell(rit(i).ToString + System.Text.Encoding.GetEncoding(28591).GetChars(New Byte() {173}), 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
             For Each elab As StatisticaGumbel In _elaborazioni
                 If elab.IsCalcolato Then
                     ' This gives the quantile of this duration for the return period of the row.
