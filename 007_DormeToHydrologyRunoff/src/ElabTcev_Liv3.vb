@@ -457,7 +457,7 @@ Public Class ElabTcev_Liv3
         Next
         rep.AddCell("Note", 3, StileCarattere.Standard, TextAlignment.Left, True, 1, _elaborazioni.Count + 1, 1)
         rep.AddCell("Stazioni elaborate", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count + 1, 1)
-        rep.AddCell("Lambda 1 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Theta 1 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
                 rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
