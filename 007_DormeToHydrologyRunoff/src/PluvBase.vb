@@ -186,7 +186,7 @@ Public MustInherit Class PluvBase
     ''' </summary>
     Friend Overridable Function CheckDati() As Boolean
         Dim out As Boolean = False
-        If Double.IsNaN(Durata) OrElse Double.IsNaN(Intervallo) Then
+        If Double.IsNaN(Durata) OrElse Double.IsNaN(Intervallo) OrElse Intervallo <= 0 Then
             If PluviogrammaErrore(False) IsNot Nothing Then PluviogrammaErrore(False).Invoke(Me, New RunoffEventArgs.PluviogrammaErroreEventArgs(Enums.ErroriPluviogramma.ParametroNonDefinito, My.Resources.Resources.bdy))
         Else
             ' The interval is in seconds and the duration in minutes. For example, a 120 min
