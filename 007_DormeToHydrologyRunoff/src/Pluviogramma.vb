@@ -582,8 +582,8 @@ jump:
 		' ReportStarted runs only for the main report, and the returned thread is handed back
 		' to ReportCreated at the end.
 		If isMainReport Then myThread = DormeTo.Common.Report.Helper.ReportStarted()
-		' Including dependencies reads _pioggia, so a curve must be assigned.
-		If includiDip Then
+		' Dependencies are included only when a curve is assigned.
+		If includiDip AndAlso _pioggia IsNot Nothing Then
 			_pioggia.GenerateReport(rep, includiDip, addGraph, theoryRef, False)
 			rep.NewPage()
 		End If
@@ -604,7 +604,7 @@ jump:
 		rep.AddParagraph()
 		rep.CreateParagraph(TextAlignment.Left)
 		rep.AddPhrase("Curva di pioggia: ", 10, StileCarattere.Grassetto)
-		rep.AddPhrase(_pioggia.Nome, 11, StileCarattere.Normale)
+		rep.AddPhrase(If(_pioggia Is Nothing, String.Empty, _pioggia.Nome), 11, StileCarattere.Normale)
 		rep.AddParagraph()
 		rep.CreateParagraph(TextAlignment.Left)
 		rep.AddPhrase("Tempo di durata: ", 10, StileCarattere.Grassetto)
@@ -629,17 +629,19 @@ jump:
 			rep.AddParagraph()
 		End If
 		rep.AddSpace(2)
-		rep.AddParagraph("Coefficienti della curva di possibilità climatica:", StileTesto.Titolo4, TextAlignment.Left)
-		rep.CreateTable(3, 85.0F, 0.0F, 2.0F, 2.0F, 20.0F, 20.0F, 40.0F)
-		rep.AddCell("Coefficienti", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 2, 1)
-		rep.AddCell("Curva di pioggia", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 2)
-		rep.AddCell("a", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-		rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-		rep.EndTableHeader()
-		rep.AddCell(rep.NumberToString(_pioggia.a, Impostazioni.nbDecA), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
-		rep.AddCell(rep.NumberToString(_pioggia.n, Impostazioni.nbDecA), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
-		rep.AddCell(GraphFormula.CurvaPioggiaToImage(_pioggia), 16, 1.0F, 1, 1, TextAlignment.Center)
-		rep.AddTable()
+		If _pioggia IsNot Nothing Then
+			rep.AddParagraph("Coefficienti della curva di possibilità climatica:", StileTesto.Titolo4, TextAlignment.Left)
+			rep.CreateTable(3, 85.0F, 0.0F, 2.0F, 2.0F, 20.0F, 20.0F, 40.0F)
+			rep.AddCell("Coefficienti", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 2, 1)
+			rep.AddCell("Curva di pioggia", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 2)
+			rep.AddCell("a", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
+			rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
+			rep.EndTableHeader()
+			rep.AddCell(rep.NumberToString(_pioggia.a, Impostazioni.nbDecA), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString(_pioggia.n, Impostazioni.nbDecN), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(GraphFormula.CurvaPioggiaToImage(_pioggia), 16, 1.0F, 1, 1, TextAlignment.Center)
+			rep.AddTable()
+		End If
 		rep.AddSpace(2)
 		rep.AddParagraph("Valori calcolati del Pluviogramma:", StileTesto.Titolo4, TextAlignment.Left)
 		rep.CreateTable(6, 85.0F, 0.0F, 2.0F, 2.0F, 10.0F, 16.0F, 16.0F, 16.0F, 16.0F, 26.0F)
