@@ -627,8 +627,8 @@ Partial Public MustInherit Class RunoffBase
         _impGrafico.TracciaTitoloY2 = My.Settings.gr_idr_titolo_presente_assey2
         _impGrafico.TracciaEtichetteY2 = My.Settings.gr_idr_etichette_presenti_assey2
         _impGrafico.Serie1Label = My.Settings.gr_idr_serie1_label
-        _impGrafico.Serie2Label = My.Settings.gr_idr_serie1_label
-        _impGrafico.Serie3Label = My.Settings.gr_idr_serie1_label
+        _impGrafico.Serie2Label = My.Settings.gr_idr_serie2_label
+        _impGrafico.Serie3Label = My.Settings.gr_idr_serie3_label
         MainUndoRedo.AddToHistory = historyAdd
     End Sub
     ''' <summary>
@@ -690,7 +690,7 @@ Partial Public MustInherit Class RunoffBase
             ' A fresh AddressOf delegate still removes the earlier one, because Delegate.Remove
             ' matches on target and method rather than instance.
             _pioggia.PluviogrammaCalcolato(rimuovi) = New GenericEventDelegate(AddressOf Pioggia_PluviogrammaCalcolato)
-            _pioggia(rimuovi) = New PluviogrammaErroreDelegate(AddressOf Pioggia_PluviogrammaErrore)
+            _pioggia.PluviogrammaErrore(rimuovi) = New PluviogrammaErroreDelegate(AddressOf Pioggia_PluviogrammaErrore)
         End If
     End Sub
     ''' <summary>
