@@ -49,6 +49,7 @@ Namespace UserControls
                 Return _curvasel
             End Get
             Set(value As CombinazioneCurve)
+                UpdateValuesControl(True)
                 _curvasel = value
                 UpdateControl()
             End Set
@@ -105,6 +106,7 @@ Namespace UserControls
 
         Private Sub CombCurveUser_Disposed(sender As Object, e As EventArgs) Handles Me.Disposed
             UpdateValuesControl(True)
+            _formgraf.Dispose()
         End Sub
 
         ''' <summary>
@@ -146,8 +148,9 @@ Namespace UserControls
             End If
             ' Reached only when the sender is neither Dec. button.
             If frm Is Nothing Then Exit Sub
-            frm.ShowDialog(Me)
-            If frm.DialogResult = Windows.Forms.DialogResult.OK Then
+            Dim risultato As DialogResult = frm.ShowDialog(Me)
+            frm.Dispose()
+            If risultato = Windows.Forms.DialogResult.OK Then
                 If sender Is DecAButton Then
                     ' A value that is not computed keeps its previous text; otherwise it is
                     ' rewritten with the digit count now stored in ccg.
@@ -209,7 +212,6 @@ Namespace UserControls
             Dim puntilista As ListViewItem
             Dim sub1 As ListViewItem.ListViewSubItem
             ListView1.Items.Clear()
-            _changedcurva()
             For Each puntoserie As CurvaPonderata In _curvasel.Serie
                 ' Position is 1-based. If the same entry appears twice, both rows show its first
                 ' position.
@@ -234,6 +236,7 @@ Namespace UserControls
                 puntilista.SubItems.Add(sub1)
                 ListView1.Items.Add(puntilista)
             Next
+            _changedcurva()
         End Sub
 
         Private Sub BttRimuoviPunto_Click(sender As Object, e As EventArgs) Handles DeleteToolStripButton.Click
@@ -308,6 +311,7 @@ Namespace UserControls
                 _curvasel.SetInsiemeCurve(frmSelezioneMultipla.Selezione)
                 ListView1Refill()
             End If
+            frmSelezioneMultipla.Dispose()
         End Sub
 
         Private Sub CalcolaPesoButton_Click(sender As Object, e As EventArgs) Handles CalcolaPesoButton.Click
@@ -336,10 +340,12 @@ Namespace UserControls
             ' drawing uses the defaults.
             _curvasel.ImpostazioniGrafico.Reset()
             _curvasel.SetImpostazioniGrafico()
+            _formgraf.Dispose()
             CreateForm()
             If ccg.MostraAvvisoRipristinoGrafico Then
                 frmNotificaConferma = New ConfermaImpGrafico
                 frmNotificaConferma.ShowDialog(Me)
+                frmNotificaConferma.Dispose()
             End If
         End Sub
 
