@@ -31,6 +31,7 @@ Public Class PioggiaStatUser
             Return curvaPioggiaField
         End Get
         Set(ByVal value As CurvaPioggiaStat)
+            SetCurvaPioggiaCalcolatoProperty(True)
             curvaPioggiaField = value
 
             ScriviTestoUser()
@@ -266,7 +267,7 @@ Public Class PioggiaStatUser
                 menuItemGumbel.Tag = ela
                 ' Each series' chart settings are linked to the curve's undo reference.
                 curvaPioggiaField.UndoReference.LinkToUndoMethod(CType(ela.ImpostazioniGrafico, IRecordable))
-                Dim accept As Boolean
+                Dim accept As Boolean = False
                 If TypeOf (ela) Is StatisticaGumbel Then
                     accept = CType(ela, StatisticaGumbel).IsCalcolato
                 ElseIf TypeOf (ela) Is StatisticaTcev Then
@@ -308,6 +309,7 @@ Public Class PioggiaStatUser
             curvaPioggiaField.ElabPioggia = CType(SelOggetto.Selezione, IElaborazione)
             RaiseEvent ChangeRef(curvaPioggiaField.ElabPioggia, EventArgs.Empty)
         End If
+        SelOggetto.Dispose()
     End Sub
     ''' <summary>
     ''' ChangeRef is raised with Nothing to signal that the link was removed.
@@ -445,6 +447,7 @@ Public Class PioggiaStatUser
                     Me.TextBoxR.Text = curvaPioggiaField.r.ToString(Helper.StringaFormato(My.Settings.nbDecR), nfi)
                 End If
             End If
+            Finestra.Dispose()
         End If
     End Sub
     ''' <summary>
@@ -455,10 +458,12 @@ Public Class PioggiaStatUser
         Handles RipristinaImpostazioniToolStripMenuItem.Click
         curvaPioggiaField.ImpostazioniGrafico.Reset()
         curvaPioggiaField.SetImpostazioniGrafico()
+        formGrafico.Dispose()
         CreaFormGrafico()
         If My.Settings.MostraAvvisoRipristinoGrafico = True Then
             Dim conferma As New ConfermaImpGrafico
             conferma.ShowDialog(Me)
+            conferma.Dispose()
         End If
     End Sub
 #End Region
