@@ -305,7 +305,7 @@ Partial Class SerieOsservUser
         Me.RadioButton24h.Size = New System.Drawing.Size(55, 17)
         Me.RadioButton24h.TabIndex = 0
         Me.RadioButton24h.TabStop = True
-        Me.RadioButton24h.Text = "3 h"
+        Me.RadioButton24h.Text = "24 h"
         Me.RadioButton24h.UseVisualStyleBackColor = True
         '
         'RadioButton12h
