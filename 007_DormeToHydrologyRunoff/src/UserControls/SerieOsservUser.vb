@@ -191,6 +191,7 @@ Public Class SerieOsservUser
 
     Private Sub SerieOsservUser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         DurataUnitControl(True)
+        formGraf.Dispose()
 
     End Sub
 
@@ -329,12 +330,14 @@ Public Class SerieOsservUser
         serieOsserv.LoadDefaultSettings()
         ' A new FormGrafico and Grafico replace the current ones, so the next Graph click draws
         ' with the reset settings.
+        formGraf.Dispose()
         InizializzaGrafico()
 
         If Globali.ImpostazioniGenerali.MostraAvvisoRipristinoGrafico Then
 
-            Dim conferma As New ConfermaImpGrafico
-            conferma.ShowDialog(Me)
+            Using conferma As New ConfermaImpGrafico
+                conferma.ShowDialog(Me)
+            End Using
 
         End If
     End Sub
