@@ -95,12 +95,14 @@ Public Class StatGumbelUser
     Private Sub Undo(ByVal sender As System.Object, ByVal e As System.EventArgs) _
         Handles Me.Disposed
         AggiornaGrafico(True)
+        frmgrafico.Dispose()
     End Sub
 
     Private Sub Calcolo(ByVal Sender As System.Object, ByVal E As System.EventArgs) _
                                Handles CalcoliToolStripButton.Click
         Dim calc As New Dialogs.CalcoliStat(tcev0)
         calc.ShowDialog(Me)
+        calc.Dispose()
     End Sub
     Private Sub Grafico(ByVal Sender As System.Object, ByVal E As System.EventArgs) _
                             Handles GraficoToolStripButton.ButtonClick
@@ -119,11 +121,13 @@ Public Class StatGumbelUser
         _Stat.ImpostazioniGrafico.Reset()
         _Stat.InizializzaImpostazioni()
         ' Replaces frmgrafico and _grafico, so later Grafico clicks plot into a new window.
+        frmgrafico.Dispose()
         GrafAn()
 
         If My.Settings.MostraAvvisoRipristinoGrafico Then
             Dim c As New ConfermaImpGrafico
             c.ShowDialog(Me)
+            c.Dispose()
         End If
     End Sub
     Private Sub HelpToolStripButton_Click(ByVal sender As Object, ByVal e As EventArgs) _
