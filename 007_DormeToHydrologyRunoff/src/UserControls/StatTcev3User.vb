@@ -52,6 +52,7 @@ Public Class StatTcev3User
 
     Private Sub StatTcev3User_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Calculate(True)
+        formGrafico.Dispose()
     End Sub
 
     Private Sub AggiornaTextBox()
@@ -128,6 +129,7 @@ Public Class StatTcev3User
         ElseIf sender Is CalcoliToolStripButton Then
             Dim dialogCalc As New DormeTo.Hydrology.Runoff.Dialogs.CalcoliStat(_calc)
             dialogCalc.ShowDialog(Me)
+            dialogCalc.Dispose()
         ElseIf sender Is GraficoToolStripButton Then
             formGrafico.PanelGrafico.Hide()
             statTcev3.Plot(grafico)
@@ -144,9 +146,9 @@ Public Class StatTcev3User
 
         Me.RicalcolaToolStripButton.Enabled = Not statoEditText
 
-        Me.CalcoliToolStripButton.Enabled = Not statoEditText
+        Me.CalcoliToolStripButton.Enabled = Not statoEditText AndAlso statTcev3.IsCalcolato
 
-        Me.GraficoToolStripButton.Enabled = Not statoEditText
+        Me.GraficoToolStripButton.Enabled = Not statoEditText AndAlso statTcev3.IsCalcolato
 
         ' Livello_0 series can never be edited, so Confirm, Cancel and Edit stay disabled for
         ' them.
@@ -201,12 +203,14 @@ Public Class StatTcev3User
                 TsTextBox.Text = Ts.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
                 LabelDescrParametri.Text = statTcev3.DescrReg
             End If
+            d.Dispose()
         Else
             Dim n As System.Windows.Forms.DialogResult
             n = System.Windows.Forms.MessageBox.Show("Non ci sono Dati delle Taratura" + Environment.NewLine + "Si vuole eseguire tarature ora?", "Attenzione", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
             If n = System.Windows.Forms.DialogResult.Yes Then
                 Dim d As New DormeTo.Hydrology.RegioniTcev.Dialogs.RgnManager
                 d.ShowDialog(Me)
+                d.Dispose()
             End If
         End If
     End Sub
@@ -228,11 +232,13 @@ Public Class StatTcev3User
         statTcev3.ImpostaDefaultGrafico()
         ' Builds a new chart form with the reset settings. The next Grafico click shows this new
         ' form.
+        formGrafico.Dispose()
         InizializzaGrafico()
         Dim dialogo As ConfermaImpGrafico
         If Configurazione.MostraAvvisoRipristinoGrafico Then
             dialogo = New ConfermaImpGrafico
             dialogo.ShowDialog(Me)
+            dialogo.Dispose()
         End If
     End Sub
 
