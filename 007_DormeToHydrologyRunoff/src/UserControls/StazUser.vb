@@ -68,6 +68,7 @@ Public Class StazUser
 
     Private Sub StazUser_Disposed(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Disposed
         Me.RaisePModifica(True)
+        Me.StaccaNomiSerie()
     End Sub
 
     Public Sub SetStartTab(ByVal guidRef As Guid)
@@ -172,6 +173,7 @@ Public Class StazUser
         Dim sr As SerieOsservazioni = sender
         Dim tb As TabPage = Me.CercaTabPage(sr)
         Me.TabControl1.TabPages.Remove(tb)
+        sr.NomeChanged(True) = AddressOf Me.SerieNomeCambiato
         Me._stz.RemoveSerie(sr)
     End Sub
 
@@ -183,6 +185,13 @@ Public Class StazUser
                 tb.Text = s.Nome
             End If
         End If
+    End Sub
+
+    Private Sub StaccaNomiSerie()
+        If Me._stz Is Nothing Then Return
+        For Each ss As SerieOsservazioni In Me._stz.SerieDati
+            ss.NomeChanged(True) = AddressOf Me.SerieNomeCambiato
+        Next
     End Sub
 
     ''' <summary>
@@ -241,6 +250,7 @@ Public Class StazUser
 
     Private Sub ToolStripButtonRemoveAllSerie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveAllToolStripButton.Click
         ' The station's series are removed first, then the tabs that showed them.
+        Me.StaccaNomiSerie()
         Me._stz.RemoveAll()
         Me.TabControl1.TabPages.Clear()
     End Sub
