@@ -319,7 +319,7 @@ Partial Class Tcev3User
         Me.RadioButton05m.Size = New System.Drawing.Size(50, 17)
         Me.RadioButton05m.TabIndex = 0
         Me.RadioButton05m.TabStop = True
-        Me.RadioButton05m.Text = "30 min"
+        Me.RadioButton05m.Text = "5 mins"
         Me.RadioButton05m.UseVisualStyleBackColor = True
         '
         'DurataNumericUpDown
