@@ -137,9 +137,11 @@ Public Class TextInput
     End Sub
 
     Private Sub TextInput_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
-        Dim f As New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 18, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
-        Dim b As New System.Drawing.SolidBrush(System.Drawing.Color.WhiteSmoke)
-        e.Graphics.DrawString("Incollare la serie di dati da analizzare", f, b, 10, 8)
+        Using f As New System.Drawing.Font(System.Drawing.FontFamily.GenericSansSerif, 18, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Pixel)
+            Using b As New System.Drawing.SolidBrush(System.Drawing.Color.WhiteSmoke)
+                e.Graphics.DrawString("Incollare la serie di dati da analizzare", f, b, 10, 8)
+            End Using
+        End Using
     End Sub
 #End Region
 
