@@ -248,6 +248,7 @@ Public Class Serie
             ModifiedData.Invoke(_parente, New UndoEventArgs.ModifiedEventArgs(My.Resources.UnDoString16, ChangeType.Updated, Me._parente, Mode.Normal))
         End If
         _serie.Clear()
+        _somma = 0.0
         _media = Double.NaN
         _cv = Double.NaN
         _sqm = Double.NaN
@@ -284,7 +285,7 @@ Public Class Serie
         'calcola il coefficente di variazione
         _cv = _sqm / _media
         ' When every value is equal, sqm is 0; with fewer than two values it is NaN. Either way
-        ' the test fails and _ca keeps its previous value.
+        ' the test fails and _ca is set to NaN.
         If _sqm > 0 Then
             ' calcola il coefficiente di asimmetria
             Dim s3 As Double = 0.0
@@ -295,6 +296,8 @@ Public Class Serie
             ' Values 1, 2, 6 give mean 3, sqm about 2.646, cubed z sum about 0.972, so _ca is about
             ' 3/2 × 0.972 ≈ 1.458.
             _ca = CDbl(N) / CDbl((N - 1) * (N - 2)) * s3
+        Else
+            _ca = Double.NaN
         End If
     End Sub
 
