@@ -105,6 +105,7 @@ Public Class ReadOnlySerieUser
                 ' Only OK reformats; AggiornaDati reads every decimal setting again.
                 AggiornaDati()
             End If
+            cifreDecimali.Dispose()
         End If
     End Sub
     Public Sub SortAscending()
