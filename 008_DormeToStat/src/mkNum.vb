@@ -40,8 +40,8 @@ Friend Class KeyPressFilter
             l0 = I - 1
             l1 = I
             ' The caret is strictly inside the text, so scan both ways to the nearest Cr to find
-            ' the current line; at the start or end of the text the else branch checks the last
-            ' line instead.
+            ' the current line; at the start of the text the else branch checks the first line,
+            ' at the end the last line.
             If (l0 >= 0) AndAlso (l1 <= (.Text.Length - 1)) Then
                 ' Cerca l'indice del carattere fine riga iniziale (l0)
                 Do
@@ -65,7 +65,7 @@ Friend Class KeyPressFilter
                 Loop
 
                 ' Costruisce la stringa della riga corrente
-                Dim mts As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(l0, l1 - l0)
+                Dim mts As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(l0, l1 - l0 + 1)
                 If isVal.IndexOf(e.KeyChar) = -1 Then
                     e.KeyChar = ChrW(0)
                 ElseIf e.KeyChar = "."c Then
@@ -78,6 +78,12 @@ Friend Class KeyPressFilter
                 ' Cerca l'indice del carattere fine riga antecedente (I)
                 I = CType(sender, System.Windows.Forms.TextBox).Text.LastIndexOf(ControlChars.Cr)
                 Dim ass As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(I + 1)
+                If (l0 < 0) Then
+                    I = .Text.IndexOf(ControlChars.Cr)
+                    If (I <> -1) Then
+                        ass = .Text.Substring(0, I)
+                    End If
+                End If
                 If isVal.IndexOf(e.KeyChar) <> -1 Then
                     If e.KeyChar = "."c Then
                         If ass.IndexOf(e.KeyChar) <> -1 Then
