@@ -207,6 +207,10 @@ Partial Friend NotInheritable Class DeflateEncoder
 
         End Sub
 
+        Public Overrides Sub Close()
+            Call DisposeStream()
+        End Sub
+
     End Class
 
     Partial Private NotInheritable Class BlockWriter
@@ -692,7 +696,7 @@ Partial Friend NotInheritable Class DeflateEncoder
             Dim index As Integer = 0
 
             While index < count
-                Call block.AddLiteral(data(index))
+                Call block.AddLiteral(data(start + index))
                 index += 1
             End While
 
