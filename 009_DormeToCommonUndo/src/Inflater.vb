@@ -133,8 +133,8 @@ Friend NotInheritable Class Inflater
                     ' Read len and nlen
                     Dim length As Integer = _input.ReadBits(16)
                     Dim complement As Integer = _input.ReadBits(16)
-                    ' Rejects the header when a bit set in length is also set in complement.
-                    If (length And Not complement) <> length Then
+                    ' Rejects the header unless complement is the exact inverse of length.
+                    If (length Xor complement) <> &HFFFF Then
                         Throw New InvalidOperationException()
                     End If
                     _storedRemaining = length
@@ -474,7 +474,14 @@ Friend NotInheritable Class Inflater
             If _bitCount <> _bitOffset Then
                 Throw New InvalidOperationException()
             End If
-            Dim bytesRead As Integer = _stream.Read(buffer, offset, count)
+            Dim bytesRead As Integer = 0
+            Do While bytesRead < count
+                Dim n As Integer = _stream.Read(buffer, offset + bytesRead, count - bytesRead)
+                If n <= 0 Then
+                    Exit Do
+                End If
+                bytesRead += n
+            Loop
             _position += bytesRead << 3
             If bytesRead <> count Then
                 Throw New InvalidOperationException()
@@ -539,7 +546,7 @@ Friend NotInheritable Class Inflater
         Friend Sub WriteBytes(data As Byte(), offset As Integer, count As Integer)
             _totalWritten = _totalWritten + count
             If count >= _size Then
-                Array.Copy(data, offset, _buffer, 0, _size)
+                Array.Copy(data, offset + count - _size, _buffer, 0, _size)
                 _end = 0
                 Return
             End If
