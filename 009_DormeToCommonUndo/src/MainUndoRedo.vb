@@ -90,6 +90,10 @@ Public Class MainUndoRedo
             End Select
         End If
 
+        If p2 Is Nothing AndAlso TypeOf p1 Is String Then
+            If CStr(p1).Length = 0 Then Return True
+        End If
+
         If (p1 Is Nothing) Xor (p2 Is Nothing) Then Return False
 
         ' Two Nothing values count as reference-equal here, so Equals is only called on a
