@@ -736,6 +736,10 @@ Public Class Grafico
     End Sub
 
     Private Sub DisegnaGriglie(ByVal e As Graphics)
+        Dim pennaPx As New Pen(Me._ColGrigliePx, CSng(0.1 / e.DpiX))
+        Dim pennaSx As New Pen(Me._ColGriglieSx, CSng(0.1 / e.DpiX))
+        Dim pennaPy As New Pen(Me._ColGrigliePy, CSng(0.1 / e.DpiX))
+        Dim pennaSy As New Pen(Me._ColGriglieSy, CSng(0.1 / e.DpiX))
         If Grigliax Then
             If Me._asseX.Scala = Enums.ScalaAsse.Lineare Then
                 Dim gridx As Double
@@ -748,7 +752,7 @@ Public Class Grafico
                     If gridx <= Me._asseX.Max Then
                         ' The pen width is in world units, so the current scale transform scales
                         ' it.
-                        e.DrawLine(New Pen(Me._ColGrigliePx, CSng(0.1 / e.DpiX)), CSng(gridx), CSng(-Me._asseY.Min), CSng(gridx), CSng(-Me._asseY.Max))
+                        e.DrawLine(pennaPx, CSng(gridx), CSng(-Me._asseY.Min), CSng(gridx), CSng(-Me._asseY.Max))
                     End If
                     'SECONDARIA asseX
                     If GrigliaxSec AndAlso (gridx < Me._asseX.Max) Then
@@ -756,7 +760,7 @@ Public Class Grafico
                         ' TickP 2 and TickS 0.5 give 3 lines.
                         For gridsx = 1 To CInt(Math.Round(Me._asseX.TickP / Me._asseX.TickS, 0)) - 1
                             If (gridx + gridsx * Me._asseX.TickS) < Me._asseX.Max Then
-                                e.DrawLine(New Pen(Me._ColGriglieSx, CSng(0.1 / e.DpiX)), CSng(gridx + gridsx * Me._asseX.TickS), CSng(-Me._asseY.Min), CSng(gridx + gridsx * Me._asseX.TickS), CSng(-Me._asseY.Max))
+                                e.DrawLine(pennaSx, CSng(gridx + gridsx * Me._asseX.TickS), CSng(-Me._asseY.Min), CSng(gridx + gridsx * Me._asseX.TickS), CSng(-Me._asseY.Max))
                             End If
                         Next
                     End If
@@ -768,11 +772,11 @@ Public Class Grafico
                 ' Log axis values are decades. Secondary lines fall at 2..9 times 10^xi, placed at
                 ' their log10. For example, xi = 0 gives lines at 0.301 through 0.954.
                 For xi = Me._asseX.Min To Me._asseX.Max Step Me._asseX.TickP
-                    e.DrawLine(New Pen(Me._ColGrigliePx, CSng(0.1 / e.DpiX)), CSng(xi), CSng(-Me._asseY.Min), CSng(xi), CSng(-Me._asseY.Max))
+                    e.DrawLine(pennaPx, CSng(xi), CSng(-Me._asseY.Min), CSng(xi), CSng(-Me._asseY.Max))
                     'SECONDARIA asseX
                     If GrigliaxSec AndAlso (xi < Me._asseX.Max) Then
                         For gridsx = Math.Pow(10.0, xi) * 2.0 To Math.Pow(10.0, xi + Me._asseX.TickP) - Math.Pow(10.0, xi) Step Math.Pow(10.0, xi)
-                            e.DrawLine(New Pen(Me._ColGriglieSx, CSng(0.1 / e.DpiX)), CSng(Math.Log10(gridsx)), CSng(-Me._asseY.Min), CSng(Math.Log10(gridsx)), CSng(-Me._asseY.Max))
+                            e.DrawLine(pennaSx, CSng(Math.Log10(gridsx)), CSng(-Me._asseY.Min), CSng(Math.Log10(gridsx)), CSng(-Me._asseY.Max))
                         Next
                     End If
                 Next
@@ -787,13 +791,13 @@ Public Class Grafico
                 For gridsy = 1 To nTacY
                     gridy = -Me._asseY.Min - (gridsy - 1) * Me._asseY.TickP
                     If -gridy <= Me._asseY.Max Then
-                        e.DrawLine(New Pen(Me._ColGrigliePy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(gridy), CSng(Me._asseX.Max), CSng(gridy))
+                        e.DrawLine(pennaPy, CSng(Me._asseX.Min), CSng(gridy), CSng(Me._asseX.Max), CSng(gridy))
                     End If
                     'SECONDARIA asseY
                     If GrigliaySec AndAlso gridy < Me._asseY.Max Then
                         For localsy = 1 To CInt(Math.Round(Me._asseY.TickP / Me._asseY.TickS, 0)) - 1
                             If -CSng(gridy - localsy * Me._asseY.TickS) <= Me._asseY.Max Then
-                                e.DrawLine(New Pen(Me._ColGriglieSy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(gridy - localsy * Me._asseY.TickS), CSng(Me._asseX.Max), CSng(gridy - localsy * Me._asseY.TickS))
+                                e.DrawLine(pennaSy, CSng(Me._asseX.Min), CSng(gridy - localsy * Me._asseY.TickS), CSng(Me._asseX.Max), CSng(gridy - localsy * Me._asseY.TickS))
                             End If
                         Next
                     End If
@@ -803,11 +807,11 @@ Public Class Grafico
                 ' World Y is negative, so primary lines step from -Min downward by TickP.
                 For xi = -Me._asseY.Min To -Me._asseY.Max Step -Me._asseY.TickP
 
-                    e.DrawLine(New Pen(Me._ColGrigliePy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(xi), CSng(Me._asseX.Max), CSng(xi))
+                    e.DrawLine(pennaPy, CSng(Me._asseX.Min), CSng(xi), CSng(Me._asseX.Max), CSng(xi))
                     'SECONDARIA asseY
                     If GrigliaySec AndAlso -xi < Me._asseY.Max Then
                         For gridsy As Double = Math.Pow(10.0, -xi) * 2.0 To Math.Pow(10.0, -xi + Me._asseY.TickP) - Math.Pow(10.0, -xi) Step Math.Pow(10.0, -xi)
-                            e.DrawLine(New Pen(Me._ColGriglieSy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), -CSng(Math.Log10(gridsy)), CSng(Me._asseX.Max), -CSng(Math.Log10(gridsy)))
+                            e.DrawLine(pennaSy, CSng(Me._asseX.Min), -CSng(Math.Log10(gridsy)), CSng(Me._asseX.Max), -CSng(Math.Log10(gridsy)))
                         Next
                     End If
 
@@ -823,7 +827,7 @@ Public Class Grafico
                         ' bounds still show. The line sits at world y = -u because Y is drawn
                         ' negated.
                         If -Math.Log(Math.Log(1 / y)) + 0.0001 >= Me._asseY.Min And -Math.Log(Math.Log(1 / y)) - 0.0001 <= Me._asseY.Max Then
-                            e.DrawLine(New Pen(Me._ColGriglieSy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(Math.Log(Math.Log(1 / y))), CSng(Me._asseX.Max), CSng(Math.Log(Math.Log(1 / y))))
+                            e.DrawLine(pennaSy, CSng(Me._asseX.Min), CSng(Math.Log(Math.Log(1 / y))), CSng(Me._asseX.Max), CSng(Math.Log(Math.Log(1 / y))))
                         End If
 
                     Next
@@ -831,12 +835,16 @@ Public Class Grafico
 
                 For Each y As Single In Asse.GumbelProbs
                     If -Math.Log(Math.Log(1 / y)) + 0.0001 >= Me._asseY.Min And -Math.Log(Math.Log(1 / y)) - 0.0001 <= Me._asseY.Max Then
-                        e.DrawLine(New Pen(Me._ColGrigliePy, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(Math.Log(Math.Log(1 / y))), CSng(Me._asseX.Max), CSng(Math.Log(Math.Log(1 / y))))
+                        e.DrawLine(pennaPy, CSng(Me._asseX.Min), CSng(Math.Log(Math.Log(1 / y))), CSng(Me._asseX.Max), CSng(Math.Log(Math.Log(1 / y))))
                     End If
 
                 Next
             End If
         End If
+        pennaPx.Dispose()
+        pennaSx.Dispose()
+        pennaPy.Dispose()
+        pennaSy.Dispose()
     End Sub
 
     Private Sub CalcolaAreaGrafico(ByVal e As Graphics, ByVal area As BaseArea)
@@ -892,14 +900,18 @@ Public Class Grafico
                 Me.DisegnaGriglie(e)
 
                 ' The top-left corner is (Min, -Max) because Y is negated.
-                e.DrawRectangle(New Pen(Color.Black, CSng(0.1 / e.DpiX)), CSng(Me._asseX.Min), CSng(-1 * Me.AsseY.Max), CSng(Me._asseX.Max - Me.AsseX.Min), CSng(Me._asseY.Max - Me._asseY.Min))
+                Using pennaBordo As New Pen(Color.Black, CSng(0.1 / e.DpiX))
+                    e.DrawRectangle(pennaBordo, CSng(Me._asseX.Min), CSng(-1 * Me.AsseY.Max), CSng(Me._asseX.Max - Me.AsseX.Min), CSng(Me._asseY.Max - Me._asseY.Min))
+                End Using
+                Dim pennaSelezione As New Pen(Color.Red, CSng(1 / e.DpiX))
                 If Me.Selection.SelectedElement Is Me.AsseY Then
-                    e.DrawLine(New Pen(Color.Red, CSng(1 / e.DpiX)), CSng(Me._asseX.Min), CSng(-Me._asseY.Min), CSng(Me._asseX.Min), CSng(-Me._asseY.Max))
+                    e.DrawLine(pennaSelezione, CSng(Me._asseX.Min), CSng(-Me._asseY.Min), CSng(Me._asseX.Min), CSng(-Me._asseY.Max))
                 ElseIf Me.Selection.SelectedElement Is Me.AsseY2 Then
-                    e.DrawLine(New Pen(Color.Red, CSng(1 / e.DpiX)), CSng(Me._asseX.Max), CSng(-Me._asseY.Min), CSng(Me._asseX.Max), CSng(-Me._asseY.Max))
+                    e.DrawLine(pennaSelezione, CSng(Me._asseX.Max), CSng(-Me._asseY.Min), CSng(Me._asseX.Max), CSng(-Me._asseY.Max))
                 ElseIf Me.Selection.SelectedElement Is Me.AsseX Then
-                    e.DrawLine(New Pen(Color.Red, CSng(1 / e.DpiX)), CSng(Me._asseX.Min), CSng(-Me._asseY.Min), CSng(Me._asseX.Max), CSng(-Me._asseY.Min))
+                    e.DrawLine(pennaSelezione, CSng(Me._asseX.Min), CSng(-Me._asseY.Min), CSng(Me._asseX.Max), CSng(-Me._asseY.Min))
                 End If
+                pennaSelezione.Dispose()
 
                 'tacche degli assi
                 Me._asseX.DrawTickMarks(e, CSng(-Me._asseY.Min))
@@ -1056,6 +1068,7 @@ Public Class Grafico
 
         If form IsNot Nothing Then
             form.ShowDialog()
+            form.Dispose()
         End If
 
     End Sub
@@ -1103,6 +1116,7 @@ Public Class Grafico
         ' Margins depend on measured text, so a Graphics for the surface is needed to recompute
         ' the plot area.
         Me.CalcolaAreaGrafico(gr, Me._supDisegno)
+        gr.Dispose()
 
         Refresh()
     End Sub
@@ -1223,6 +1237,7 @@ Public Class Grafico
         m_graph.Dispose()
 
         m_graph = Nothing
+        gg.Dispose()
         gg = Nothing
 
         Return m_image
