@@ -46,7 +46,7 @@ Public Class UsrAsse
             ' Secondary ticks cannot be toggled on a Gumbel y2 axis, and their colour button
             ' follows the checkbox.
             CheckBoxTickS.Enabled = Not (_Asse.Scala = ScalaAsse.Gumbel AndAlso _Asse.TipoAsse = Enums.Asse.Assey2)
-            ButtonColoreTickS.Enabled = CheckBoxTickS.Enabled
+            ButtonColoreTickS.Enabled = CheckBoxTickS.Enabled AndAlso CheckBoxTickS.Checked
             CheckBoxReverseOrder.Checked = _Asse.ReverseOrder
             ' Reverse order is editable only on the y2 axis, and never on a Gumbel scale.
             CheckBoxReverseOrder.Enabled = Not (_Asse.Scala = ScalaAsse.Gumbel OrElse _Asse.TipoAsse <> Enums.Asse.Assey2)
