@@ -211,6 +211,7 @@ Public Class UsrGrafico
         Dim form As New FormContainer(serie)
 
         form.ShowDialog(Me)
+        form.Dispose()
     End Sub
 
     Private Sub ButtonModificaAsseClick(ByVal sender As Object, ByVal e As EventArgs) Handles AxisEditButton.Click
@@ -219,12 +220,14 @@ Public Class UsrGrafico
         If asse Is Nothing Then Exit Sub
         Dim form As New FormContainer(asse)
         form.ShowDialog(Me)
+        form.Dispose()
     End Sub
 
     Private Sub ButtonLegendaClick(ByVal sender As Object, ByVal e As EventArgs) Handles LegendButton.Click
         Dim form As New FormContainer(_datiGrafico.LegendaGrafico)
 
         form.ShowDialog(Me)
+        form.Dispose()
 
     End Sub
 
