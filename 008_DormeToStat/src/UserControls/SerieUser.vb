@@ -310,6 +310,7 @@ Partial Public Class SerieUser
         If dialog.DialogResult = DialogResult.OK Then
             RefreshStatistics()
         End If
+        dialog.Dispose()
     End Sub
     Private Sub AddValueFromInput(ByVal sender As Object, ByVal e As EventArgs) Handles AddDatiToolStripButton.Click
         Dim input As New TextInput
