@@ -29,6 +29,42 @@ Public Class EditorTests
         Assert.False(imp.GrigliaXP)
     End Sub
 
+    <Fact>
+    Public Sub ImpostazioniRecordLegendPosition()
+        Dim undo As New MainUndoRedo() With {.MainObject = New Progetto()}
+        Dim imp As New Impostazioni(Nothing)
+        undo.LinkToUndoMethod(imp)
+
+        imp.Legenda_posX = 0.25F
+        imp.Legenda_posY = 0.75F
+
+        Assert.Equal(2, undo.VersionList.ListaUndo.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UsrSerieKeepsHistogramTypeWhenBoundAfterLines()
+        Dim g = GraficoTests.NuovoGrafico(Enums.TipoGrafico.Lineare)
+        Dim linee = GraficoTests.NuovaSerie(Enums.TipoSerie.Linee, 0, 1, 1, 2)
+        Dim istogramma = GraficoTests.NuovaSerie(Enums.TipoSerie.Istogramma, 0, 1, 1, 2)
+        g.AddSerie(linee)
+        g.AddSerie(istogramma)
+        ' Not shown: on Mono, clearing a shown owner-drawn combo can make a later test's file dialog close at once.
+        Using u As New UsrSerie With {.SerieDati = linee}
+            u.SerieDati = istogramma
+            Assert.Equal(Enums.TipoSerie.Istogramma, istogramma.Tipo)
+            Assert.Equal([Enum].GetNames(GetType(Drawing2D.HatchStyle)).Length, u.HatchStyleBox.Items.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OptSerieResetKeepsOneHatchListEntryPerStyle()
+        Dim u As New Options.optSerie()
+        Using Ospita(u)
+            u.ResetButton.PerformClick()
+            Assert.Equal([Enum].GetNames(GetType(Drawing2D.HatchStyle)).Length, u.HatchStyleComboBox.Items.Count)
+        End Using
+    End Sub
+
     ''' <summary>Hosts an editor in a shown form, so its buttons and bindings work.</summary>
     Private Shared Function Ospita(c As Control) As Form
         Dim f As New Form()

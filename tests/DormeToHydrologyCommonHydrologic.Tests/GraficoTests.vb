@@ -111,4 +111,33 @@ Public Class GraficoTests
         Assert.Equal(g.ElencoSerie(0).ColPrimoPiano, g.ElencoSerie(11).ColSfondo)
     End Sub
 
+    <Fact>
+    Public Sub ConstantSeriesIsDrawnWithoutError()
+        Dim g = NuovoGrafico(TipoGrafico.Lineare)
+        ' Every Y is 0, so the Y axis runs from 0 to 0.
+        g.AddSerie(NuovaSerie(TipoSerie.Linee, 1, 0, 2, 0))
+        Using bmp = g.GetGrafico()
+            Assert.Equal(New Size(640, 480), bmp.Size)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PositiveSeriesKeepsEarlierNegativeRange()
+        Dim g = NuovoGrafico(TipoGrafico.Lineare)
+        g.AddSerie(NuovaSerie(TipoSerie.Linee, 0, -5, 1, -3))
+        g.AddSerie(NuovaSerie(TipoSerie.Linee, 0, 2, 1, 4))
+        Assert.Equal(-5.0, g.AsseY.Min)
+        Assert.Equal(4.0, g.AsseY.Max)
+    End Sub
+
+    <Fact>
+    Public Sub SinglePointSeriesCanBeHitTested()
+        Dim g = NuovoGrafico(TipoGrafico.Lineare)
+        Dim s = NuovaSerie(TipoSerie.Punti, 1, 1)
+        g.AddSerie(s)
+        Using r = s.LimitiOggetto(g.SupDisegno)
+            Assert.False(r.IsVisible(320, 240))
+        End Using
+    End Sub
+
 End Class
