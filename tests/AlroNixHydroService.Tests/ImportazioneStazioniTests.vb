@@ -136,6 +136,18 @@ Public Class ImportazioneStazioniTests
   End Sub
 
   <Fact>
+  Public Sub QuotaVuotaTieneLaQuotaPrecedente()
+    Using flt As New Filtri(New CriteriRicerca, 300)
+      flt.Show()
+      flt.CheckBoxCondQuota.Checked = True
+      flt.TextBoxQuota.Text = String.Empty
+      flt.Button2.PerformClick()
+      flt.Button1.PerformClick()
+      Assert.Equal(300, flt.Quota)
+    End Using
+  End Sub
+
+  <Fact>
   Public Sub CredenzialiImmesseSalvateSoloSeValide()
     Impostazioni.Default.Credentials = String.Empty
     Using New Risponditore(utente:=String.Empty)
