@@ -31,6 +31,28 @@ Public Class DialogsTests
     End Sub
 
     <Fact>
+    Sub Selezione_tre_parametri_senza_Ls_Ts_della_zona_non_accetta_il_solo_L1()
+        NuovoFileDati()
+        Dim r As New Regioni
+        Dim z = r.AddZona()
+        z.Add_LsTs(180, 20.5, 0.3)
+        Dim sz = z.AddSottozona()
+        sz.Add_L1(60, 0.25)
+        sz.Add_L1(0, 0.2)
+        r.Save()
+
+        Using d As New Selezione(NumParametriReg.TreParametri, 60)
+            d.Show()
+            d.ZonaCombo.SelectedIndex = 0
+            d.SottozonaCombo.SelectedIndex = 0
+
+            Assert.Equal(0.25, d.RetL1)
+            Assert.False(d.OkButton.Enabled)
+            Assert.False(d.SingleDurationCheck.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
     Sub EditZona_aggiunge_Ls_Ts_e_segna_il_numero_non_valido()
         Dim z As New Zona
         Using f As New EditZona(z)
