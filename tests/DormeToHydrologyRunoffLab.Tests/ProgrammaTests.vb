@@ -358,4 +358,14 @@ Public Class ProgrammaTests
         Assert.Empty(errori)
     End Sub
 
+    <Fact>
+    Public Sub LeOpzioniLiberanoLaPaginaLasciata()
+        Using d As New Dialogs.Options
+            d.Show()
+            Dim pagina As Control = d.PanelOpt.Controls(0)
+            d.TreeView1.SelectedNode = d.TreeView1.Nodes("cal").Nodes("def")
+            Assert.True(pagina.IsDisposed)
+        End Using
+    End Sub
+
 End Class
