@@ -88,6 +88,30 @@ Public Class ModelloTests
         c2.DelPunto(4)
         Assert.False(comb.CurvaCalcolata)
     End Sub
+
+    <Fact>
+    Public Sub CurvaPioggia_AltezzaNullaOStessoMinuto_NonAggiunti()
+        Dim c = Curva(20, 1)
+        Assert.False(c.AddPunto(3, 0))
+        ' 1,004 h si arrotonda a 60 min, durata già presente.
+        Assert.False(c.AddPunto(1.004, 25))
+        Assert.Equal(3, c.NumeroPunti)
+        Assert.Equal(20, c.a, 6)
+    End Sub
+
+    <Fact>
+    Public Sub CombinazioneCurve_PrimeDueSenzaDurateComuni_NessunPunto()
+        Dim c2 As New CurvaPioggia
+        For Each t As Double In {3, 5, 6}
+            c2.AddPunto(t, 30 * t)
+        Next
+        Dim comb As New CombinazioneCurve
+        comb.AddCurva(New List(Of ICurvaPioggia) From {Curva(20, 1), c2, Curva(40, 1)})
+        comb.RipartisciPesi()
+        Assert.True(comb.IsValid)
+        Assert.Equal(0, comb.NumeroPunti)
+        Assert.False(comb.CurvaCalcolata)
+    End Sub
 #End Region
 
 #Region "Pluviogrammi e idrogramma"
@@ -241,6 +265,31 @@ Public Class ModelloTests
             rep.Close()
             t.Dispose()
             Assert.True(New FileInfo(path).Length > 1000)
+        Finally
+            File.Delete(path)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Il report di un pluviogramma senza curva di pioggia, con le dipendenze, si scrive.
+    ''' </summary>
+    <Fact>
+    Public Sub Pluviogramma_SenzaCurva_ReportScritto()
+        Dim p As New Pluviogramma With {.Intervallo = 10, .Durata = 1}
+        Dim path = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString() & ".rtf")
+        Try
+            Dim rep As New Report(path, Orientamento.Portrait, "Pluviogramma", True)
+            p.GenerateReport(rep, True, True, False, True)
+            Dim t As New Timer With {.Interval = 200}
+            AddHandler t.Tick, Sub()
+                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                       f.Close()
+                                   Next
+                               End Sub
+            t.Start()
+            rep.Close()
+            t.Dispose()
+            Assert.True(New FileInfo(path).Length > 0)
         Finally
             File.Delete(path)
         End Try
