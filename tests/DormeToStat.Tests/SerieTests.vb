@@ -75,4 +75,16 @@ Public Class SerieTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub StatisticheCampione_NonTengonoValoriDeiDatiPrecedenti()
+        Dim s As New Serie(New List(Of Double) From {1, 2, 6}, Nothing)
+        s.StatisticheCampione()
+        s.ChangeDato(2, 2)
+        s.ChangeDato(0, 2)
+        Assert.Equal(0.0, s.Sqm)
+        Assert.True(Double.IsNaN(s.CoeffAsimmetria))
+        s.ResetDati()
+        Assert.Equal(0.0, s.Somma)
+    End Sub
+
 End Class
