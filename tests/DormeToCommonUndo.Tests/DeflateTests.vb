@@ -76,4 +76,52 @@ Public Class DeflateTests
         Assert.Equal(dati, letti.ToArray())
     End Sub
 
+    ''' <summary>
+    ''' Close through the Stream type writes the buffered bytes and the final block.
+    ''' </summary>
+    <Fact>
+    Public Sub StreamCloseWritesTheFinalBlock()
+        Dim dati = Campione()
+        Dim compressi As New MemoryStream()
+        Dim enc As Stream = New DeflateEncoder.DeflateOutputStream(compressi, True)
+        enc.Write(dati, 0, 5000)
+        enc.Close()
+
+        compressi.Position = 0
+        Dim letti As New MemoryStream()
+        Using ds As New DeflateStream(compressi, CompressionMode.Decompress)
+            ds.CopyTo(letti)
+        End Using
+        Assert.Equal(dati.Take(5000).ToArray(), letti.ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' A stored block longer than the 32 KB window, read with a larger buffer, then a fixed-code
+    ''' block with one match (length 3, distance 1): it repeats the stored block's last byte.
+    ''' </summary>
+    <Fact>
+    Public Sub MatchAfterLongStoredBlockCopiesItsLastBytes()
+        Dim dati(39999) As Byte
+        Call New Random(5).NextBytes(dati)
+        Dim compressi As New MemoryStream()
+        compressi.WriteByte(0)
+        compressi.Write(BitConverter.GetBytes(CUShort(dati.Length)), 0, 2)
+        compressi.Write(BitConverter.GetBytes(CUShort((Not dati.Length) And &HFFFF)), 0, 2)
+        compressi.Write(dati, 0, dati.Length)
+        compressi.Write(New Byte() {3, 2, 0}, 0, 3)
+        Dim atteso = dati.Concat(Enumerable.Repeat(dati(39999), 3)).ToArray()
+
+        compressi.Position = 0
+        Dim letti As New MemoryStream()
+        Using ds As New DeflateStream(compressi, CompressionMode.Decompress, True)
+            ds.CopyTo(letti)
+        End Using
+        Assert.Equal(atteso, letti.ToArray())
+
+        compressi.Position = 0
+        Dim buffer(50000) As Byte
+        Dim n As Integer = New Inflater.DeflateReader(compressi).Read(buffer, 0, buffer.Length)
+        Assert.Equal(atteso, buffer.Take(n).ToArray())
+    End Sub
+
 End Class
