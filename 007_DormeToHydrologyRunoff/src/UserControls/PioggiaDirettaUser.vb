@@ -19,6 +19,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
             Return _Curva
         End Get
         Set(ByVal value As CurvaPioggiaDiretta)
+            AddHandlers(True)
             _Curva = value
             SetControlData()
         End Set

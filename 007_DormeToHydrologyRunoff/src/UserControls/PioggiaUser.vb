@@ -15,6 +15,7 @@ Public Class PioggiaUser : Implements ICtrl
             Return _Curva
         End Get
         Set(ByVal value As CurvaPioggia)
+            AddHandlers(True)
             _Curva = value
             SetControlData()
         End Set
