@@ -193,8 +193,8 @@ Namespace UserControls
             SelRegToolStripButton.Enabled = BolEnable = False
 
             RicalcolaToolStripButton.Enabled = BolEnable = False
-            CalcoliToolStripButton.Enabled = BolEnable = False
-            GraficoToolStripButton.Enabled = BolEnable = False
+            CalcoliToolStripButton.Enabled = BolEnable = False AndAlso _stat.IsCalcolato
+            GraficoToolStripButton.Enabled = BolEnable = False AndAlso _stat.IsCalcolato
 
             ConfirmToolStripButton.Enabled = BolEnable = True AndAlso _stat.Tipo <> TipoStimaTcev.Livello_0
             CancelToolStripButton.Enabled = BolEnable = True AndAlso _stat.Tipo <> TipoStimaTcev.Livello_0
