@@ -29,6 +29,7 @@ Public Class DescrUser
         End If
         Dim descriz As New DormeTo.Hydrology.Runoff.Dialogs.DescrOggetto(Me.m_Element, 5000)
         descriz.ShowDialog()
+        descriz.Dispose()
 
         ' On cancel the box keeps its old text; only OK re-reads the element's description.
         If descriz.DialogResult <> DialogResult.OK Then

@@ -218,6 +218,7 @@ Public Class GumbelUser : Implements ICtrl
         Dim oSel As New SelezioneOggetti(m_oss, mOgg.Dati)
         Dim res As DialogResult = oSel.ShowDialog(Me)
         Dim v As Interfaces.IBaseObject = oSel.Selezione
+        oSel.Dispose()
         ' A Nothing selection is treated as a cancel. The dialog result is not checked.
         If v Is Nothing Then Exit Sub
         ToolStripTextBoxStazione.Text = oSel.Selezione.Nome

@@ -75,6 +75,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
 
     Private Sub PioggiaDirettaUser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         AddHandlers(True)
+        m_Form.Dispose()
     End Sub
 
     Private Sub AddHandlers(ByVal rimuovi As Boolean)
@@ -152,6 +153,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
                 If Not Double.IsNaN(Curva.n) Then TextBoxN.Text = Curva.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
             End If
         End If
+        d.Dispose()
     End Sub
 #End Region
 
@@ -169,10 +171,12 @@ Public Class PioggiaDirettaUser : Implements ICtrl
     Private Sub RipristinaImpostazioniToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RipristinaImpostazioniToolStripMenuItem.Click
         Curva.ImpostazioniGrafico.Reset()
         Curva.SetImpostazioniGrafico()
+        m_Form.Dispose()
         InizializzaGrafico()
         If ccg.MostraAvvisoRipristinoGrafico Then
             Dim formConferma As New ConfermaImpGrafico
             formConferma.ShowDialog(Me)
+            formConferma.Dispose()
         End If
     End Sub
 #End Region

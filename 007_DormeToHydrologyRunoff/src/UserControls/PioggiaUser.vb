@@ -88,6 +88,7 @@ Public Class PioggiaUser : Implements ICtrl
     Private Sub PioggiaUser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         ' This detaches from the curve so it stops calling into a disposed control.
         AddHandlers(True)
+        m_Form.Dispose()
     End Sub
 
     Private Sub AddHandlers(ByVal rimuovi As Boolean)
@@ -240,6 +241,7 @@ Public Class PioggiaUser : Implements ICtrl
                 End If
             End If
         End If
+        d.Dispose()
     End Sub
 
     Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
@@ -404,10 +406,12 @@ Public Class PioggiaUser : Implements ICtrl
         ' chart uses them.
         Curva.ImpostazioniGrafico.Reset()
         Curva.SetImpostazioniGrafico()
+        m_Form.Dispose()
         InizializzaGrafico()
         If ccg.MostraAvvisoRipristinoGrafico Then
             Dim formConferma As New ConfermaImpGrafico
             formConferma.ShowDialog(Me)
+            formConferma.Dispose()
         End If
     End Sub
 #Region " Help "

@@ -166,6 +166,7 @@ Partial Public Class PluvOsservUser
 
     Private Sub PluvOsservUser_Disposed(a As Object, c As EventArgs) Handles Me.Disposed
         Me.AddDelHandler(True)
+        Me.UserControlFormGrafico.Dispose()
     End Sub
 
     Private Sub Aggiunto_InviluppoCalcolato(a As Object, c As EventArgs)
@@ -225,6 +226,7 @@ Partial Public Class PluvOsservUser
         Me.Osservato.ImpostazioniGrafico.Reset()
         Me.Osservato.InizializzaImpostazioniGrafico()
         ' Aggiorna il grafico
+        Me.UserControlFormGrafico.Dispose()
         Me.InitializeProprieta()
         ' Mostra messaggio
         If (My.Settings.MostraAvvisoRipristinoGrafico <> False) Then
@@ -232,6 +234,7 @@ Partial Public Class PluvOsservUser
 
             ' Mostra dialogo
             conferma.ShowDialog(Me)
+            conferma.Dispose()
         End If
     End Sub
 

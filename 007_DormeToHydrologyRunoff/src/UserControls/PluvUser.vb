@@ -105,6 +105,7 @@ Namespace UserControls
 
     Private Sub PluvUser_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
         acu(True)
+        formPluviogramma.Dispose()
     End Sub
 
     Private Sub PictureBoxHelp_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbxNotefiles.Paint
@@ -404,6 +405,7 @@ Namespace UserControls
                         txtAltit.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
                     End If
                 End If
+                dlg.Dispose()
             End If
         End Sub
 
@@ -436,6 +438,7 @@ Namespace UserControls
                     txtCodPluvSt.Text = valore.ToString(Helper.StringaFormato(Globali.Opzioni.nbDecPiogge), formatoNumeri)
                 End If
             End If
+            dlgDecimali.Dispose()
         End If
     End Sub
 
@@ -494,6 +497,7 @@ Namespace UserControls
             puntipeventi.Pioggia = selezione.Selezione
             RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
         End If
+        selezione.Dispose()
 
     End Sub
 
@@ -537,10 +541,12 @@ Namespace UserControls
         ' recalculated values.
         puntipeventi.ImpostazioniGrafico.Reset()
         puntipeventi.InizializzaImpostazioniGrafico()
+        formPluviogramma.Dispose()
         SetGraph()
         If Globali.Opzioni.MostraAvvisoRipristinoGrafico = True Then
             Conf = New ConfermaImpGrafico
             Conf.ShowDialog(Me)
+            Conf.Dispose()
         End If
     End Sub
 

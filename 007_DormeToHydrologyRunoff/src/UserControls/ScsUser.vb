@@ -112,6 +112,7 @@ Partial Public Class ScsUser
 
     Private Sub Visualizza(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
         Visualizza(True)
+        _formGrafico.Dispose()
     End Sub
 
     Private Sub ScsUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
@@ -368,10 +369,11 @@ none:
 
         If frm Is Nothing Then Exit Sub
 
-        frm.ShowDialog(Me)
+        Dim risultato As DialogResult = frm.ShowDialog(Me)
+        frm.Dispose()
 
         ' Cancelling the dialog leaves the field text unchanged.
-        If (frm.DialogResult <> Windows.Forms.DialogResult.OK) Then Exit Sub
+        If (risultato <> Windows.Forms.DialogResult.OK) Then Exit Sub
 
         ' After OK, the same field is read again and rewritten with the decimal count stored in
         ' CommonClassManager.Stai for its category.
@@ -472,6 +474,7 @@ none:
             End If
 
         End With
+        slp.Dispose()
     End Sub
 
     Private Sub AssociatoAPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bth.Click
@@ -557,11 +560,13 @@ none:
 	Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btp.Click
 		_scs.ImpostazioniGrafico.Reset()
 		_scs.InizializzaImpostazioniGrafico()
+		_formGrafico.Dispose()
 		Me.InizializzaGrafico()
 		' The dialog shows after the reset is done, so it cannot cancel it.
 		If ModuloGlobale.Opzioni.MostraAvvisoRipristinoGrafico Then
 			Dim frm As New ConfermaImpGrafico()
 			frm.ShowDialog(Me)
+			frm.Dispose()
 		End If
 	End Sub
 

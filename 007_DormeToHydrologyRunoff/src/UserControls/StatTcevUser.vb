@@ -155,6 +155,7 @@ Namespace UserControls
 
         Private Sub StatTcevUser_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Disposed
             ImpostaGestore(True)
+            _formGrafico.Dispose()
         End Sub
 
         Private Sub _calc_StimaCompletata(ByVal sender As System.Object, ByVal e As DormeTo.HydrologicRisk.Tcev.TcevEventArgs.StimaCompletataEventArgs) Handles _calc.StimaCompletata
@@ -174,6 +175,7 @@ Namespace UserControls
             ElseIf sender Is CalcoliToolStripButton Then
                 Dim fr = New CalcoliStat(_calc)
                 fr.ShowDialog(Me)
+                fr.Dispose()
             ElseIf sender Is GraficoToolStripButton Then
                 ' The panel is hidden while Plot runs and shown again once the chart is complete.
                 _formGrafico.PanelGrafico.Hide()
@@ -266,11 +268,13 @@ Namespace UserControls
 
                     LabelDescrParametri.Text = _stat.DescrReg
                 End If
+                dg.Dispose()
             Else
                 Dim risposta = MessageBox.Show("Non sono presenti regionalizzazioni." & Environment.NewLine & "Eseguire selezione dei parametri dal database?", "Regionalizzazione", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                 If risposta = DialogResult.Yes Then
                     Dim rgn As New RgnManager
                     rgn.ShowDialog(Me)
+                    rgn.Dispose()
                 End If
             End If
         End Sub
@@ -289,10 +293,12 @@ Namespace UserControls
             ' chart. Later redraws then use the new instances.
             _stat.ImpostazioniGrafico.Reset()
             _stat.SetImpostazioniGrafico()
+            _formGrafico.Dispose()
             CreaGrafico()
             If j.ccg.MostraAvvisoRipristinoGrafico Then
                 Dim f As New ConfermaImpGrafico
                 f.ShowDialog(Me)
+                f.Dispose()
             End If
         End Sub
 

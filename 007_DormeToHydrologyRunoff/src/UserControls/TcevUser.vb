@@ -225,6 +225,7 @@ Public Class TcevUser
             RaiseEvent ChangeRef(Me._elaborazione.Dati, EventArgs.Empty)
             RaiseEvent ModifyStation(_elaborazione, Me._elaborazione.Dati)
         End If
+        dlg.Dispose()
     End Sub
     Private Sub GoCancelSelRef(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonAnnullaSelezione.Click
         Me._elaborazione.Dati = Nothing
