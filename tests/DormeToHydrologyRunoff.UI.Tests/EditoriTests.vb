@@ -408,4 +408,46 @@ Public Class EditoriTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub CombCurveUser_ApertoSuUnaCombinazione_AbilitaEliminaTuttiERipartisci_EChiudeIlGraficoConSe()
+        Dim c1 = Curva(20, 1), c2 = Curva(40, 1)
+        Dim comb = Collega(New CombinazioneCurve)
+        comb.AddCurva(New List(Of ICurvaPioggia) From {c1, c2})
+        comb.RipartisciPesi()
+        Dim cu As New CombCurveUser With {.Curve = comb, .CurveSorgenti = New BaseObjectCollection(Of ICurvaPioggia) From {c1, c2}}
+        Using f = Ospita(cu)
+            Assert.Equal(2, cu.ListView1.Items.Count)
+            Assert.True(cu.DeleteAllToolStripButton.Enabled)
+            Assert.True(cu.RipartisciPesiToolStripButton.Enabled)
+            Dim prima = Application.OpenForms.OfType(Of DormeTo.Hydrology.Common.HydrologicGraph.UserControls.FormGrafico)().Count()
+            cu.GraficoToolStripButton.PerformButtonClick()
+            Application.DoEvents()
+            Assert.Equal(prima + 1, Application.OpenForms.OfType(Of DormeTo.Hydrology.Common.HydrologicGraph.UserControls.FormGrafico)().Count())
+            ' Come quando Navigation passa a un altro nodo: l'editor si chiude, la finestra resta aperta.
+            cu.Dispose()
+            Application.DoEvents()
+            Assert.Equal(prima, Application.OpenForms.OfType(Of DormeTo.Hydrology.Common.HydrologicGraph.UserControls.FormGrafico)().Count())
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatTcev3User_NonCalcolata_DopoModificaEAnnulla_GraficoECalcoliRestanoSpenti()
+        Dim liv3 = Collega(New ElabTcev_Liv3)
+        Dim stat = liv3.AggiungiElaborazione(60)
+        Dim tu As New Tcev3User
+        tu.SetData(liv3, _undo)
+        Using f = Ospita(tu)
+            Dim su = CType(tu.TabControl1.TabPages(0).Controls(0), StatTcev3User)
+            Assert.False(stat.IsCalcolato)
+            Assert.False(su.GraficoToolStripButton.Enabled)
+            su.EditToolStripButton.PerformClick()
+            su.CancelToolStripButton.PerformClick()
+            Assert.True(su.EditToolStripButton.Enabled)
+            Assert.False(su.GraficoToolStripButton.Enabled)
+            Assert.False(su.CalcoliToolStripButton.Enabled)
+            f.Close()
+        End Using
+    End Sub
+
 End Class
