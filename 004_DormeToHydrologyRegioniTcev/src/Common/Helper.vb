@@ -15,12 +15,6 @@ Namespace Common
             If e.KeyChar = "."c AndAlso CType(sender, Control).Text.IndexOf("."c) = -1 Then Return
             e.Handled = True
         End Sub
-        Friend Shared Sub al(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            Key_Press(sender, e)
-        End Sub
-        Friend Shared Sub BASSA(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            Key_Press(sender, e)
-        End Sub
 
         ''' <summary>
         ''' Numero intero: solo cifre e tasti di controllo.
@@ -42,9 +36,6 @@ Namespace Common
             End If
             errore.SetError(box, Double.NaN.ToString(nfi))
             Return Double.NaN
-        End Function
-        Friend Shared Function ak(ByVal box As TextBox, ByVal nfi As NumberFormatInfo, ByVal errore As ErrorProvider) As Double
-            Return VALIDA(box, nfi, errore)
         End Function
 
         ''' <summary>

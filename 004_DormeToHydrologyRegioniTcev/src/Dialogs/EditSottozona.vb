@@ -23,7 +23,7 @@ Public Class EditSottozona
 
 
     Private Sub EditSottozona_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        AddHandler Me.L1TextBox.KeyPress, AddressOf Helper.BASSA
+        AddHandler Me.L1TextBox.KeyPress, AddressOf Helper.Key_Press
         For Each d As Integer In pSottozona.ZonaParent.ListaDurate
             Me.DurateCheckedListBox.Items.Add(New Durata(d))
         Next

@@ -41,8 +41,8 @@ Public Class EditZona
 
     Private Sub EditZona_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
 
-        AddHandler LsTextBox.KeyPress, AddressOf Helper.al
-        AddHandler TsTextBox.KeyPress, AddressOf Helper.al
+        AddHandler LsTextBox.KeyPress, AddressOf Helper.Key_Press
+        AddHandler TsTextBox.KeyPress, AddressOf Helper.Key_Press
         AddHandler DurataNumericUpDown.KeyPress, AddressOf Helper.an
 
         Dim rb As RadioButton
@@ -84,8 +84,8 @@ Public Class EditZona
         Dim ls As Double
         Dim ts As Double
 
-        ls = Helper.ak(LsTextBox, m_Format, ErrorProvider1)
-        ts = Helper.ak(TsTextBox, m_Format, ErrorProvider1)
+        ls = Helper.VALIDA(LsTextBox, m_Format, ErrorProvider1)
+        ts = Helper.VALIDA(TsTextBox, m_Format, ErrorProvider1)
 
         ' On failure the list is not refreshed and ErrorProvider1 is left as it is; it is cleared
         ' only after a successful add.
