@@ -223,7 +223,7 @@ Public Class Sottozona
 #Region " Methods "
 #Region " Public "
     Public Function Add_L1(durata As Int32, value As Double) As Boolean
-        If Common.Helper.ak(value) Then
+        If Common.Helper.IsNumeroValido(value) Then
             If ContainsDurata(durata) Then
                 RemoveParameter(durata)
             End If

@@ -19,7 +19,7 @@ Namespace Common
         ''' <summary>
         ''' Numero intero: solo cifre e tasti di controllo.
         ''' </summary>
-        Friend Shared Sub an(ByVal sender As Object, ByVal e As KeyPressEventArgs)
+        Friend Shared Sub IntegerKeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
             e.Handled = Not (Char.IsDigit(e.KeyChar) OrElse Char.IsControl(e.KeyChar))
         End Sub
 #End Region
@@ -30,7 +30,7 @@ Namespace Common
         ''' </summary>
         Friend Shared Function VALIDA(ByVal box As TextBox, ByVal nfi As NumberFormatInfo, ByVal errore As ErrorProvider) As Double
             Dim valore As Double
-            If Double.TryParse(box.Text, NumberStyles.Float, nfi, valore) AndAlso ak(valore) Then
+            If Double.TryParse(box.Text, NumberStyles.Float, nfi, valore) AndAlso IsNumeroValido(valore) Then
                 errore.SetError(box, String.Empty)
                 Return valore
             End If
@@ -41,7 +41,7 @@ Namespace Common
         ''' <summary>
         ''' True se il valore e' un numero valido (ne' NaN ne' infinito)
         ''' </summary>
-        Friend Shared Function ak(ByVal valore As Double) As Boolean
+        Friend Shared Function IsNumeroValido(ByVal valore As Double) As Boolean
             Return Not IsNaN_Or_Infinity(valore)
         End Function
 

@@ -43,7 +43,7 @@ Public Class EditZona
 
         AddHandler LsTextBox.KeyPress, AddressOf Helper.Key_Press
         AddHandler TsTextBox.KeyPress, AddressOf Helper.Key_Press
-        AddHandler DurataNumericUpDown.KeyPress, AddressOf Helper.an
+        AddHandler DurataNumericUpDown.KeyPress, AddressOf Helper.IntegerKeyPress
 
         Dim rb As RadioButton
 
