@@ -19,7 +19,7 @@ Public Class Regioni
 #Region " Shared "
     Public Shared ReadOnly Property Percorso As String
         Get
-            Return Path.Combine(Application.StartupPath, Settings.tp.FileDati)
+            Return Path.Combine(Application.StartupPath, My.MySettings.Default.FileDati)
         End Get
     End Property
     Public Shared ReadOnly Property DatiPresenti As Boolean

@@ -1,8 +1,7 @@
 Imports System.IO
 Imports Xunit
-Imports DormeTo.Hydrology.RegioniTcev.Common
 
-' I test usano tutti lo stesso file dei dati (Settings.tp.FileDati): niente esecuzione in parallelo.
+' I test usano tutti lo stesso file dei dati (MySettings.Default.FileDati): niente esecuzione in parallelo.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -12,7 +11,7 @@ Friend Module Cartella
     Friend Function NuovoFileDati() As String
         Dim cartella = Path.Combine(Path.GetTempPath(), "RegioniTcevTest", Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(cartella)
-        Settings.tp("FileDati") = Path.Combine(cartella, "Regioni.rgn")
+        DormeTo.Hydrology.RegioniTcev.My.MySettings.Default("FileDati") = Path.Combine(cartella, "Regioni.rgn")
         Return cartella
     End Function
 

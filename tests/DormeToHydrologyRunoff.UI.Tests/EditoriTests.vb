@@ -314,7 +314,7 @@ Public Class EditoriTests
 
     <Fact>
     Public Sub StatTcev3User_ParametriRegionali_DannoLsTsL1_EStimano()
-        DormeTo.Hydrology.RegioniTcev.Common.Settings.tp("FileDati") = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rgn")
+        DormeTo.Hydrology.RegioniTcev.My.MySettings.Default("FileDati") = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".rgn")
         Dim r As New DormeTo.Hydrology.RegioniTcev.Regioni
         Dim z = r.AddZona()
         z.Nome = "Z1"
