@@ -3,16 +3,16 @@ Namespace Dialogs
 Public Class EditSottozona
 
     Private pSottozona As Sottozona
-    Private nhi As Globalization.NumberFormatInfo
+    Private nfi As Globalization.NumberFormatInfo
     Public Sub New(ByVal value As Sottozona)
         ' Chiamata richiesta dalla finestra di progettazione.
         InitializeComponent()
         pSottozona = value
         ' No group separator and the invariant decimal point, so 1234.5 is shown as "1234.5"
         ' whatever the user's culture.
-        nhi = New Globalization.NumberFormatInfo
-        nhi.NumberGroupSeparator = ""
-        nhi.NumberDecimalSeparator = Globalization.NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
+        nfi = New Globalization.NumberFormatInfo
+        nfi.NumberGroupSeparator = ""
+        nfi.NumberDecimalSeparator = Globalization.NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
     End Sub
     Public ReadOnly Property Value As Sottozona
@@ -62,7 +62,7 @@ Public Class EditSottozona
             ' The ItemCheck handler keeps a single checked item, so the first checked item is the
             ' chosen one.
             Dim c As Integer = CType(Me.DurateCheckedListBox.CheckedItems(0), Durata).Value
-            Dim v As Double = Helper.VALIDA(Me.L1TextBox, Me.nhi, Me.ErrorProvider1)
+            Dim v As Double = Helper.VALIDA(Me.L1TextBox, Me.nfi, Me.ErrorProvider1)
             Dim aggiunto As Boolean = pSottozona.Add_L1(c, v)
             If Not aggiunto Then
                 Return
@@ -95,7 +95,7 @@ Public Class EditSottozona
             ' A key of 90 gives 1.5 before formatting; a key of 0 shows the placeholder text in
             ' both columns.
             Dim tt As Double = key / 60
-            TempoCorrivaString = tt.ToString(Helper.StringaFormato(3), nhi)
+            TempoCorrivaString = tt.ToString(Helper.StringaFormato(3), nfi)
             ProfonditaString = key.ToString
         End If
         item = New ListViewItem(indx.ToString)
@@ -106,7 +106,7 @@ Public Class EditSottozona
         item.SubItems.Add(sub1)
         sub1 = New ListViewItem.ListViewSubItem(item, ProfonditaString)
         item.SubItems.Add(sub1)
-        sub1 = New ListViewItem.ListViewSubItem(item, value.ToString(Helper.StringaFormato(5), nhi))
+        sub1 = New ListViewItem.ListViewSubItem(item, value.ToString(Helper.StringaFormato(5), nfi))
         item.SubItems.Add(sub1)
         Me.ListView1.Items.Add(item)
     End Sub

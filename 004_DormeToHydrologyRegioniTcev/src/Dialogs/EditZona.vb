@@ -298,7 +298,7 @@ Public Class EditZona
             item = New ListViewItem(nuova.Nome)
             item.ImageIndex = 1
             item.Tag = nuova
-            qyAdd(item)
+            AggiungiSottozona(item)
 
             dlg = New EditSottozona(nuova)
             dlg.ShowDialog(Me)
@@ -337,7 +337,7 @@ Public Class EditZona
 
     End Sub
 
-    Private Sub qyAdd(ByVal item As ListViewItem)
+    Private Sub AggiungiSottozona(ByVal item As ListViewItem)
         ListView2.Items.Add(item)
     End Sub
 
