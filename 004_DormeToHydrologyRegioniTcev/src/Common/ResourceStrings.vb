@@ -1,6 +1,6 @@
 Namespace Common
     ''' <summary>
-    ''' Testi della libreria per identificativo (vedi GUIDE, "Hidden strings"): nessuna tabella, testo vuoto.
+    ''' Testi della libreria per identificativo: nessuna tabella, testo vuoto.
     ''' </summary>
     Friend NotInheritable Class ResourceStrings
         Friend Shared Function ir(ByVal id As Integer) As String

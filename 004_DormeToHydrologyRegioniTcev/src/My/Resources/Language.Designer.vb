@@ -6,7 +6,7 @@ Imports System
 Namespace My.Resources
     
     '''<summary>
-    '''  Testi della finestra Selezione (voci vuote, vedi GUIDE).
+    '''  Testi della finestra Selezione (voci vuote).
     '''</summary>
     <Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
      Global.Microsoft.VisualBasic.HideModuleNameAttribute()>  _
