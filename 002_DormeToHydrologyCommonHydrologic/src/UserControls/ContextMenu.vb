@@ -10,14 +10,14 @@ Namespace UserControls
 Public Class ContextMenu
     Dim GraphComp As Grafico
     Dim Elemento As IGraphElement
-    Dim Pr As Common.Print
+    Dim _print As Common.Print
     ''' <summary>
     ''' Costruttore
     ''' </summary>
     Public Sub New(ByVal graph As Grafico, ByVal tipo As IGraphElement)
         GraphComp = graph
         Elemento = tipo
-        Pr = New Common.Print(graph)
+        _print = New Common.Print(graph)
         _menu = New System.Windows.Forms.ContextMenuStrip
         Me.AreaGraficoToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.LegendaToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
@@ -252,9 +252,9 @@ Public Class ContextMenu
     End Sub
     Private Sub SerieSubMenuClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Form As FormContainer
-        Dim MIt As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
+        Dim voce As ToolStripMenuItem = CType(sender, ToolStripMenuItem)
         ' The Tag is always a Serie here, because it is set for each child when the menu is built.
-        Form = New FormContainer(MIt.Tag)
+        Form = New FormContainer(voce.Tag)
         Form.ShowDialog()
         Form.Dispose()
     End Sub
@@ -271,11 +271,11 @@ Public Class ContextMenu
     ''' </summary>
     Private Sub StampaToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ImpostaStampaToolStripMenuItem.Click, AnteprimaToolStripMenuItem.Click, StampaToolStripMenuItem.Click
         If sender Is AnteprimaToolStripMenuItem Then
-            Pr.PrintPreview()
+            _print.PrintPreview()
         ElseIf sender Is ImpostaStampaToolStripMenuItem Then
-            Pr.PrintSetup()
+            _print.PrintSetup()
         ElseIf sender Is StampaToolStripMenuItem Then
-            Pr.ShowPrintDialog()
+            _print.ShowPrintDialog()
         End If
     End Sub
 End Class

@@ -41,7 +41,7 @@ Public Class FormGrafico
 			' follows whether the secondary axis is enabled.
 			Me.AxisY2Button.Enabled = _graph.AsseY2Abilitato
 
-			Dim aa(value.ElencoSerie.Count - 1) As ToolStripButton
+			Dim pulsanti(value.ElencoSerie.Count - 1) As ToolStripButton
 
 			For Each s In value.ElencoSerie
 				Dim tmp As New ToolStripButton
@@ -54,13 +54,13 @@ Public Class FormGrafico
 				AddHandler tmp.Click, AddressOf MostraProprietaSerie
 				' Each button goes in the slot of its series' index, so the drop-down keeps the
 				' order of ElencoSerie. An empty list adds no items.
-				aa(value.ElencoSerie.IndexOf(s)) = tmp
+				pulsanti(value.ElencoSerie.IndexOf(s)) = tmp
 			Next
 			Me.SeriesDropDownButton.DropDownItems.Clear()
-			Me.SeriesDropDownButton.DropDownItems.AddRange(aa)
+			Me.SeriesDropDownButton.DropDownItems.AddRange(pulsanti)
 			' Preview, setup and print all go through this object, so Graph must be assigned
 			' before those buttons are used.
-			_pgr = New Common.Print(_graph)
+			_print = New Common.Print(_graph)
 		End Set
 	End Property
 #End Region
@@ -123,7 +123,7 @@ Public Class FormGrafico
 		fc.ShowDialog()
 		fc.Dispose()
 	End Sub
-	Private Sub partial_ClosePrp(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
+	Private Sub CloseButton_Click(ByVal sender As Object, ByVal e As EventArgs) Handles CloseButton.Click
 
 		' ControlBox is off, so this button is the only close in the window. Hiding keeps the form
 		' and its graph for being shown again.
@@ -149,14 +149,14 @@ Public Class FormGrafico
 #Region "Toolbar1"
 
 
-	Private _pgr As Common.Print
+	Private _print As Common.Print
 	Private Sub ToolStripButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles PreviewButton.Click, PrintSetupButton.Click, PrintButton.Click
 		If sender Is Me.PreviewButton Then
-			_pgr.PrintPreview()
+			_print.PrintPreview()
 		ElseIf sender Is Me.PrintSetupButton Then
-			_pgr.PrintSetup()
+			_print.PrintSetup()
 		ElseIf sender Is Me.PrintButton Then
-			_pgr.ShowPrintDialog()
+			_print.ShowPrintDialog()
 		End If
 	End Sub
 #End Region
