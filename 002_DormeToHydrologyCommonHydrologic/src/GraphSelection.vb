@@ -39,7 +39,7 @@ Friend Class GraphSelection
     ''' Assigning first makes the region invalidated below belong to the new element. The setter
     ''' raises SelectionChanged.
     ''' </summary>
-    Private Sub Select_SetMe(ByVal g As IGraphElement)
+    Private Sub SelectElement(ByVal g As IGraphElement)
         SelectedElement = g
         DrawArea.Surface.Cursor = Cursors.Default
         DrawArea.Surface.Invalidate(RegionOfSelection)
@@ -71,7 +71,7 @@ Friend Class GraphSelection
                         DrawArea.Surface.Cursor = Cursors.Default
                     Else
                         selection_DeSel()
-                        Select_SetMe(o)
+                        SelectElement(o)
                     End If
                     found = True
                     Exit For
@@ -86,7 +86,7 @@ Friend Class GraphSelection
                         DrawArea.Surface.Cursor = Cursors.Default
                     Else
                         selection_DeSel()
-                        Select_SetMe(obj)
+                        SelectElement(obj)
                     End If
                     found = True
                     Exit For

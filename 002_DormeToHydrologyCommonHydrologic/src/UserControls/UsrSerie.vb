@@ -23,9 +23,9 @@ Namespace UserControls
             End Get
             Set(ByVal value As Serie)
                 _sDati = value
-                ' Assigning Nothing leaves the controls as they are, because _UpdateConRoba exits
+                ' Assigning Nothing leaves the controls as they are, because _UpdateControls exits
                 ' when no series is bound.
-                Me._UpdateConRoba()
+                Me._UpdateControls()
             End Set
         End Property
 
@@ -59,7 +59,7 @@ Namespace UserControls
         ''' <summary>
         ''' Update controls with serie's data values
         ''' </summary>
-        Private Sub _UpdateConRoba()
+        Private Sub _UpdateControls()
             'If there aren't associated data, exit
             If _sDati Is Nothing Then Exit Sub
 
