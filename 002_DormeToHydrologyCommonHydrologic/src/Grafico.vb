@@ -1121,7 +1121,7 @@ Public Class Grafico
         Refresh()
     End Sub
 
-    Private Sub PprintedPage_print(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles _printedPage.PrintPage
+    Private Sub _printedPage_PrintPage(ByVal sender As Object, ByVal e As PrintPageEventArgs) Handles _printedPage.PrintPage
         Dim area As New PrintArea(e.PageBounds, e.MarginBounds)
         ' The area is swapped to the page for layout and drawing. It is then restored and
         ' rescaled, because CalcolaAreaGrafico changed the axis scale factors for the page.

@@ -72,7 +72,7 @@ Public Class FormContainer
         End If
 
     End Sub
-    Private Sub FormCarico_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FormContainer_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ConfigureHelp()
         Me.Text = SettingTitle
         ' The extra 40 pixels match the fixed-height button row of MainLayout; a control with
@@ -108,7 +108,7 @@ Public Class FormContainer
         End If
     End Sub
 
-    Private Sub TempClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub ShowNegativeHeightError(ByVal sender As Object, ByVal e As EventArgs)
         MessageBox.Show(MXSR.Negative_Height_Stratigraphy_Error)
     End Sub
 End Class
