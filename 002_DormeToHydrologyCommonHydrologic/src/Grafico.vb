@@ -657,7 +657,7 @@ Public Class Grafico
                 ' Keeps the Gumbel Y and Y2 axes at one range. History is switched off so the
                 ' mirrored SetMin and SetMax calls don't add undo steps. The previous flag is
                 ' restored rather than forced to True.
-                Dim amvm As Boolean = MainUndoRedo.AddToHistory
+                Dim oldState As Boolean = MainUndoRedo.AddToHistory
                 MainUndoRedo.AddToHistory = False
                 If Ay.MinValue <> maxval.MinValue Then
                     maxval.SetMin(Ay.MinValue)
@@ -665,7 +665,7 @@ Public Class Grafico
                 If Ay.MaxValue <> maxval.MaxValue Then
                     maxval.SetMax(Ay.MaxValue)
                 End If
-                MainUndoRedo.AddToHistory = amvm
+                MainUndoRedo.AddToHistory = oldState
         End Select
     End Sub
 
