@@ -228,8 +228,7 @@ Public Class Serie
         If Not (_modifciData Is Nothing) Then
             ModifiedData.Invoke(_parente, New UndoEventArgs.ModifiedEventArgs(My.Resources.UnDoString3, ChangeType.Updated, Me._parente, Mode.Normal))
         End If
-        Dim oldState As Boolean = False
-        MainUndoRedo.AddToHistory = oldState
+        MainUndoRedo.AddToHistory = False
         ResetDati()
         For Each Valore As Double In values
             _serie.Add(Valore)

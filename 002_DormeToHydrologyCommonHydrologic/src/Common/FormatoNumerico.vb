@@ -143,8 +143,7 @@ Public Class FormatoNumerico
     ''' </summary>
     Friend Shared Function ParseControlValue(ByVal x As Control, ByVal nfi As NumberFormatInfo, ByVal ErrorProvider As ErrorProvider) As Double
         Try
-            Dim tempDouble As Double = Double.Parse(x.Text, nfi)
-            Return tempDouble
+            Return Double.Parse(x.Text, nfi)
         Catch ex As FormatException
             ErrorProvider.SetError(x, StringLookup.GetString(421))
             ErrorProvider.SetIconPadding(x, 2)
