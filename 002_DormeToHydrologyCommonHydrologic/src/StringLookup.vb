@@ -1,4 +1,4 @@
-' Hidden-string lookups (see GUIDE, "Hidden strings"): they return String.Empty.
+' Hidden-string lookups (see README, "Hidden texts"): they return String.Empty.
 
 Friend Module StringLookup
     Friend Function yu(ByVal id As Integer) As String
