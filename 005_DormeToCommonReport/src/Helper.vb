@@ -11,7 +11,7 @@ Public Module Helper
     ''' <summary>
     ''' Carattere di intestazione e piè di pagina.
     ''' </summary>
-    Public ReadOnly Property st0 As Font
+    Public ReadOnly Property CarattereIntestazione As Font
         Get
             Return GetStyle(DimTestoNormale, StileCarattere.Corsivo)
         End Get

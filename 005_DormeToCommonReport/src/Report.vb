@@ -61,14 +61,14 @@ Public Class Report
         ' In Visual Basic, Nothing compares equal to String.Empty, so a Nothing header is also
         ' skipped.
         If Intestazione <> String.Empty Then
-            Dim hdr As HeaderFooter = New HeaderFooter(New Phrase(Intestazione, Helper.st0), False)
+            Dim hdr As HeaderFooter = New HeaderFooter(New Phrase(Intestazione, Helper.CarattereIntestazione), False)
             hdr.Alignment = Element.ALIGN_RIGHT
             Me.doc.Header = hdr
         End If
 
         If Numerazione Then
             ' True numbers the footer, appending the page number after the phrase.
-            Dim ftr As HeaderFooter = New HeaderFooter(New Phrase(GetDefString(905), Helper.st0), True)
+            Dim ftr As HeaderFooter = New HeaderFooter(New Phrase(GetDefString(905), Helper.CarattereIntestazione), True)
             ftr.Alignment = Element.ALIGN_CENTER
             Me.doc.Footer = ftr
         End If

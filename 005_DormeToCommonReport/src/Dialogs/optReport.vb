@@ -18,7 +18,7 @@ Partial Public Class optReport
 #Region "Methods"
 
     ' GUI
-    Private Sub optGFEM_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
+    Private Sub optReport_Load(ByVal sender As Object, ByVal e As EventArgs) Handles MyBase.Load
         ' Imposta i valori di default.
 
         MargineSet()
