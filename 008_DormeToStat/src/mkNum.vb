@@ -101,16 +101,16 @@ End Class
 
 Friend Class DoubleComparer : Implements System.Collections.Generic.IComparer(Of Double)
 
-    Private rev As Boolean
+    Private crescente As Boolean
 
-    Public Sub New(ByVal rev As Boolean)
-        Me.rev = rev
+    Public Sub New(ByVal crescente As Boolean)
+        Me.crescente = crescente
     End Sub
 
     Public Function Compare(ByVal x As Double, ByVal y As Double) As Integer Implements System.Collections.Generic.IComparer(Of Double).Compare
-        ' rev True sorts ascending and False descending; NaN fails both tests and compares equal
-        ' to everything.
-        If rev Then
+        ' crescente True sorts ascending and False descending; NaN fails both tests and compares
+        ' equal to everything.
+        If crescente Then
             If x > y Then Return 1
             If x < y Then Return -1
             Return 0
