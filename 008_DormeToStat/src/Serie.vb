@@ -122,9 +122,9 @@ Public Class Serie
     Public ReadOnly Property ArrayDati() As Double()
         Get
             ' With no data the upper bound is -1, which gives an empty array.
-            Dim arrayequit(_serie.Count - 1) As Double
-            _serie.CopyTo(arrayequit)
-            Return arrayequit
+            Dim copia(_serie.Count - 1) As Double
+            _serie.CopyTo(copia)
+            Return copia
         End Get
     End Property
 

@@ -65,28 +65,28 @@ Friend Class KeyPressFilter
                 Loop
 
                 ' Costruisce la stringa della riga corrente
-                Dim mts As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(l0, l1 - l0 + 1)
+                Dim riga As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(l0, l1 - l0 + 1)
                 If isVal.IndexOf(e.KeyChar) = -1 Then
                     e.KeyChar = ChrW(0)
                 ElseIf e.KeyChar = "."c Then
                     ' A '.' is refused only when the current line already holds one.
-                    If mts.IndexOf(e.KeyChar) <> -1 Then
+                    If riga.IndexOf(e.KeyChar) <> -1 Then
                         e.KeyChar = ChrW(0)
                     End If
                 End If
             Else
                 ' Cerca l'indice del carattere fine riga antecedente (I)
                 I = CType(sender, System.Windows.Forms.TextBox).Text.LastIndexOf(ControlChars.Cr)
-                Dim ass As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(I + 1)
+                Dim riga As String = CType(sender, System.Windows.Forms.TextBox).Text.Substring(I + 1)
                 If (l0 < 0) Then
                     I = .Text.IndexOf(ControlChars.Cr)
                     If (I <> -1) Then
-                        ass = .Text.Substring(0, I)
+                        riga = .Text.Substring(0, I)
                     End If
                 End If
                 If isVal.IndexOf(e.KeyChar) <> -1 Then
                     If e.KeyChar = "."c Then
-                        If ass.IndexOf(e.KeyChar) <> -1 Then
+                        If riga.IndexOf(e.KeyChar) <> -1 Then
                             e.KeyChar = ChrW(0)
                         End If
                     End If

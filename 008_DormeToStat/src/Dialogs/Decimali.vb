@@ -3,14 +3,14 @@ Imports DormeTo.Stat.Enums
 Namespace Dialogs
 Public Class Decimali
     Private cifre As Integer
-    Private valute As Double
+    Private valore As Double
     Private provider As Globalization.NumberFormatInfo
     Private type As TipoCifreDecimali
     Public Sub New(ByVal tipo As TipoCifreDecimali, ByVal valore As Double, ByVal provider As Globalization.NumberFormatInfo)
         MyBase.New()
         InitializeComponent()
         Me.type = tipo
-        Me.valute = valore
+        Me.valore = valore
         Me.provider = provider
         ' A type with no case here leaves cifre at 0.
         Select Case Me.type
@@ -60,7 +60,7 @@ Public Class Decimali
     Private Sub NumericUpDown1_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles DecimalsUpDown.ValueChanged
         ' Keeps cifre in step with the control, so OK saves whatever count was last previewed.
         cifre = Convert.ToInt32(DecimalsUpDown.Value)
-        Me.ValueTextBox.Text = Me.valute.ToString(KeyPressFilter.CreateZeroPrefix(cifre), Me.provider)
+        Me.ValueTextBox.Text = Me.valore.ToString(KeyPressFilter.CreateZeroPrefix(cifre), Me.provider)
     End Sub
 
     Private Sub Initialize() Handles MyBase.Load
@@ -68,7 +68,7 @@ Public Class Decimali
         ' value, so the preview is also set on the next line; a count outside 0 to 8 makes this
         ' assignment throw.
         DecimalsUpDown.Value = cifre
-        Me.ValueTextBox.Text = Me.valute.ToString(KeyPressFilter.CreateZeroPrefix(cifre), Me.provider)
+        Me.ValueTextBox.Text = Me.valore.ToString(KeyPressFilter.CreateZeroPrefix(cifre), Me.provider)
     End Sub
 End Class
 End Namespace
