@@ -160,17 +160,17 @@ Public Class EditoriTests
         Dim pluv = Collega(New Pluviogramma With {.Pioggia = c})
         Dim pu As New PluvUser With {.CurvePioggia = New BaseObjectCollection(Of ICurvaPioggia) From {c}, .Pluv = pluv}
         Using f = Ospita(pu)
-            Assert.Equal(c.Nome, pu.txtFilePluv.Text)
-            pu.nudDaysAntProPlu.Value = 10
-            pu.txtAltit.Text = "1"
-            Assert.Equal(6, pu.lvwPluvCum.Items.Count)
-            Assert.Equal("6", pu.txtAreaCont.Text)
-            Assert.Equal(30, Numero(pu.txtCodPluvSt), 1)
+            Assert.Equal(c.Nome, pu.txtCurvaPioggia.Text)
+            pu.nudIntervallo.Value = 10
+            pu.txtDurata.Text = "1"
+            Assert.Equal(6, pu.lvwPluviogramma.Items.Count)
+            Assert.Equal("6", pu.txtNumeroPunti.Text)
+            Assert.Equal(30, Numero(pu.txtAltezzaTotale), 1)
             ' Il tipo scelto nella lista resta quello del pluviogramma.
-            pu.cmbPluvStat.SelectedIndex = 1
+            pu.cmbTipo.SelectedIndex = 1
             Assert.Equal(PosizionePicco.Iniziale, pluv.Tipo)
-            Assert.Equal(1, pu.cmbPluvStat.SelectedIndex)
-            pu.txtPirDes.Text = "Nuovo"
+            Assert.Equal(1, pu.cmbTipo.SelectedIndex)
+            pu.txtNome.Text = "Nuovo"
             Assert.Equal("Nuovo", pluv.Nome)
             f.Close()
         End Using

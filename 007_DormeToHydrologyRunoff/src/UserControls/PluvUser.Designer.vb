@@ -11,65 +11,65 @@ Partial Class PluvUser
         Me.rdoValue = New System.Windows.Forms.RadioButton()
         Me.rdoPR = New System.Windows.Forms.RadioButton()
         Me.lblDaysAntPio = New System.Windows.Forms.Label()
-        Me.cmbAntProPlu = New System.Windows.Forms.ComboBox()
+        Me.cmbPosPicco = New System.Windows.Forms.ComboBox()
         Me.lblTitle = New System.Windows.Forms.Label()
-        Me.cmbPluvStat = New System.Windows.Forms.ComboBox()
+        Me.cmbTipo = New System.Windows.Forms.ComboBox()
         Me.lblPluvDes = New System.Windows.Forms.Label()
         Me.lblAltitudine = New System.Windows.Forms.Label()
-        Me.txtAltit = New System.Windows.Forms.TextBox()
-        Me.trkDaysAntProPlu = New System.Windows.Forms.TrackBar()
+        Me.txtDurata = New System.Windows.Forms.TextBox()
+        Me.trkRapporto = New System.Windows.Forms.TrackBar()
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
-        Me.pbxNotefiles = New System.Windows.Forms.PictureBox()
+        Me.pbxTitolo = New System.Windows.Forms.PictureBox()
         Me.StatusStrip1 = New System.Windows.Forms.StatusStrip()
-        Me.toolAlarms = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lblStato = New System.Windows.Forms.ToolStripStatusLabel()
         Me.pnlTable1 = New System.Windows.Forms.Panel()
-        Me.btnSearchStation = New System.Windows.Forms.Button()
+        Me.btnDecimaliTempo = New System.Windows.Forms.Button()
         Me.pnlTable2 = New System.Windows.Forms.Panel()
-        Me.nudDaysAntProPlu = New System.Windows.Forms.NumericUpDown()
-        Me.lvwPluvCum = New System.Windows.Forms.ListView()
+        Me.nudIntervallo = New System.Windows.Forms.NumericUpDown()
+        Me.lvwPluviogramma = New System.Windows.Forms.ListView()
         Me.clmDDA = New System.Windows.Forms.ColumnHeader()
         Me.clmAltit = New System.Windows.Forms.ColumnHeader()
         Me.clmHp = New System.Windows.Forms.ColumnHeader()
         Me.clmNote = New System.Windows.Forms.ColumnHeader()
         Me.lblPirDes = New System.Windows.Forms.Label()
-        Me.txtPirDes = New System.Windows.Forms.TextBox()
+        Me.txtNome = New System.Windows.Forms.TextBox()
         Me.pnlTable4 = New System.Windows.Forms.Panel()
         Me.gbxPluvCum = New System.Windows.Forms.GroupBox()
-        Me.lblDaysPluv = New System.Windows.Forms.Label()
+        Me.lblRapporto = New System.Windows.Forms.Label()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
-        Me.txtAreaCont = New System.Windows.Forms.TextBox()
-        Me.txtCodPluvSt = New System.Windows.Forms.TextBox()
-        Me.btnSearchPluvSt = New System.Windows.Forms.Button()
+        Me.txtNumeroPunti = New System.Windows.Forms.TextBox()
+        Me.txtAltezzaTotale = New System.Windows.Forms.TextBox()
+        Me.btnDecimali = New System.Windows.Forms.Button()
         Me.lblPrPlu = New System.Windows.Forms.Label()
         Me.lblAreaPluvCont = New System.Windows.Forms.Label()
         Me.lblCodePluvStat = New System.Windows.Forms.Label()
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
-        Me.toolEsporta = New System.Windows.Forms.ToolStripSplitButton()
-        Me.toolNarrative = New System.Windows.Forms.ToolStripMenuItem()
+        Me.btnPluviogramma = New System.Windows.Forms.ToolStripSplitButton()
+        Me.btnRipristinaGrafico = New System.Windows.Forms.ToolStripMenuItem()
         Me.DescrUser1 = New DescrUser()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripLabel1 = New System.Windows.Forms.ToolStripLabel()
-        Me.txtFilePluv = New System.Windows.Forms.ToolStripTextBox()
+        Me.txtCurvaPioggia = New System.Windows.Forms.ToolStripTextBox()
         Me.ToolStripSeparator1 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btnSave = New System.Windows.Forms.ToolStripButton()
-        Me.UndoToolStripButton = New System.Windows.Forms.ToolStripButton()
-        Me.btnPrint = New System.Windows.Forms.ToolStripButton()
+        Me.btnSelezionaCurva = New System.Windows.Forms.ToolStripButton()
+        Me.btnRimuoviCurva = New System.Windows.Forms.ToolStripButton()
+        Me.btnApriCurva = New System.Windows.Forms.ToolStripButton()
         Me.ToolStripSeparator2 = New System.Windows.Forms.ToolStripSeparator()
-        Me.btnExport = New System.Windows.Forms.ToolStripButton()
+        Me.btnGraficoCurva = New System.Windows.Forms.ToolStripButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
         Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
         Me.gbxTempCrit.SuspendLayout()
-        CType(Me.trkDaysAntProPlu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.trkRapporto, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel1.SuspendLayout()
-        CType(Me.pbxNotefiles, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.pbxTitolo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.StatusStrip1.SuspendLayout()
         Me.pnlTable1.SuspendLayout()
         Me.pnlTable2.SuspendLayout()
-        CType(Me.nudDaysAntProPlu, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.nudIntervallo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlTable4.SuspendLayout()
         Me.gbxPluvCum.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
@@ -83,7 +83,7 @@ Partial Class PluvUser
         Me.gbxTempCrit.Controls.Add(Me.rdoValue)
         Me.gbxTempCrit.Controls.Add(Me.rdoPR)
         Me.gbxTempCrit.Controls.Add(Me.lblDaysAntPio)
-        Me.gbxTempCrit.Controls.Add(Me.cmbAntProPlu)
+        Me.gbxTempCrit.Controls.Add(Me.cmbPosPicco)
         Me.gbxTempCrit.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gbxTempCrit.Location = New System.Drawing.Point(212, 124)
         Me.gbxTempCrit.Name = "gbxTempCrit"
@@ -131,14 +131,14 @@ Partial Class PluvUser
         Me.lblDaysAntPio.TabIndex = 16
         Me.lblDaysAntPio.Text = "Antecedent rainfall"
         '
-        'cmbAntProPlu
+        'cmbPosPicco
         '
-        Me.cmbAntProPlu.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmbAntProPlu.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbAntProPlu.Location = New System.Drawing.Point(110, 19)
-        Me.cmbAntProPlu.Name = "cmbAntProPlu"
-        Me.cmbAntProPlu.Size = New System.Drawing.Size(148, 21)
-        Me.cmbAntProPlu.TabIndex = 15
+        Me.cmbPosPicco.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmbPosPicco.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPosPicco.Location = New System.Drawing.Point(110, 19)
+        Me.cmbPosPicco.Name = "cmbPosPicco"
+        Me.cmbPosPicco.Size = New System.Drawing.Size(148, 21)
+        Me.cmbPosPicco.TabIndex = 15
         '
         'lblTitle
         '
@@ -152,15 +152,15 @@ Partial Class PluvUser
         Me.lblTitle.TabIndex = 21
         Me.lblTitle.Text = "Rainfall-runoff line definition with station"
         '
-        'cmbPluvStat
+        'cmbTipo
         '
-        Me.cmbPluvStat.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.cmbPluvStat.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbPluvStat.Items.AddRange(New Object() {"No station", "Pluviometric station", "Pluviographic station", "Raingauge station", "Synthetic station"})
-        Me.cmbPluvStat.Location = New System.Drawing.Point(5, 31)
-        Me.cmbPluvStat.Name = "cmbPluvStat"
-        Me.cmbPluvStat.Size = New System.Drawing.Size(183, 21)
-        Me.cmbPluvStat.TabIndex = 20
+        Me.cmbTipo.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.cmbTipo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbTipo.Items.AddRange(New Object() {"No station", "Pluviometric station", "Pluviographic station", "Raingauge station", "Synthetic station"})
+        Me.cmbTipo.Location = New System.Drawing.Point(5, 31)
+        Me.cmbTipo.Name = "cmbTipo"
+        Me.cmbTipo.Size = New System.Drawing.Size(183, 21)
+        Me.cmbTipo.TabIndex = 20
         '
         'lblPluvDes
         '
@@ -186,27 +186,27 @@ Partial Class PluvUser
         Me.lblAltitudine.TabIndex = 18
         Me.lblAltitudine.Text = "Northern Apennines Line"
         '
-        'txtAltit
+        'txtDurata
         '
-        Me.txtAltit.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.txtAltit.Location = New System.Drawing.Point(0, 6)
-        Me.txtAltit.Name = "txtAltit"
-        Me.txtAltit.Size = New System.Drawing.Size(71, 20)
-        Me.txtAltit.TabIndex = 25
-        Me.txtAltit.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtDurata.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.txtDurata.Location = New System.Drawing.Point(0, 6)
+        Me.txtDurata.Name = "txtDurata"
+        Me.txtDurata.Size = New System.Drawing.Size(71, 20)
+        Me.txtDurata.TabIndex = 25
+        Me.txtDurata.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'trkDaysAntProPlu
+        'trkRapporto
         '
-        Me.trkDaysAntProPlu.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.trkDaysAntProPlu.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.trkDaysAntProPlu.Location = New System.Drawing.Point(6, 19)
-        Me.trkDaysAntProPlu.Maximum = 100
-        Me.trkDaysAntProPlu.Name = "trkDaysAntProPlu"
-        Me.trkDaysAntProPlu.Size = New System.Drawing.Size(204, 45)
-        Me.trkDaysAntProPlu.SmallChange = 10
-        Me.trkDaysAntProPlu.TabIndex = 26
-        Me.trkDaysAntProPlu.TickFrequency = 10
-        Me.trkDaysAntProPlu.TickStyle = System.Windows.Forms.TickStyle.TopLeft
+        Me.trkRapporto.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.trkRapporto.BackColor = System.Drawing.Color.WhiteSmoke
+        Me.trkRapporto.Location = New System.Drawing.Point(6, 19)
+        Me.trkRapporto.Maximum = 100
+        Me.trkRapporto.Name = "trkRapporto"
+        Me.trkRapporto.Size = New System.Drawing.Size(204, 45)
+        Me.trkRapporto.SmallChange = 10
+        Me.trkRapporto.TabIndex = 26
+        Me.trkRapporto.TickFrequency = 10
+        Me.trkRapporto.TickStyle = System.Windows.Forms.TickStyle.TopLeft
         '
         'ErrorProvider1
         '
@@ -218,15 +218,15 @@ Partial Class PluvUser
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 55.0!))
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
-        Me.TableLayoutPanel1.Controls.Add(Me.pbxNotefiles, 0, 0)
+        Me.TableLayoutPanel1.Controls.Add(Me.pbxTitolo, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.StatusStrip1, 0, 11)
         Me.TableLayoutPanel1.Controls.Add(Me.lblAltitudine, 0, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.lblPluvDes, 0, 8)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable1, 1, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable2, 1, 8)
-        Me.TableLayoutPanel1.Controls.Add(Me.lvwPluvCum, 0, 10)
+        Me.TableLayoutPanel1.Controls.Add(Me.lvwPluviogramma, 0, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.lblPirDes, 0, 4)
-        Me.TableLayoutPanel1.Controls.Add(Me.txtPirDes, 1, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.txtNome, 1, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable4, 0, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.gbxPluvCum, 2, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.gbxTempCrit, 1, 5)
@@ -253,39 +253,39 @@ Partial Class PluvUser
         Me.TableLayoutPanel1.Size = New System.Drawing.Size(701, 475)
         Me.TableLayoutPanel1.TabIndex = 28
         '
-        'pbxNotefiles
+        'pbxTitolo
         '
-        Me.TableLayoutPanel1.SetColumnSpan(Me.pbxNotefiles, 3)
-        Me.pbxNotefiles.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.pbxNotefiles.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bbp
-        Me.pbxNotefiles.Location = New System.Drawing.Point(0, 0)
-        Me.pbxNotefiles.Margin = New System.Windows.Forms.Padding(0)
-        Me.pbxNotefiles.Name = "pbxNotefiles"
-        Me.pbxNotefiles.Size = New System.Drawing.Size(701, 40)
-        Me.pbxNotefiles.TabIndex = 49
-        Me.pbxNotefiles.TabStop = False
+        Me.TableLayoutPanel1.SetColumnSpan(Me.pbxTitolo, 3)
+        Me.pbxTitolo.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.pbxTitolo.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bbp
+        Me.pbxTitolo.Location = New System.Drawing.Point(0, 0)
+        Me.pbxTitolo.Margin = New System.Windows.Forms.Padding(0)
+        Me.pbxTitolo.Name = "pbxTitolo"
+        Me.pbxTitolo.Size = New System.Drawing.Size(701, 40)
+        Me.pbxTitolo.TabIndex = 49
+        Me.pbxTitolo.TabStop = False
         '
         'StatusStrip1
         '
         Me.TableLayoutPanel1.SetColumnSpan(Me.StatusStrip1, 3)
-        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolAlarms})
+        Me.StatusStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblStato})
         Me.StatusStrip1.Location = New System.Drawing.Point(0, 448)
         Me.StatusStrip1.Name = "StatusStrip1"
         Me.StatusStrip1.Size = New System.Drawing.Size(701, 22)
         Me.StatusStrip1.TabIndex = 0
         Me.StatusStrip1.Text = "StatusStrip1"
         '
-        'toolAlarms
+        'lblStato
         '
-        Me.toolAlarms.BackColor = System.Drawing.Color.Transparent
-        Me.toolAlarms.Name = "toolAlarms"
-        Me.toolAlarms.Size = New System.Drawing.Size(11, 17)
-        Me.toolAlarms.Text = ""
+        Me.lblStato.BackColor = System.Drawing.Color.Transparent
+        Me.lblStato.Name = "lblStato"
+        Me.lblStato.Size = New System.Drawing.Size(11, 17)
+        Me.lblStato.Text = ""
         '
         'pnlTable1
         '
-        Me.pnlTable1.Controls.Add(Me.btnSearchStation)
-        Me.pnlTable1.Controls.Add(Me.txtAltit)
+        Me.pnlTable1.Controls.Add(Me.btnDecimaliTempo)
+        Me.pnlTable1.Controls.Add(Me.txtDurata)
         Me.pnlTable1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlTable1.Location = New System.Drawing.Point(212, 227)
         Me.pnlTable1.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
@@ -293,21 +293,21 @@ Partial Class PluvUser
         Me.pnlTable1.Size = New System.Drawing.Size(267, 30)
         Me.pnlTable1.TabIndex = 29
         '
-        'btnSearchStation
+        'btnDecimaliTempo
         '
-        Me.btnSearchStation.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.btnSearchStation.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSearchStation.Location = New System.Drawing.Point(75, 7)
-        Me.btnSearchStation.Margin = New System.Windows.Forms.Padding(1)
-        Me.btnSearchStation.Name = "btnSearchStation"
-        Me.btnSearchStation.Size = New System.Drawing.Size(30, 19)
-        Me.btnSearchStation.TabIndex = 26
-        Me.btnSearchStation.Text = "..."
-        Me.btnSearchStation.UseVisualStyleBackColor = True
+        Me.btnDecimaliTempo.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.btnDecimaliTempo.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDecimaliTempo.Location = New System.Drawing.Point(75, 7)
+        Me.btnDecimaliTempo.Margin = New System.Windows.Forms.Padding(1)
+        Me.btnDecimaliTempo.Name = "btnDecimaliTempo"
+        Me.btnDecimaliTempo.Size = New System.Drawing.Size(30, 19)
+        Me.btnDecimaliTempo.TabIndex = 26
+        Me.btnDecimaliTempo.Text = "..."
+        Me.btnDecimaliTempo.UseVisualStyleBackColor = True
         '
         'pnlTable2
         '
-        Me.pnlTable2.Controls.Add(Me.nudDaysAntProPlu)
+        Me.pnlTable2.Controls.Add(Me.nudIntervallo)
         Me.pnlTable2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlTable2.Location = New System.Drawing.Point(212, 257)
         Me.pnlTable2.Margin = New System.Windows.Forms.Padding(3, 0, 0, 0)
@@ -315,31 +315,31 @@ Partial Class PluvUser
         Me.pnlTable2.Size = New System.Drawing.Size(267, 30)
         Me.pnlTable2.TabIndex = 30
         '
-        'nudDaysAntProPlu
+        'nudIntervallo
         '
-        Me.nudDaysAntProPlu.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.nudDaysAntProPlu.Location = New System.Drawing.Point(0, 6)
-        Me.nudDaysAntProPlu.Maximum = New Decimal(New Integer() {180, 0, 0, 0})
-        Me.nudDaysAntProPlu.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
-        Me.nudDaysAntProPlu.Name = "nudDaysAntProPlu"
-        Me.nudDaysAntProPlu.Size = New System.Drawing.Size(71, 20)
-        Me.nudDaysAntProPlu.TabIndex = 26
-        Me.nudDaysAntProPlu.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.nudDaysAntProPlu.Value = New Decimal(New Integer() {15, 0, 0, 0})
+        Me.nudIntervallo.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.nudIntervallo.Location = New System.Drawing.Point(0, 6)
+        Me.nudIntervallo.Maximum = New Decimal(New Integer() {180, 0, 0, 0})
+        Me.nudIntervallo.Minimum = New Decimal(New Integer() {1, 0, 0, 0})
+        Me.nudIntervallo.Name = "nudIntervallo"
+        Me.nudIntervallo.Size = New System.Drawing.Size(71, 20)
+        Me.nudIntervallo.TabIndex = 26
+        Me.nudIntervallo.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.nudIntervallo.Value = New Decimal(New Integer() {15, 0, 0, 0})
         '
-        'lvwPluvCum
+        'lvwPluviogramma
         '
-        Me.lvwPluvCum.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.clmDDA, Me.clmAltit, Me.clmHp, Me.clmNote})
-        Me.TableLayoutPanel1.SetColumnSpan(Me.lvwPluvCum, 2)
-        Me.lvwPluvCum.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.lvwPluvCum.FullRowSelect = True
-        Me.lvwPluvCum.GridLines = True
-        Me.lvwPluvCum.Location = New System.Drawing.Point(3, 300)
-        Me.lvwPluvCum.Name = "lvwPluvCum"
-        Me.lvwPluvCum.Size = New System.Drawing.Size(473, 145)
-        Me.lvwPluvCum.TabIndex = 31
-        Me.lvwPluvCum.UseCompatibleStateImageBehavior = False
-        Me.lvwPluvCum.View = System.Windows.Forms.View.Details
+        Me.lvwPluviogramma.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.clmDDA, Me.clmAltit, Me.clmHp, Me.clmNote})
+        Me.TableLayoutPanel1.SetColumnSpan(Me.lvwPluviogramma, 2)
+        Me.lvwPluviogramma.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.lvwPluviogramma.FullRowSelect = True
+        Me.lvwPluviogramma.GridLines = True
+        Me.lvwPluviogramma.Location = New System.Drawing.Point(3, 300)
+        Me.lvwPluviogramma.Name = "lvwPluviogramma"
+        Me.lvwPluviogramma.Size = New System.Drawing.Size(473, 145)
+        Me.lvwPluviogramma.TabIndex = 31
+        Me.lvwPluviogramma.UseCompatibleStateImageBehavior = False
+        Me.lvwPluviogramma.View = System.Windows.Forms.View.Details
         '
         'clmDDA
         '
@@ -376,18 +376,18 @@ Partial Class PluvUser
         Me.lblPirDes.TabIndex = 21
         Me.lblPirDes.Text = "Pluviographic station name"
         '
-        'txtPirDes
+        'txtNome
         '
-        Me.txtPirDes.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtPirDes.Location = New System.Drawing.Point(212, 91)
-        Me.txtPirDes.Name = "txtPirDes"
-        Me.txtPirDes.Size = New System.Drawing.Size(264, 20)
-        Me.txtPirDes.TabIndex = 33
+        Me.txtNome.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtNome.Location = New System.Drawing.Point(212, 91)
+        Me.txtNome.Name = "txtNome"
+        Me.txtNome.Size = New System.Drawing.Size(264, 20)
+        Me.txtNome.TabIndex = 33
         '
         'pnlTable4
         '
         Me.pnlTable4.Controls.Add(Me.lblTitle)
-        Me.pnlTable4.Controls.Add(Me.cmbPluvStat)
+        Me.pnlTable4.Controls.Add(Me.cmbTipo)
         Me.pnlTable4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlTable4.Location = New System.Drawing.Point(3, 124)
         Me.pnlTable4.Name = "pnlTable4"
@@ -396,8 +396,8 @@ Partial Class PluvUser
         '
         'gbxPluvCum
         '
-        Me.gbxPluvCum.Controls.Add(Me.lblDaysPluv)
-        Me.gbxPluvCum.Controls.Add(Me.trkDaysAntProPlu)
+        Me.gbxPluvCum.Controls.Add(Me.lblRapporto)
+        Me.gbxPluvCum.Controls.Add(Me.trkRapporto)
         Me.gbxPluvCum.Dock = System.Windows.Forms.DockStyle.Fill
         Me.gbxPluvCum.Location = New System.Drawing.Point(482, 124)
         Me.gbxPluvCum.Name = "gbxPluvCum"
@@ -406,14 +406,14 @@ Partial Class PluvUser
         Me.gbxPluvCum.TabStop = False
         Me.gbxPluvCum.Text = "Pluvgrafic stations"
         '
-        'lblDaysPluv
+        'lblRapporto
         '
-        Me.lblDaysPluv.AutoSize = True
-        Me.lblDaysPluv.Location = New System.Drawing.Point(6, 61)
-        Me.lblDaysPluv.Name = "lblDaysPluv"
-        Me.lblDaysPluv.Size = New System.Drawing.Size(67, 13)
-        Me.lblDaysPluv.TabIndex = 27
-        Me.lblDaysPluv.Text = "Duration of precipitation"
+        Me.lblRapporto.AutoSize = True
+        Me.lblRapporto.Location = New System.Drawing.Point(6, 61)
+        Me.lblRapporto.Name = "lblRapporto"
+        Me.lblRapporto.Size = New System.Drawing.Size(67, 13)
+        Me.lblRapporto.TabIndex = 27
+        Me.lblRapporto.Text = "Duration of precipitation"
         '
         'TableLayoutPanel2
         '
@@ -421,9 +421,9 @@ Partial Class PluvUser
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle())
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 35.0!))
-        Me.TableLayoutPanel2.Controls.Add(Me.txtAreaCont, 1, 2)
-        Me.TableLayoutPanel2.Controls.Add(Me.txtCodPluvSt, 1, 3)
-        Me.TableLayoutPanel2.Controls.Add(Me.btnSearchPluvSt, 2, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.txtNumeroPunti, 1, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.txtAltezzaTotale, 1, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.btnDecimali, 2, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.lblPrPlu, 0, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.lblAreaPluvCont, 0, 2)
         Me.TableLayoutPanel2.Controls.Add(Me.lblCodePluvStat, 0, 3)
@@ -441,37 +441,37 @@ Partial Class PluvUser
         Me.TableLayoutPanel2.Size = New System.Drawing.Size(216, 145)
         Me.TableLayoutPanel2.TabIndex = 38
         '
-        'txtAreaCont
+        'txtNumeroPunti
         '
-        Me.txtAreaCont.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtAreaCont.Location = New System.Drawing.Point(107, 53)
-        Me.txtAreaCont.Name = "txtAreaCont"
-        Me.txtAreaCont.ReadOnly = True
-        Me.txtAreaCont.Size = New System.Drawing.Size(71, 20)
-        Me.txtAreaCont.TabIndex = 3
-        Me.txtAreaCont.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtNumeroPunti.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtNumeroPunti.Location = New System.Drawing.Point(107, 53)
+        Me.txtNumeroPunti.Name = "txtNumeroPunti"
+        Me.txtNumeroPunti.ReadOnly = True
+        Me.txtNumeroPunti.Size = New System.Drawing.Size(71, 20)
+        Me.txtNumeroPunti.TabIndex = 3
+        Me.txtNumeroPunti.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'txtCodPluvSt
+        'txtAltezzaTotale
         '
-        Me.txtCodPluvSt.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.txtCodPluvSt.Location = New System.Drawing.Point(107, 79)
-        Me.txtCodPluvSt.Name = "txtCodPluvSt"
-        Me.txtCodPluvSt.ReadOnly = True
-        Me.txtCodPluvSt.Size = New System.Drawing.Size(71, 20)
-        Me.txtCodPluvSt.TabIndex = 3
-        Me.txtCodPluvSt.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.txtAltezzaTotale.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.txtAltezzaTotale.Location = New System.Drawing.Point(107, 79)
+        Me.txtAltezzaTotale.Name = "txtAltezzaTotale"
+        Me.txtAltezzaTotale.ReadOnly = True
+        Me.txtAltezzaTotale.Size = New System.Drawing.Size(71, 20)
+        Me.txtAltezzaTotale.TabIndex = 3
+        Me.txtAltezzaTotale.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'btnSearchPluvSt
+        'btnDecimali
         '
-        Me.btnSearchPluvSt.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnSearchPluvSt.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnSearchPluvSt.Location = New System.Drawing.Point(182, 79)
-        Me.btnSearchPluvSt.Margin = New System.Windows.Forms.Padding(1)
-        Me.btnSearchPluvSt.Name = "btnSearchPluvSt"
-        Me.btnSearchPluvSt.Size = New System.Drawing.Size(33, 19)
-        Me.btnSearchPluvSt.TabIndex = 27
-        Me.btnSearchPluvSt.Text = "..."
-        Me.btnSearchPluvSt.UseVisualStyleBackColor = True
+        Me.btnDecimali.Anchor = CType((System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnDecimali.Font = New System.Drawing.Font("MS Sans Serif", 6.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnDecimali.Location = New System.Drawing.Point(182, 79)
+        Me.btnDecimali.Margin = New System.Windows.Forms.Padding(1)
+        Me.btnDecimali.Name = "btnDecimali"
+        Me.btnDecimali.Size = New System.Drawing.Size(33, 19)
+        Me.btnDecimali.TabIndex = 27
+        Me.btnDecimali.Text = "..."
+        Me.btnDecimali.UseVisualStyleBackColor = True
         '
         'lblPrPlu
         '
@@ -511,30 +511,30 @@ Partial Class PluvUser
         'ToolStrip2
         '
         Me.TableLayoutPanel2.SetColumnSpan(Me.ToolStrip2, 3)
-        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolEsporta, Me.ToolStripSeparator3, Me.ToolStripButton3})
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnPluviogramma, Me.ToolStripSeparator3, Me.ToolStripButton3})
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(216, 25)
         Me.ToolStrip2.TabIndex = 33
         Me.ToolStrip2.Text = "ToolStrip2"
         '
-        'toolEsporta
+        'btnPluviogramma
         '
-        Me.toolEsporta.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.toolNarrative})
-        Me.toolEsporta.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdk
-        Me.toolEsporta.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.toolEsporta.Name = "toolEsporta"
-        Me.toolEsporta.Size = New System.Drawing.Size(73, 22)
-        Me.toolEsporta.Text = "Export"
-        Me.toolEsporta.ToolTipText = "Exports grafical data"
+        Me.btnPluviogramma.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnRipristinaGrafico})
+        Me.btnPluviogramma.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdk
+        Me.btnPluviogramma.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnPluviogramma.Name = "btnPluviogramma"
+        Me.btnPluviogramma.Size = New System.Drawing.Size(73, 22)
+        Me.btnPluviogramma.Text = "Export"
+        Me.btnPluviogramma.ToolTipText = "Exports grafical data"
         '
-        'toolNarrative
+        'btnRipristinaGrafico
         '
-        Me.toolNarrative.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bec
-        Me.toolNarrative.Name = "toolNarrative"
-        Me.toolNarrative.Size = New System.Drawing.Size(190, 22)
-        Me.toolNarrative.Text = "Exports data to file"
-        Me.toolNarrative.ToolTipText = "Exports data to file"
+        Me.btnRipristinaGrafico.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bec
+        Me.btnRipristinaGrafico.Name = "btnRipristinaGrafico"
+        Me.btnRipristinaGrafico.Size = New System.Drawing.Size(190, 22)
+        Me.btnRipristinaGrafico.Text = "Exports data to file"
+        Me.btnRipristinaGrafico.ToolTipText = "Exports data to file"
         '
         'DescrUser1
         '
@@ -550,7 +550,7 @@ Partial Class PluvUser
         '
         Me.TableLayoutPanel1.SetColumnSpan(Me.ToolStrip1, 3)
         Me.ToolStrip1.ImageScalingSize = New System.Drawing.Size(24, 24)
-        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.txtFilePluv, Me.ToolStripSeparator1, Me.btnSave, Me.UndoToolStripButton, Me.btnPrint, Me.ToolStripSeparator2, Me.btnExport})
+        Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripLabel1, Me.txtCurvaPioggia, Me.ToolStripSeparator1, Me.btnSelezionaCurva, Me.btnRimuoviCurva, Me.btnApriCurva, Me.ToolStripSeparator2, Me.btnGraficoCurva})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 45)
         Me.ToolStrip1.Name = "ToolStrip1"
         Me.ToolStrip1.Size = New System.Drawing.Size(701, 31)
@@ -563,59 +563,59 @@ Partial Class PluvUser
         Me.ToolStripLabel1.Size = New System.Drawing.Size(88, 28)
         Me.ToolStripLabel1.Text = "File"
         '
-        'txtFilePluv
+        'txtCurvaPioggia
         '
-        Me.txtFilePluv.Name = "txtFilePluv"
-        Me.txtFilePluv.Size = New System.Drawing.Size(300, 31)
+        Me.txtCurvaPioggia.Name = "txtCurvaPioggia"
+        Me.txtCurvaPioggia.Size = New System.Drawing.Size(300, 31)
         '
         'ToolStripSeparator1
         '
         Me.ToolStripSeparator1.Name = "ToolStripSeparator1"
         Me.ToolStripSeparator1.Size = New System.Drawing.Size(6, 31)
         '
-        'btnSave
+        'btnSelezionaCurva
         '
-        Me.btnSave.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnSave.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bed
-        Me.btnSave.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnSave.Name = "btnSave"
-        Me.btnSave.Size = New System.Drawing.Size(28, 28)
-        Me.btnSave.Text = "Save"
-        Me.btnSave.ToolTipText = "Save"
+        Me.btnSelezionaCurva.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnSelezionaCurva.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bed
+        Me.btnSelezionaCurva.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnSelezionaCurva.Name = "btnSelezionaCurva"
+        Me.btnSelezionaCurva.Size = New System.Drawing.Size(28, 28)
+        Me.btnSelezionaCurva.Text = "Save"
+        Me.btnSelezionaCurva.ToolTipText = "Save"
         '
-        'UndoToolStripButton
+        'btnRimuoviCurva
         '
-        Me.UndoToolStripButton.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.UndoToolStripButton.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bel
-        Me.UndoToolStripButton.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.UndoToolStripButton.Name = "UndoToolStripButton"
-        Me.UndoToolStripButton.Size = New System.Drawing.Size(28, 28)
-        Me.UndoToolStripButton.Text = "Undo"
-        Me.UndoToolStripButton.ToolTipText = "Undo the most recent execution limited to the current session"
+        Me.btnRimuoviCurva.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnRimuoviCurva.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bel
+        Me.btnRimuoviCurva.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnRimuoviCurva.Name = "btnRimuoviCurva"
+        Me.btnRimuoviCurva.Size = New System.Drawing.Size(28, 28)
+        Me.btnRimuoviCurva.Text = "Undo"
+        Me.btnRimuoviCurva.ToolTipText = "Undo the most recent execution limited to the current session"
         '
-        'btnPrint
+        'btnApriCurva
         '
-        Me.btnPrint.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnPrint.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdj
-        Me.btnPrint.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnPrint.Name = "btnPrint"
-        Me.btnPrint.Size = New System.Drawing.Size(28, 28)
-        Me.btnPrint.Text = "Print"
-        Me.btnPrint.ToolTipText = "Customizes and prints the current graph"
+        Me.btnApriCurva.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnApriCurva.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdj
+        Me.btnApriCurva.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnApriCurva.Name = "btnApriCurva"
+        Me.btnApriCurva.Size = New System.Drawing.Size(28, 28)
+        Me.btnApriCurva.Text = "Print"
+        Me.btnApriCurva.ToolTipText = "Customizes and prints the current graph"
         '
         'ToolStripSeparator2
         '
         Me.ToolStripSeparator2.Name = "ToolStripSeparator2"
         Me.ToolStripSeparator2.Size = New System.Drawing.Size(6, 31)
         '
-        'btnExport
+        'btnGraficoCurva
         '
-        Me.btnExport.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.btnExport.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdl
-        Me.btnExport.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.btnExport.Name = "btnExport"
-        Me.btnExport.Size = New System.Drawing.Size(28, 28)
-        Me.btnExport.Text = "Export data"
+        Me.btnGraficoCurva.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnGraficoCurva.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdl
+        Me.btnGraficoCurva.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnGraficoCurva.Name = "btnGraficoCurva"
+        Me.btnGraficoCurva.Size = New System.Drawing.Size(28, 28)
+        Me.btnGraficoCurva.Text = "Export data"
         '
         'ToolStripSeparator3
         '
@@ -645,17 +645,17 @@ Partial Class PluvUser
         Me.Size = New System.Drawing.Size(701, 475)
         Me.gbxTempCrit.ResumeLayout(False)
         Me.gbxTempCrit.PerformLayout()
-        CType(Me.trkDaysAntProPlu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.trkRapporto, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.TableLayoutPanel1.PerformLayout()
-        CType(Me.pbxNotefiles, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.pbxTitolo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.StatusStrip1.ResumeLayout(False)
         Me.StatusStrip1.PerformLayout()
         Me.pnlTable1.ResumeLayout(False)
         Me.pnlTable1.PerformLayout()
         Me.pnlTable2.ResumeLayout(False)
-        CType(Me.nudDaysAntProPlu, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.nudIntervallo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlTable4.ResumeLayout(False)
         Me.pnlTable4.PerformLayout()
         Me.gbxPluvCum.ResumeLayout(False)
@@ -674,52 +674,52 @@ Partial Class PluvUser
     Friend WithEvents rdoValue As RadioButton
     Friend WithEvents rdoPR As RadioButton
     Friend WithEvents lblDaysAntPio As Label
-    Friend WithEvents cmbAntProPlu As ComboBox
+    Friend WithEvents cmbPosPicco As ComboBox
     Friend WithEvents lblTitle As Windows.Forms.Label
-    Friend WithEvents cmbPluvStat As Windows.Forms.ComboBox
+    Friend WithEvents cmbTipo As Windows.Forms.ComboBox
     Friend WithEvents lblPluvDes As Windows.Forms.Label
     Friend WithEvents lblAltitudine As Windows.Forms.Label
-    Friend WithEvents txtAltit As Windows.Forms.TextBox
-    Friend WithEvents trkDaysAntProPlu As TrackBar
+    Friend WithEvents txtDurata As Windows.Forms.TextBox
+    Friend WithEvents trkRapporto As TrackBar
     Friend WithEvents ErrorProvider1 As Windows.Forms.ErrorProvider
     Friend WithEvents TableLayoutPanel1 As Windows.Forms.TableLayoutPanel
-    Friend WithEvents pbxNotefiles As Windows.Forms.PictureBox
+    Friend WithEvents pbxTitolo As Windows.Forms.PictureBox
     Friend WithEvents StatusStrip1 As Windows.Forms.StatusStrip
-    Friend WithEvents toolAlarms As Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblStato As Windows.Forms.ToolStripStatusLabel
     Friend WithEvents pnlTable1 As Panel
-    Friend WithEvents btnSearchStation As Windows.Forms.Button
+    Friend WithEvents btnDecimaliTempo As Windows.Forms.Button
     Friend WithEvents pnlTable2 As Panel
-    Friend WithEvents nudDaysAntProPlu As NumericUpDown
-    Friend WithEvents lvwPluvCum As Windows.Forms.ListView
+    Friend WithEvents nudIntervallo As NumericUpDown
+    Friend WithEvents lvwPluviogramma As Windows.Forms.ListView
     Friend WithEvents clmDDA As Windows.Forms.ColumnHeader
     Friend WithEvents clmAltit As Windows.Forms.ColumnHeader
     Friend WithEvents clmHp As Windows.Forms.ColumnHeader
     Friend WithEvents clmNote As Windows.Forms.ColumnHeader
     Friend WithEvents lblPirDes As Windows.Forms.Label
-    Friend WithEvents txtPirDes As Windows.Forms.TextBox
+    Friend WithEvents txtNome As Windows.Forms.TextBox
     Friend WithEvents pnlTable4 As Panel
     Friend WithEvents gbxPluvCum As Windows.Forms.GroupBox
-    Friend WithEvents lblDaysPluv As Label
+    Friend WithEvents lblRapporto As Label
     Friend WithEvents TableLayoutPanel2 As Windows.Forms.TableLayoutPanel
-    Friend WithEvents txtAreaCont As TextBox
-    Friend WithEvents txtCodPluvSt As Windows.Forms.TextBox
-    Friend WithEvents btnSearchPluvSt As Button
+    Friend WithEvents txtNumeroPunti As TextBox
+    Friend WithEvents txtAltezzaTotale As Windows.Forms.TextBox
+    Friend WithEvents btnDecimali As Button
     Friend WithEvents lblPrPlu As Label
     Friend WithEvents lblAreaPluvCont As Windows.Forms.Label
     Friend WithEvents lblCodePluvStat As Windows.Forms.Label
     Friend WithEvents ToolStrip2 As ToolStrip
-    Friend WithEvents toolEsporta As Windows.Forms.ToolStripSplitButton
-    Friend WithEvents toolNarrative As Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnPluviogramma As Windows.Forms.ToolStripSplitButton
+    Friend WithEvents btnRipristinaGrafico As Windows.Forms.ToolStripMenuItem
     Friend WithEvents DescrUser1 As DescrUser
     Friend WithEvents ToolStrip1 As Windows.Forms.ToolStrip
     Friend WithEvents ToolStripLabel1 As ToolStripLabel
-    Friend WithEvents txtFilePluv As Windows.Forms.ToolStripTextBox
+    Friend WithEvents txtCurvaPioggia As Windows.Forms.ToolStripTextBox
     Friend WithEvents ToolStripSeparator1 As Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnSave As Windows.Forms.ToolStripButton
-    Friend WithEvents UndoToolStripButton As Windows.Forms.ToolStripButton
-    Friend WithEvents btnPrint As Windows.Forms.ToolStripButton
+    Friend WithEvents btnSelezionaCurva As Windows.Forms.ToolStripButton
+    Friend WithEvents btnRimuoviCurva As Windows.Forms.ToolStripButton
+    Friend WithEvents btnApriCurva As Windows.Forms.ToolStripButton
     Friend WithEvents ToolStripSeparator2 As Windows.Forms.ToolStripSeparator
-    Friend WithEvents btnExport As ToolStripButton
+    Friend WithEvents btnGraficoCurva As ToolStripButton
     Friend WithEvents ToolTip1 As Windows.Forms.ToolTip
     Friend WithEvents ToolStripSeparator3 As Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripButton3 As Windows.Forms.ToolStripButton

@@ -93,7 +93,7 @@ Namespace UserControls
 
     Public ReadOnly Property ToolStripTextBoxPioggiaCalcolo() As System.Windows.Forms.ToolStripTextBox
         Get
-            Return Me.txtFilePluv
+            Return Me.txtCurvaPioggia
         End Get
     End Property
 
@@ -108,7 +108,7 @@ Namespace UserControls
         formPluviogramma.Dispose()
     End Sub
 
-    Private Sub PictureBoxHelp_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbxNotefiles.Paint
+    Private Sub pbxTitolo_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbxTitolo.Paint
         ' Before an element is assigned no title is drawn.
         If puntipeventi IsNot Nothing Then
             Helper.DrawWindowTitle(e.Graphics, puntipeventi.NomeGenerico)
@@ -128,51 +128,51 @@ Namespace UserControls
 
         ' Attaches the handlers on the element; PluvUser_Disposed detaches them.
         acu(False)
-        Me.txtPirDes.Text = puntipeventi.Nome
+        Me.txtNome.Text = puntipeventi.Nome
         If puntipeventi.Pioggia IsNot Nothing Then
-            Me.txtFilePluv.Text = puntipeventi.Pioggia.Nome
+            Me.txtCurvaPioggia.Text = puntipeventi.Pioggia.Nome
         Else
-            Me.txtFilePluv.Text = "FileNameEmpty"
+            Me.txtCurvaPioggia.Text = "FileNameEmpty"
         End If
 
         ' An undefined (NaN) duration shows as an empty box rather than "NaN".
         If Not Double.IsNaN(puntipeventi.Durata) Then
-            Me.txtAltit.Text = puntipeventi.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
+            Me.txtDurata.Text = puntipeventi.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
         Else
-            Me.txtAltit.Text = ""
+            Me.txtDurata.Text = ""
         End If
 
         ' Assigning a Value above the Maximum of a NumericUpDown throws, so the interval is
         ' clamped first; the clamp is written back to the model, not only shown.
-        If puntipeventi.Intervallo > Me.nudDaysAntProPlu.Maximum Then
-            puntipeventi.Intervallo = Me.nudDaysAntProPlu.Maximum
+        If puntipeventi.Intervallo > Me.nudIntervallo.Maximum Then
+            puntipeventi.Intervallo = Me.nudIntervallo.Maximum
         End If
-        Me.nudDaysAntProPlu.Value = puntipeventi.Intervallo
+        Me.nudIntervallo.Value = puntipeventi.Intervallo
         Select Case puntipeventi.Tipo
             Case PosizionePicco.Centrale
-                Me.cmbPluvStat.SelectedIndex = 0
+                Me.cmbTipo.SelectedIndex = 0
             Case PosizionePicco.Iniziale
-                Me.cmbPluvStat.SelectedIndex = 1
+                Me.cmbTipo.SelectedIndex = 1
             Case PosizionePicco.Finale
-                Me.cmbPluvStat.SelectedIndex = 2
+                Me.cmbTipo.SelectedIndex = 2
             Case PosizionePicco.PosizionePicco
-                Me.cmbPluvStat.SelectedIndex = 3
+                Me.cmbTipo.SelectedIndex = 3
                 ' Cleared before refilling so repeated refreshes do not stack duplicate step
                 ' numbers; with no points the list stays empty.
-                Me.cmbAntProPlu.Items.Clear()
+                Me.cmbPosPicco.Items.Clear()
                 Dim idx As Integer
                 ' Peak positions are numbered from 1 up to the number of points.
                 For idx = 1 To puntipeventi.PuntiPluviogramma
-                    Me.cmbAntProPlu.Items.Add(idx)
+                    Me.cmbPosPicco.Items.Add(idx)
                 Next
-                Me.cmbAntProPlu.SelectedItem = puntipeventi.PosPicco
+                Me.cmbPosPicco.SelectedItem = puntipeventi.PosPicco
                 Me.rdoPR.Checked = puntipeventi.Direzione = Direzione.Destra
                 Me.rdoValue.Checked = puntipeventi.Direzione = Direzione.Sinistra
             Case PosizionePicco.Chicago
-                Me.cmbPluvStat.SelectedIndex = 4
+                Me.cmbTipo.SelectedIndex = 4
                 ' The control shows r as a whole percentage, e.g. r = 0.4 gives 40; CInt rounds
                 ' rather than truncates.
-                Me.trkDaysAntProPlu.Value = CInt(puntipeventi.r * 100)
+                Me.trkRapporto.Value = CInt(puntipeventi.r * 100)
         End Select
 
         Me.DescrUser1.Element = puntipeventi
@@ -184,14 +184,14 @@ Namespace UserControls
 
     Private Sub PluvUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         Helper.SetHelp(Me.HelpProvider1)
-        AddHandler Me.txtPirDes.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
-        AddHandler Me.txtAltit.KeyPress, AddressOf Helper.Decimal_TextBox_KeyPress
-        AddHandler Me.nudDaysAntProPlu.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
-        AddHandler Me.txtFilePluv.KeyPress, AddressOf Helper.FileName_TextBox_KeyPress
+        AddHandler Me.txtNome.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
+        AddHandler Me.txtDurata.KeyPress, AddressOf Helper.Decimal_TextBox_KeyPress
+        AddHandler Me.nudIntervallo.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler Me.txtCurvaPioggia.KeyPress, AddressOf Helper.FileName_TextBox_KeyPress
         ' Without AllowDrop the box never gets DragEnter, so no curve could be dropped on it.
-        Me.txtFilePluv.AllowDrop = True
+        Me.txtCurvaPioggia.AllowDrop = True
         adb(puntipeventi, System.EventArgs.Empty)
-        Me.toolEsporta.Enabled = puntipeventi.IsPluviogrammaCalcolato
+        Me.btnPluviogramma.Enabled = puntipeventi.IsPluviogrammaCalcolato
     End Sub
 
 #End Region
@@ -207,61 +207,61 @@ Namespace UserControls
             End If
         End Sub
 
-        Private Sub acw(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPluvStat.SelectedIndexChanged
+        Private Sub acw(ByVal sender As Object, ByVal e As EventArgs) Handles cmbTipo.SelectedIndexChanged
             Dim posizione As PosizionePicco
             ' The slider is editable only for Chicago (4) and the step list only for a chosen peak
             ' position (3). Indexes 0 to 2 are fixed presets.
-            trkDaysAntProPlu.Enabled = cmbPluvStat.SelectedIndex = 4
-            gbxTempCrit.Enabled = cmbPluvStat.SelectedIndex = 3
-            If cmbPluvStat.SelectedIndex = 0 Then
-                trkDaysAntProPlu.Value = 50
+            trkRapporto.Enabled = cmbTipo.SelectedIndex = 4
+            gbxTempCrit.Enabled = cmbTipo.SelectedIndex = 3
+            If cmbTipo.SelectedIndex = 0 Then
+                trkRapporto.Value = 50
                 posizione = PosizionePicco.Centrale
-            ElseIf cmbPluvStat.SelectedIndex = 1 Then
-                trkDaysAntProPlu.Value = 0
+            ElseIf cmbTipo.SelectedIndex = 1 Then
+                trkRapporto.Value = 0
                 posizione = PosizionePicco.Iniziale
-            ElseIf cmbPluvStat.SelectedIndex = 2 Then
-                trkDaysAntProPlu.Value = 100
+            ElseIf cmbTipo.SelectedIndex = 2 Then
+                trkRapporto.Value = 100
                 posizione = PosizionePicco.Finale
-            ElseIf cmbPluvStat.SelectedIndex = 3 Then
+            ElseIf cmbTipo.SelectedIndex = 3 Then
                 acx()
-                If cmbAntProPlu.SelectedIndex <> -1 Then
+                If cmbPosPicco.SelectedIndex <> -1 Then
                     ' The selected step maps to a percentage, e.g. index 2 of 5 items gives 2 / 4
                     ' * 100 = 50.
-                    trkDaysAntProPlu.Value = CInt(cmbAntProPlu.SelectedIndex / (cmbAntProPlu.Items.Count - 1) * 100)
+                    trkRapporto.Value = CInt(cmbPosPicco.SelectedIndex / (cmbPosPicco.Items.Count - 1) * 100)
                 Else
-                    trkDaysAntProPlu.Value = 0
+                    trkRapporto.Value = 0
                 End If
                 posizione = PosizionePicco.PosizionePicco
                 acu(puntipeventi.Durata, puntipeventi.Intervallo)
-                acx(cmbAntProPlu, EventArgs.Empty)
-            ElseIf cmbPluvStat.SelectedIndex = 4 Then
+                acx(cmbPosPicco, EventArgs.Empty)
+            ElseIf cmbTipo.SelectedIndex = 4 Then
                 If puntipeventi IsNot Nothing AndAlso puntipeventi.Tipo = PosizionePicco.Chicago Then
                     ' An existing Chicago ratio (0 to 1) is kept only when the type is already
                     ' Chicago. Otherwise the slider restarts at 0.5.
-                    trkDaysAntProPlu.Value = CInt(puntipeventi.r * 100)
+                    trkRapporto.Value = CInt(puntipeventi.r * 100)
                 Else
-                    trkDaysAntProPlu.Value = 50
+                    trkRapporto.Value = 50
                 End If
                 posizione = PosizionePicco.Chicago
-                ' The Scroll handler is called directly because assigning trkDaysAntProPlu.Value does not raise
+                ' The Scroll handler is called directly because assigning trkRapporto.Value does not raise
                 ' Scroll. Without this call puntipeventi.r would keep its previous value.
-                ade(trkDaysAntProPlu, EventArgs.Empty)
+                ade(trkRapporto, EventArgs.Empty)
             End If
             ' This runs for every index; an index outside 0 to 4 stores the default value of
             ' PosizionePicco.
             puntipeventi.Tipo = posizione
         End Sub
 
-        Private Sub acx(ByVal sender As Object, ByVal e As EventArgs) Handles cmbAntProPlu.SelectedIndexChanged
+        Private Sub acx(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPosPicco.SelectedIndexChanged
             Dim verso As Direzione
             Dim picco As Integer
-            If cmbAntProPlu.SelectedIndex <> -1 Then
-                trkDaysAntProPlu.Value = CInt(cmbAntProPlu.SelectedIndex / (cmbAntProPlu.Items.Count - 1) * 100)
+            If cmbPosPicco.SelectedIndex <> -1 Then
+                trkRapporto.Value = CInt(cmbPosPicco.SelectedIndex / (cmbPosPicco.Items.Count - 1) * 100)
                 verso = CType(IIf(rdoPR.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
-                If cmbAntProPlu.SelectedItem IsNot Nothing Then
+                If cmbPosPicco.SelectedItem IsNot Nothing Then
                     ' Items are the step numbers 1 to punti, so picco is 1-based; -1 marks no
                     ' selection.
-                    picco = CInt(cmbAntProPlu.SelectedItem)
+                    picco = CInt(cmbPosPicco.SelectedItem)
                 Else
                     picco = -1
                 End If
@@ -271,7 +271,7 @@ Namespace UserControls
         End Sub
 
         Private Sub acx()
-            cmbAntProPlu.SelectedItem = puntipeventi.PosPicco
+            cmbPosPicco.SelectedItem = puntipeventi.PosPicco
         End Sub
 
         Private Sub acy(ByVal sender As Object, ByVal e As EventArgs) Handles rdoPR.CheckedChanged
@@ -282,18 +282,18 @@ Namespace UserControls
             End If
         End Sub
 
-        Private Sub acz(ByVal sender As Object, ByVal e As EventArgs) Handles txtAltit.TextChanged
+        Private Sub acz(ByVal sender As Object, ByVal e As EventArgs) Handles txtDurata.TextChanged
             ErrorProvider1.Clear()
-            puntipeventi.Durata = Helper.bf(txtAltit, formatoNumeri, ErrorProvider1)
+            puntipeventi.Durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
             ' The duration changes the number of steps, so the list is rebuilt before the stored
             ' peak position is selected again.
             acu(puntipeventi.Durata, puntipeventi.Intervallo)
             acx()
         End Sub
 
-        Private Sub ada(ByVal sender As Object, ByVal e As EventArgs) Handles nudDaysAntProPlu.ValueChanged
+        Private Sub ada(ByVal sender As Object, ByVal e As EventArgs) Handles nudIntervallo.ValueChanged
             If puntipeventi IsNot Nothing Then
-                puntipeventi.Intervallo = CInt(nudDaysAntProPlu.Value)
+                puntipeventi.Intervallo = CInt(nudIntervallo.Value)
                 acu(puntipeventi.Durata, puntipeventi.Intervallo)
                 acx()
             End If
@@ -304,14 +304,14 @@ Namespace UserControls
             If punti > 0 Then
                 ' The list is rebuilt only when the point count changes, so an unchanged count
                 ' keeps the current selection. Zero or fewer points leaves the list empty.
-                If cmbAntProPlu.Items.Count <> punti Then
-                    cmbAntProPlu.Items.Clear()
+                If cmbPosPicco.Items.Count <> punti Then
+                    cmbPosPicco.Items.Clear()
                     For i As Integer = 1 To punti
-                        cmbAntProPlu.Items.Add(i)
+                        cmbPosPicco.Items.Add(i)
                     Next
                 End If
             Else
-                cmbAntProPlu.Items.Clear()
+                cmbPosPicco.Items.Clear()
             End If
         End Sub
 
@@ -319,13 +319,13 @@ Namespace UserControls
             Dim grafico As DormeTo.Hydrology.Runoff.Interfaces.IPlottable
             Dim presente As Boolean = CType(sender, Pluviogramma).Pioggia IsNot Nothing
             If presente Then
-                txtFilePluv.Text = CType(sender, Pluviogramma).Pioggia.Nome
+                txtCurvaPioggia.Text = CType(sender, Pluviogramma).Pioggia.Nome
             Else
-                txtFilePluv.Text = k.aud(28563)
+                txtCurvaPioggia.Text = k.aud(28563)
             End If
-            btnPrint.Enabled = presente
-            btnExport.Enabled = presente AndAlso CType(sender, Pluviogramma).Pioggia.CurvaCalcolata
-            UndoToolStripButton.Enabled = presente
+            btnApriCurva.Enabled = presente
+            btnGraficoCurva.Enabled = presente AndAlso CType(sender, Pluviogramma).Pioggia.CurvaCalcolata
+            btnRimuoviCurva.Enabled = presente
             ' Only a plottable rainfall links its chart settings to the undo list.
             If presente AndAlso TypeOf CType(sender, Pluviogramma).Pioggia Is DormeTo.Hydrology.Runoff.Interfaces.IPlottable Then
                 grafico = CType(CType(sender, Pluviogramma).Pioggia, DormeTo.Hydrology.Runoff.Interfaces.IPlottable)
@@ -338,7 +338,7 @@ Namespace UserControls
             Dim subItem As ListViewItem.ListViewSubItem
             Dim pluv As Pluviogramma = CType(sender, Pluviogramma)
             Dim valore As Double
-            lvwPluvCum.Items.Clear()
+            lvwPluviogramma.Items.Clear()
             For i As Integer = 1 To pluv.PuntiPluviogramma
                 Dim item As New ListViewItem(i.ToString())
                 ' Each row spans one step: with Intervallo 10, row 3 runs from 20 / 60 = 0.33 to
@@ -353,56 +353,56 @@ Namespace UserControls
                 valore = pluv.Pluviogramma(i - 1)
                 subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri))
                 item.SubItems.Add(subItem)
-                lvwPluvCum.Items.Add(item)
+                lvwPluviogramma.Items.Add(item)
             Next
-            toolEsporta.Enabled = True
+            btnPluviogramma.Enabled = True
             ' An open chart is redrawn through the chart button so it matches the new table.
             If formPluviogramma.Visible Then
-                toolEsporta.PerformButtonClick()
+                btnPluviogramma.PerformButtonClick()
             End If
-            txtAreaCont.Text = puntipeventi.PuntiPluviogramma.ToString()
-            txtCodPluvSt.Text = puntipeventi.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
-            toolAlarms.Image = My.Resources.beh
-            toolAlarms.Text = k.aud(28019)
+            txtNumeroPunti.Text = puntipeventi.PuntiPluviogramma.ToString()
+            txtAltezzaTotale.Text = puntipeventi.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
+            lblStato.Image = My.Resources.beh
+            lblStato.Text = k.aud(28019)
         End Sub
 
         Private Sub acu(ByVal sender As Object, ByVal e As PluviogrammaErroreEventArgs)
-            lvwPluvCum.Items.Clear()
-            txtAreaCont.Text = ""
-            txtCodPluvSt.Text = ""
-            toolAlarms.Image = My.Resources.bei
-            toolAlarms.Text = e.Errore.ToString() & k.aud(26604) & e.Descrizione
+            lvwPluviogramma.Items.Clear()
+            txtNumeroPunti.Text = ""
+            txtAltezzaTotale.Text = ""
+            lblStato.Image = My.Resources.bei
+            lblStato.Text = e.Errore.ToString() & k.aud(26604) & e.Descrizione
             ' After an error the chart button is disabled and any open chart is hidden, so no
             ' chart of the old rainfall stays on screen.
-            toolEsporta.Enabled = False
+            btnPluviogramma.Enabled = False
             If formPluviogramma.Visible Then
                 formPluviogramma.Hide()
             End If
         End Sub
 
-        Private Sub ade(ByVal sender As Object, ByVal e As EventArgs) Handles trkDaysAntProPlu.Scroll
-            lblDaysPluv.Text = k.aud(28583) & (trkDaysAntProPlu.Value / 100).ToString(k.aud(28599))
-            Dim rapporto As Double = trkDaysAntProPlu.Value / 100
+        Private Sub ade(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.Scroll
+            lblRapporto.Text = k.aud(28583) & (trkRapporto.Value / 100).ToString(k.aud(28599))
+            Dim rapporto As Double = trkRapporto.Value / 100
             ' Only the Scroll handler writes puntipeventi.r. The ValueChanged handler in adf refreshes the
-            ' label only, so setting trkDaysAntProPlu.Value in code leaves the ratio unchanged.
+            ' label only, so setting trkRapporto.Value in code leaves the ratio unchanged.
             puntipeventi.r = rapporto
         End Sub
 
-        Private Sub adf(ByVal sender As Object, ByVal e As EventArgs) Handles trkDaysAntProPlu.ValueChanged
-            lblDaysPluv.Text = k.aud(28583) & (trkDaysAntProPlu.Value / 100).ToString(k.aud(28599))
+        Private Sub adf(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.ValueChanged
+            lblRapporto.Text = k.aud(28583) & (trkRapporto.Value / 100).ToString(k.aud(28599))
         End Sub
 
-        Private Sub adg(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearchStation.Click
+        Private Sub adg(ByVal sender As Object, ByVal e As EventArgs) Handles btnDecimaliTempo.Click
             Dim durata As Double
-            Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.bf(txtAltit, formatoNumeri, ErrorProvider1), formatoNumeri)
+            Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.bf(txtDurata, formatoNumeri, ErrorProvider1), formatoNumeri)
             If dlg IsNot Nothing Then
                 dlg.ShowDialog(Me)
                 If dlg.DialogResult = DialogResult.OK Then
-                    durata = Helper.bf(txtAltit, formatoNumeri, ErrorProvider1)
+                    durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
                     If Not Double.IsNaN(durata) Then
                         ' Assigning the text raises TextChanged, so acz recalculates the duration.
                         ' A NaN parse leaves the text untouched.
-                        txtAltit.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
+                        txtDurata.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
                     End If
                 End If
                 dlg.Dispose()
@@ -421,11 +421,11 @@ Namespace UserControls
 
 #End Region ' Events
 
-    Private Sub btnDecimali_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSearchPluvSt.Click
+    Private Sub btnDecimali_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDecimali.Click
         Dim dlgDecimali As Decimali
         ' The dialog starts from the depth currently in the text box, read with the control's
         ' number format.
-        Dim nuovoDlg As New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(txtCodPluvSt, formatoNumeri, ErrorProvider1), formatoNumeri)
+        Dim nuovoDlg As New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(txtAltezzaTotale, formatoNumeri, ErrorProvider1), formatoNumeri)
 
         dlgDecimali = nuovoDlg
 
@@ -433,16 +433,16 @@ Namespace UserControls
             If dlgDecimali.ShowDialog(Me) = DialogResult.OK Then
                 ' The text box is read again after OK and rewritten with the configured number of
                 ' rain depth decimals; an unreadable value (NaN) leaves the text as typed.
-                Dim valore As Double = Helper.LeggiDouble(txtCodPluvSt, formatoNumeri, ErrorProvider1)
+                Dim valore As Double = Helper.LeggiDouble(txtAltezzaTotale, formatoNumeri, ErrorProvider1)
                 If Not Double.IsNaN(valore) Then
-                    txtCodPluvSt.Text = valore.ToString(Helper.StringaFormato(Globali.Opzioni.nbDecPiogge), formatoNumeri)
+                    txtAltezzaTotale.Text = valore.ToString(Helper.StringaFormato(Globali.Opzioni.nbDecPiogge), formatoNumeri)
                 End If
             End If
             dlgDecimali.Dispose()
         End If
     End Sub
 
-    Private Sub btnPluviogramma_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles toolEsporta.ButtonClick
+    Private Sub btnPluviogramma_ButtonClick(ByVal sender As Object, ByVal e As EventArgs) Handles btnPluviogramma.ButtonClick
         ' The panel stays hidden while the chart is redrawn and is shown again once drawing ends.
         formPluviogramma.PanelGrafico.Hide()
 
@@ -460,8 +460,8 @@ Namespace UserControls
         formPluviogramma.UpdateMenu()
     End Sub
 
-    Private Sub txtNome_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtPirDes.TextChanged
-        CType(puntipeventi, BaseObject).Nome = txtPirDes.Text
+    Private Sub txtNome_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtNome.TextChanged
+        CType(puntipeventi, BaseObject).Nome = txtNome.Text
     End Sub
 
     ''' <summary>
@@ -469,10 +469,10 @@ Namespace UserControls
     ''' back.
     ''' </summary>
     Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
-        txtPirDes.Text = puntipeventi.Nome
+        txtNome.Text = puntipeventi.Nome
     End Sub
 
-    Private Sub txtCurvaPioggia_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles txtFilePluv.DragEnter
+    Private Sub txtCurvaPioggia_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles txtCurvaPioggia.DragEnter
         Dim presente As Boolean = e.Data.GetDataPresent(GetType(List(Of Object)))
         If presente Then
             Dim dati As List(Of Object) = DirectCast(e.Data.GetData(GetType(List(Of Object))), List(Of Object))
@@ -487,13 +487,13 @@ Namespace UserControls
         End If
     End Sub
 
-    Private Sub btnSelezionaCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSave.Click
+    Private Sub btnSelezionaCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSelezionaCurva.Click
         Dim selezione As SelezioneOggetti
         selezione = New SelezioneOggetti(CTCurvePiov, puntipeventi.Pioggia)
         Dim risultato As DialogResult = selezione.ShowDialog(Me)
         ' Only a non-null selection replaces the curve, updates the text box and raises ChangeRef.
         If selezione.Selezione IsNot Nothing Then
-            txtFilePluv.Text = selezione.Selezione.Nome
+            txtCurvaPioggia.Text = selezione.Selezione.Nome
             puntipeventi.Pioggia = selezione.Selezione
             RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
         End If
@@ -501,13 +501,13 @@ Namespace UserControls
 
     End Sub
 
-    Private Sub btnRimuoviCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles UndoToolStripButton.Click
+    Private Sub btnRimuoviCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRimuoviCurva.Click
         puntipeventi.Pioggia = Nothing
         ' ChangeRef is raised with Nothing as sender after clearing.
         RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
     End Sub
 
-    Private Sub btnGraficoCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnExport.Click
+    Private Sub btnGraficoCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGraficoCurva.Click
         Dim graficoCurva As Grafico
         ' A chart opens only for a set, already calculated curve; each click opens a new form.
         If puntipeventi.Pioggia IsNot Nothing Then
@@ -527,7 +527,7 @@ Namespace UserControls
 
     End Sub
 
-    Private Sub btnApriCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnPrint.Click
+    Private Sub btnApriCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnApriCurva.Click
 
         If puntipeventi.Pioggia IsNot Nothing Then
             RaiseEvent RefLinkInvoke(puntipeventi.Pioggia, EventArgs.Empty)
@@ -535,7 +535,7 @@ Namespace UserControls
 
     End Sub
 
-    Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles toolNarrative.Click
+    Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRipristinaGrafico.Click
         Dim Conf As ConfermaImpGrafico
         ' Reset, recalculation and control refresh run in this order so the controls show the
         ' recalculated values.
