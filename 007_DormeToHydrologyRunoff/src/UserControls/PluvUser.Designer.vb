@@ -6,16 +6,16 @@ Partial Class PluvUser
 
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.gbxTempCrit = New System.Windows.Forms.GroupBox()
-        Me.lblNamePluvOper = New System.Windows.Forms.Label()
-        Me.rdoValue = New System.Windows.Forms.RadioButton()
-        Me.rdoPR = New System.Windows.Forms.RadioButton()
-        Me.lblDaysAntPio = New System.Windows.Forms.Label()
+        Me.gbxPosPicco = New System.Windows.Forms.GroupBox()
+        Me.lblDirezione = New System.Windows.Forms.Label()
+        Me.rdoSinistra = New System.Windows.Forms.RadioButton()
+        Me.rdoDestra = New System.Windows.Forms.RadioButton()
+        Me.lblPosPicco = New System.Windows.Forms.Label()
         Me.cmbPosPicco = New System.Windows.Forms.ComboBox()
-        Me.lblTitle = New System.Windows.Forms.Label()
+        Me.lblTipo = New System.Windows.Forms.Label()
         Me.cmbTipo = New System.Windows.Forms.ComboBox()
-        Me.lblPluvDes = New System.Windows.Forms.Label()
-        Me.lblAltitudine = New System.Windows.Forms.Label()
+        Me.lblIntervallo = New System.Windows.Forms.Label()
+        Me.lblDurata = New System.Windows.Forms.Label()
         Me.txtDurata = New System.Windows.Forms.TextBox()
         Me.trkRapporto = New System.Windows.Forms.TrackBar()
         Me.ErrorProvider1 = New System.Windows.Forms.ErrorProvider(Me.components)
@@ -28,22 +28,22 @@ Partial Class PluvUser
         Me.pnlTable2 = New System.Windows.Forms.Panel()
         Me.nudIntervallo = New System.Windows.Forms.NumericUpDown()
         Me.lvwPluviogramma = New System.Windows.Forms.ListView()
-        Me.clmDDA = New System.Windows.Forms.ColumnHeader()
-        Me.clmAltit = New System.Windows.Forms.ColumnHeader()
-        Me.clmHp = New System.Windows.Forms.ColumnHeader()
-        Me.clmNote = New System.Windows.Forms.ColumnHeader()
-        Me.lblPirDes = New System.Windows.Forms.Label()
+        Me.clmPasso = New System.Windows.Forms.ColumnHeader()
+        Me.clmInizio = New System.Windows.Forms.ColumnHeader()
+        Me.clmFine = New System.Windows.Forms.ColumnHeader()
+        Me.clmPioggia = New System.Windows.Forms.ColumnHeader()
+        Me.lblNome = New System.Windows.Forms.Label()
         Me.txtNome = New System.Windows.Forms.TextBox()
         Me.pnlTable4 = New System.Windows.Forms.Panel()
-        Me.gbxPluvCum = New System.Windows.Forms.GroupBox()
+        Me.gbxRapporto = New System.Windows.Forms.GroupBox()
         Me.lblRapporto = New System.Windows.Forms.Label()
         Me.TableLayoutPanel2 = New System.Windows.Forms.TableLayoutPanel()
         Me.txtNumeroPunti = New System.Windows.Forms.TextBox()
         Me.txtAltezzaTotale = New System.Windows.Forms.TextBox()
         Me.btnDecimali = New System.Windows.Forms.Button()
         Me.lblPrPlu = New System.Windows.Forms.Label()
-        Me.lblAreaPluvCont = New System.Windows.Forms.Label()
-        Me.lblCodePluvStat = New System.Windows.Forms.Label()
+        Me.lblNumeroPunti = New System.Windows.Forms.Label()
+        Me.lblAltezzaTotale = New System.Windows.Forms.Label()
         Me.ToolStrip2 = New System.Windows.Forms.ToolStrip()
         Me.btnPluviogramma = New System.Windows.Forms.ToolStripSplitButton()
         Me.btnRipristinaGrafico = New System.Windows.Forms.ToolStripMenuItem()
@@ -59,9 +59,9 @@ Partial Class PluvUser
         Me.btnGraficoCurva = New System.Windows.Forms.ToolStripButton()
         Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
         Me.ToolStripSeparator3 = New System.Windows.Forms.ToolStripSeparator()
-        Me.ToolStripButton3 = New System.Windows.Forms.ToolStripButton()
+        Me.btnHelp = New System.Windows.Forms.ToolStripButton()
         Me.HelpProvider1 = New System.Windows.Forms.HelpProvider()
-        Me.gbxTempCrit.SuspendLayout()
+        Me.gbxPosPicco.SuspendLayout()
         CType(Me.trkRapporto, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TableLayoutPanel1.SuspendLayout()
@@ -71,65 +71,65 @@ Partial Class PluvUser
         Me.pnlTable2.SuspendLayout()
         CType(Me.nudIntervallo, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.pnlTable4.SuspendLayout()
-        Me.gbxPluvCum.SuspendLayout()
+        Me.gbxRapporto.SuspendLayout()
         Me.TableLayoutPanel2.SuspendLayout()
         Me.ToolStrip2.SuspendLayout()
         Me.ToolStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'gbxTempCrit
+        'gbxPosPicco
         '
-        Me.gbxTempCrit.Controls.Add(Me.lblNamePluvOper)
-        Me.gbxTempCrit.Controls.Add(Me.rdoValue)
-        Me.gbxTempCrit.Controls.Add(Me.rdoPR)
-        Me.gbxTempCrit.Controls.Add(Me.lblDaysAntPio)
-        Me.gbxTempCrit.Controls.Add(Me.cmbPosPicco)
-        Me.gbxTempCrit.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.gbxTempCrit.Location = New System.Drawing.Point(212, 124)
-        Me.gbxTempCrit.Name = "gbxTempCrit"
-        Me.gbxTempCrit.Size = New System.Drawing.Size(264, 90)
-        Me.gbxTempCrit.TabIndex = 23
-        Me.gbxTempCrit.TabStop = False
-        Me.gbxTempCrit.Text = "Tempo critico storico(giorni)"
+        Me.gbxPosPicco.Controls.Add(Me.lblDirezione)
+        Me.gbxPosPicco.Controls.Add(Me.rdoSinistra)
+        Me.gbxPosPicco.Controls.Add(Me.rdoDestra)
+        Me.gbxPosPicco.Controls.Add(Me.lblPosPicco)
+        Me.gbxPosPicco.Controls.Add(Me.cmbPosPicco)
+        Me.gbxPosPicco.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gbxPosPicco.Location = New System.Drawing.Point(212, 124)
+        Me.gbxPosPicco.Name = "gbxPosPicco"
+        Me.gbxPosPicco.Size = New System.Drawing.Size(264, 90)
+        Me.gbxPosPicco.TabIndex = 23
+        Me.gbxPosPicco.TabStop = False
+        Me.gbxPosPicco.Text = "Tempo critico storico(giorni)"
         '
-        'lblNamePluvOper
+        'lblDirezione
         '
-        Me.lblNamePluvOper.AutoSize = True
-        Me.lblNamePluvOper.Location = New System.Drawing.Point(5, 48)
-        Me.lblNamePluvOper.Name = "lblNamePluvOper"
-        Me.lblNamePluvOper.Size = New System.Drawing.Size(147, 13)
-        Me.lblNamePluvOper.TabIndex = 19
-        Me.lblNamePluvOper.Text = "Operational pluv. station name"
+        Me.lblDirezione.AutoSize = True
+        Me.lblDirezione.Location = New System.Drawing.Point(5, 48)
+        Me.lblDirezione.Name = "lblDirezione"
+        Me.lblDirezione.Size = New System.Drawing.Size(147, 13)
+        Me.lblDirezione.TabIndex = 19
+        Me.lblDirezione.Text = "Operational pluv. station name"
         '
-        'rdoValue
+        'rdoSinistra
         '
-        Me.rdoValue.AutoSize = True
-        Me.rdoValue.Location = New System.Drawing.Point(8, 65)
-        Me.rdoValue.Name = "rdoValue"
-        Me.rdoValue.Size = New System.Drawing.Size(99, 17)
-        Me.rdoValue.TabIndex = 18
-        Me.rdoValue.Text = "A"
+        Me.rdoSinistra.AutoSize = True
+        Me.rdoSinistra.Location = New System.Drawing.Point(8, 65)
+        Me.rdoSinistra.Name = "rdoSinistra"
+        Me.rdoSinistra.Size = New System.Drawing.Size(99, 17)
+        Me.rdoSinistra.TabIndex = 18
+        Me.rdoSinistra.Text = "A"
         '
-        'rdoPR
+        'rdoDestra
         '
-        Me.rdoPR.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.rdoPR.AutoSize = True
-        Me.rdoPR.Checked = True
-        Me.rdoPR.Location = New System.Drawing.Point(144, 65)
-        Me.rdoPR.Name = "rdoPR"
-        Me.rdoPR.Size = New System.Drawing.Size(96, 17)
-        Me.rdoPR.TabIndex = 17
-        Me.rdoPR.TabStop = True
-        Me.rdoPR.Text = "P"
+        Me.rdoDestra.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.rdoDestra.AutoSize = True
+        Me.rdoDestra.Checked = True
+        Me.rdoDestra.Location = New System.Drawing.Point(144, 65)
+        Me.rdoDestra.Name = "rdoDestra"
+        Me.rdoDestra.Size = New System.Drawing.Size(96, 17)
+        Me.rdoDestra.TabIndex = 17
+        Me.rdoDestra.TabStop = True
+        Me.rdoDestra.Text = "P"
         '
-        'lblDaysAntPio
+        'lblPosPicco
         '
-        Me.lblDaysAntPio.AutoSize = True
-        Me.lblDaysAntPio.Location = New System.Drawing.Point(5, 22)
-        Me.lblDaysAntPio.Name = "lblDaysAntPio"
-        Me.lblDaysAntPio.Size = New System.Drawing.Size(99, 13)
-        Me.lblDaysAntPio.TabIndex = 16
-        Me.lblDaysAntPio.Text = "Antecedent rainfall"
+        Me.lblPosPicco.AutoSize = True
+        Me.lblPosPicco.Location = New System.Drawing.Point(5, 22)
+        Me.lblPosPicco.Name = "lblPosPicco"
+        Me.lblPosPicco.Size = New System.Drawing.Size(99, 13)
+        Me.lblPosPicco.TabIndex = 16
+        Me.lblPosPicco.Text = "Antecedent rainfall"
         '
         'cmbPosPicco
         '
@@ -140,17 +140,17 @@ Partial Class PluvUser
         Me.cmbPosPicco.Size = New System.Drawing.Size(148, 21)
         Me.cmbPosPicco.TabIndex = 15
         '
-        'lblTitle
+        'lblTipo
         '
-        Me.lblTitle.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblTitle.AutoSize = True
-        Me.lblTitle.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblTitle.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblTitle.Location = New System.Drawing.Point(2, 14)
-        Me.lblTitle.Name = "lblTitle"
-        Me.lblTitle.Size = New System.Drawing.Size(117, 13)
-        Me.lblTitle.TabIndex = 21
-        Me.lblTitle.Text = "Rainfall-runoff line definition with station"
+        Me.lblTipo.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblTipo.AutoSize = True
+        Me.lblTipo.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblTipo.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblTipo.Location = New System.Drawing.Point(2, 14)
+        Me.lblTipo.Name = "lblTipo"
+        Me.lblTipo.Size = New System.Drawing.Size(117, 13)
+        Me.lblTipo.TabIndex = 21
+        Me.lblTipo.Text = "Rainfall-runoff line definition with station"
         '
         'cmbTipo
         '
@@ -162,29 +162,29 @@ Partial Class PluvUser
         Me.cmbTipo.Size = New System.Drawing.Size(183, 21)
         Me.cmbTipo.TabIndex = 20
         '
-        'lblPluvDes
+        'lblIntervallo
         '
-        Me.lblPluvDes.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblPluvDes.AutoSize = True
-        Me.lblPluvDes.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblPluvDes.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblPluvDes.Location = New System.Drawing.Point(3, 265)
-        Me.lblPluvDes.Name = "lblPluvDes"
-        Me.lblPluvDes.Size = New System.Drawing.Size(203, 13)
-        Me.lblPluvDes.TabIndex = 19
-        Me.lblPluvDes.Text = "Rainfall-runoff line description"
+        Me.lblIntervallo.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblIntervallo.AutoSize = True
+        Me.lblIntervallo.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblIntervallo.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblIntervallo.Location = New System.Drawing.Point(3, 265)
+        Me.lblIntervallo.Name = "lblIntervallo"
+        Me.lblIntervallo.Size = New System.Drawing.Size(203, 13)
+        Me.lblIntervallo.TabIndex = 19
+        Me.lblIntervallo.Text = "Rainfall-runoff line description"
         '
-        'lblAltitudine
+        'lblDurata
         '
-        Me.lblAltitudine.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblAltitudine.AutoSize = True
-        Me.lblAltitudine.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblAltitudine.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblAltitudine.Location = New System.Drawing.Point(3, 235)
-        Me.lblAltitudine.Name = "lblAltitudine"
-        Me.lblAltitudine.Size = New System.Drawing.Size(124, 13)
-        Me.lblAltitudine.TabIndex = 18
-        Me.lblAltitudine.Text = "Northern Apennines Line"
+        Me.lblDurata.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblDurata.AutoSize = True
+        Me.lblDurata.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblDurata.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblDurata.Location = New System.Drawing.Point(3, 235)
+        Me.lblDurata.Name = "lblDurata"
+        Me.lblDurata.Size = New System.Drawing.Size(124, 13)
+        Me.lblDurata.TabIndex = 18
+        Me.lblDurata.Text = "Northern Apennines Line"
         '
         'txtDurata
         '
@@ -220,16 +220,16 @@ Partial Class PluvUser
         Me.TableLayoutPanel1.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 45.0!))
         Me.TableLayoutPanel1.Controls.Add(Me.pbxTitolo, 0, 0)
         Me.TableLayoutPanel1.Controls.Add(Me.StatusStrip1, 0, 11)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblAltitudine, 0, 7)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblPluvDes, 0, 8)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblDurata, 0, 7)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblIntervallo, 0, 8)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable1, 1, 7)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable2, 1, 8)
         Me.TableLayoutPanel1.Controls.Add(Me.lvwPluviogramma, 0, 10)
-        Me.TableLayoutPanel1.Controls.Add(Me.lblPirDes, 0, 4)
+        Me.TableLayoutPanel1.Controls.Add(Me.lblNome, 0, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.txtNome, 1, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.pnlTable4, 0, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.gbxPluvCum, 2, 5)
-        Me.TableLayoutPanel1.Controls.Add(Me.gbxTempCrit, 1, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.gbxRapporto, 2, 5)
+        Me.TableLayoutPanel1.Controls.Add(Me.gbxPosPicco, 1, 5)
         Me.TableLayoutPanel1.Controls.Add(Me.TableLayoutPanel2, 2, 10)
         Me.TableLayoutPanel1.Controls.Add(Me.DescrUser1, 2, 4)
         Me.TableLayoutPanel1.Controls.Add(Me.ToolStrip1, 0, 2)
@@ -329,7 +329,7 @@ Partial Class PluvUser
         '
         'lvwPluviogramma
         '
-        Me.lvwPluviogramma.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.clmDDA, Me.clmAltit, Me.clmHp, Me.clmNote})
+        Me.lvwPluviogramma.Columns.AddRange(New System.Windows.Forms.ColumnHeader() {Me.clmPasso, Me.clmInizio, Me.clmFine, Me.clmPioggia})
         Me.TableLayoutPanel1.SetColumnSpan(Me.lvwPluviogramma, 2)
         Me.lvwPluviogramma.Dock = System.Windows.Forms.DockStyle.Fill
         Me.lvwPluviogramma.FullRowSelect = True
@@ -341,40 +341,40 @@ Partial Class PluvUser
         Me.lvwPluviogramma.UseCompatibleStateImageBehavior = False
         Me.lvwPluviogramma.View = System.Windows.Forms.View.Details
         '
-        'clmDDA
+        'clmPasso
         '
-        Me.clmDDA.Text = "DDA (Km²)"
-        Me.clmDDA.Width = 30
+        Me.clmPasso.Text = "DDA (Km²)"
+        Me.clmPasso.Width = 30
         '
-        'clmAltit
+        'clmInizio
         '
-        Me.clmAltit.Text = "Altitude"
-        Me.clmAltit.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.clmAltit.Width = 100
+        Me.clmInizio.Text = "Altitude"
+        Me.clmInizio.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmInizio.Width = 100
         '
-        'clmHp
+        'clmFine
         '
-        Me.clmHp.Text = "Hp"
-        Me.clmHp.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.clmHp.Width = 100
+        Me.clmFine.Text = "Hp"
+        Me.clmFine.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmFine.Width = 100
         '
-        'clmNote
+        'clmPioggia
         '
-        Me.clmNote.Text = "Note"
-        Me.clmNote.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
-        Me.clmNote.Width = 100
+        Me.clmPioggia.Text = "Note"
+        Me.clmPioggia.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
+        Me.clmPioggia.Width = 100
         '
-        'lblPirDes
+        'lblNome
         '
-        Me.lblPirDes.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblPirDes.AutoSize = True
-        Me.lblPirDes.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.lblPirDes.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblPirDes.Location = New System.Drawing.Point(3, 94)
-        Me.lblPirDes.Name = "lblPirDes"
-        Me.lblPirDes.Size = New System.Drawing.Size(124, 13)
-        Me.lblPirDes.TabIndex = 21
-        Me.lblPirDes.Text = "Pluviographic station name"
+        Me.lblNome.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblNome.AutoSize = True
+        Me.lblNome.Font = New System.Drawing.Font("MS Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblNome.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblNome.Location = New System.Drawing.Point(3, 94)
+        Me.lblNome.Name = "lblNome"
+        Me.lblNome.Size = New System.Drawing.Size(124, 13)
+        Me.lblNome.TabIndex = 21
+        Me.lblNome.Text = "Pluviographic station name"
         '
         'txtNome
         '
@@ -386,7 +386,7 @@ Partial Class PluvUser
         '
         'pnlTable4
         '
-        Me.pnlTable4.Controls.Add(Me.lblTitle)
+        Me.pnlTable4.Controls.Add(Me.lblTipo)
         Me.pnlTable4.Controls.Add(Me.cmbTipo)
         Me.pnlTable4.Dock = System.Windows.Forms.DockStyle.Fill
         Me.pnlTable4.Location = New System.Drawing.Point(3, 124)
@@ -394,17 +394,17 @@ Partial Class PluvUser
         Me.pnlTable4.Size = New System.Drawing.Size(203, 90)
         Me.pnlTable4.TabIndex = 37
         '
-        'gbxPluvCum
+        'gbxRapporto
         '
-        Me.gbxPluvCum.Controls.Add(Me.lblRapporto)
-        Me.gbxPluvCum.Controls.Add(Me.trkRapporto)
-        Me.gbxPluvCum.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.gbxPluvCum.Location = New System.Drawing.Point(482, 124)
-        Me.gbxPluvCum.Name = "gbxPluvCum"
-        Me.gbxPluvCum.Size = New System.Drawing.Size(216, 90)
-        Me.gbxPluvCum.TabIndex = 28
-        Me.gbxPluvCum.TabStop = False
-        Me.gbxPluvCum.Text = "Pluvgrafic stations"
+        Me.gbxRapporto.Controls.Add(Me.lblRapporto)
+        Me.gbxRapporto.Controls.Add(Me.trkRapporto)
+        Me.gbxRapporto.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.gbxRapporto.Location = New System.Drawing.Point(482, 124)
+        Me.gbxRapporto.Name = "gbxRapporto"
+        Me.gbxRapporto.Size = New System.Drawing.Size(216, 90)
+        Me.gbxRapporto.TabIndex = 28
+        Me.gbxRapporto.TabStop = False
+        Me.gbxRapporto.Text = "Pluvgrafic stations"
         '
         'lblRapporto
         '
@@ -425,8 +425,8 @@ Partial Class PluvUser
         Me.TableLayoutPanel2.Controls.Add(Me.txtAltezzaTotale, 1, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.btnDecimali, 2, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.lblPrPlu, 0, 1)
-        Me.TableLayoutPanel2.Controls.Add(Me.lblAreaPluvCont, 0, 2)
-        Me.TableLayoutPanel2.Controls.Add(Me.lblCodePluvStat, 0, 3)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblNumeroPunti, 0, 2)
+        Me.TableLayoutPanel2.Controls.Add(Me.lblAltezzaTotale, 0, 3)
         Me.TableLayoutPanel2.Controls.Add(Me.ToolStrip2, 0, 0)
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(482, 300)
@@ -486,32 +486,32 @@ Partial Class PluvUser
         Me.lblPrPlu.TabIndex = 1
         Me.lblPrPlu.Text = "Precipitazione"
         '
-        'lblAreaPluvCont
+        'lblNumeroPunti
         '
-        Me.lblAreaPluvCont.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblAreaPluvCont.AutoSize = True
-        Me.lblAreaPluvCont.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblAreaPluvCont.Location = New System.Drawing.Point(3, 56)
-        Me.lblAreaPluvCont.Name = "lblAreaPluvCont"
-        Me.lblAreaPluvCont.Size = New System.Drawing.Size(76, 13)
-        Me.lblAreaPluvCont.TabIndex = 28
-        Me.lblAreaPluvCont.Text = "Rainfall-Runoff area"
+        Me.lblNumeroPunti.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblNumeroPunti.AutoSize = True
+        Me.lblNumeroPunti.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblNumeroPunti.Location = New System.Drawing.Point(3, 56)
+        Me.lblNumeroPunti.Name = "lblNumeroPunti"
+        Me.lblNumeroPunti.Size = New System.Drawing.Size(76, 13)
+        Me.lblNumeroPunti.TabIndex = 28
+        Me.lblNumeroPunti.Text = "Rainfall-Runoff area"
         '
-        'lblCodePluvStat
+        'lblAltezzaTotale
         '
-        Me.lblCodePluvStat.Anchor = System.Windows.Forms.AnchorStyles.Left
-        Me.lblCodePluvStat.AutoSize = True
-        Me.lblCodePluvStat.ForeColor = System.Drawing.Color.DarkBlue
-        Me.lblCodePluvStat.Location = New System.Drawing.Point(3, 82)
-        Me.lblCodePluvStat.Name = "lblCodePluvStat"
-        Me.lblCodePluvStat.Size = New System.Drawing.Size(98, 13)
-        Me.lblCodePluvStat.TabIndex = 28
-        Me.lblCodePluvStat.Text = "Operational pluv. station"
+        Me.lblAltezzaTotale.Anchor = System.Windows.Forms.AnchorStyles.Left
+        Me.lblAltezzaTotale.AutoSize = True
+        Me.lblAltezzaTotale.ForeColor = System.Drawing.Color.DarkBlue
+        Me.lblAltezzaTotale.Location = New System.Drawing.Point(3, 82)
+        Me.lblAltezzaTotale.Name = "lblAltezzaTotale"
+        Me.lblAltezzaTotale.Size = New System.Drawing.Size(98, 13)
+        Me.lblAltezzaTotale.TabIndex = 28
+        Me.lblAltezzaTotale.Text = "Operational pluv. station"
         '
         'ToolStrip2
         '
         Me.TableLayoutPanel2.SetColumnSpan(Me.ToolStrip2, 3)
-        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnPluviogramma, Me.ToolStripSeparator3, Me.ToolStripButton3})
+        Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.btnPluviogramma, Me.ToolStripSeparator3, Me.btnHelp})
         Me.ToolStrip2.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip2.Name = "ToolStrip2"
         Me.ToolStrip2.Size = New System.Drawing.Size(216, 25)
@@ -622,15 +622,15 @@ Partial Class PluvUser
         Me.ToolStripSeparator3.Name = "ToolStripSeparator3"
         Me.ToolStripSeparator3.Size = New System.Drawing.Size(6, 25)
         '
-        'ToolStripButton3
+        'btnHelp
         '
-        Me.ToolStripButton3.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripButton3.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdm
-        Me.ToolStripButton3.ImageTransparentColor = System.Drawing.Color.Magenta
-        Me.ToolStripButton3.Name = "ToolStripButton3"
-        Me.ToolStripButton3.Size = New System.Drawing.Size(23, 22)
-        Me.ToolStripButton3.Text = "Save"
-        Me.ToolStripButton3.ToolTipText = "Settings"
+        Me.btnHelp.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
+        Me.btnHelp.Image = Global.DormeTo.Hydrology.Runoff.My.Resources.Resources.bdm
+        Me.btnHelp.ImageTransparentColor = System.Drawing.Color.Magenta
+        Me.btnHelp.Name = "btnHelp"
+        Me.btnHelp.Size = New System.Drawing.Size(23, 22)
+        Me.btnHelp.Text = "Save"
+        Me.btnHelp.ToolTipText = "Settings"
         '
         'PluvUser
         '
@@ -643,8 +643,8 @@ Partial Class PluvUser
         Me.Name = "PluvUser"
         Me.HelpProvider1.SetShowHelp(Me, True)
         Me.Size = New System.Drawing.Size(701, 475)
-        Me.gbxTempCrit.ResumeLayout(False)
-        Me.gbxTempCrit.PerformLayout()
+        Me.gbxPosPicco.ResumeLayout(False)
+        Me.gbxPosPicco.PerformLayout()
         CType(Me.trkRapporto, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.ErrorProvider1, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel1.ResumeLayout(False)
@@ -658,8 +658,8 @@ Partial Class PluvUser
         CType(Me.nudIntervallo, System.ComponentModel.ISupportInitialize).EndInit()
         Me.pnlTable4.ResumeLayout(False)
         Me.pnlTable4.PerformLayout()
-        Me.gbxPluvCum.ResumeLayout(False)
-        Me.gbxPluvCum.PerformLayout()
+        Me.gbxRapporto.ResumeLayout(False)
+        Me.gbxRapporto.PerformLayout()
         Me.TableLayoutPanel2.ResumeLayout(False)
         Me.TableLayoutPanel2.PerformLayout()
         Me.ToolStrip2.ResumeLayout(False)
@@ -669,16 +669,16 @@ Partial Class PluvUser
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents gbxTempCrit As GroupBox
-    Friend WithEvents lblNamePluvOper As Windows.Forms.Label
-    Friend WithEvents rdoValue As RadioButton
-    Friend WithEvents rdoPR As RadioButton
-    Friend WithEvents lblDaysAntPio As Label
+    Friend WithEvents gbxPosPicco As GroupBox
+    Friend WithEvents lblDirezione As Windows.Forms.Label
+    Friend WithEvents rdoSinistra As RadioButton
+    Friend WithEvents rdoDestra As RadioButton
+    Friend WithEvents lblPosPicco As Label
     Friend WithEvents cmbPosPicco As ComboBox
-    Friend WithEvents lblTitle As Windows.Forms.Label
+    Friend WithEvents lblTipo As Windows.Forms.Label
     Friend WithEvents cmbTipo As Windows.Forms.ComboBox
-    Friend WithEvents lblPluvDes As Windows.Forms.Label
-    Friend WithEvents lblAltitudine As Windows.Forms.Label
+    Friend WithEvents lblIntervallo As Windows.Forms.Label
+    Friend WithEvents lblDurata As Windows.Forms.Label
     Friend WithEvents txtDurata As Windows.Forms.TextBox
     Friend WithEvents trkRapporto As TrackBar
     Friend WithEvents ErrorProvider1 As Windows.Forms.ErrorProvider
@@ -691,22 +691,22 @@ Partial Class PluvUser
     Friend WithEvents pnlTable2 As Panel
     Friend WithEvents nudIntervallo As NumericUpDown
     Friend WithEvents lvwPluviogramma As Windows.Forms.ListView
-    Friend WithEvents clmDDA As Windows.Forms.ColumnHeader
-    Friend WithEvents clmAltit As Windows.Forms.ColumnHeader
-    Friend WithEvents clmHp As Windows.Forms.ColumnHeader
-    Friend WithEvents clmNote As Windows.Forms.ColumnHeader
-    Friend WithEvents lblPirDes As Windows.Forms.Label
+    Friend WithEvents clmPasso As Windows.Forms.ColumnHeader
+    Friend WithEvents clmInizio As Windows.Forms.ColumnHeader
+    Friend WithEvents clmFine As Windows.Forms.ColumnHeader
+    Friend WithEvents clmPioggia As Windows.Forms.ColumnHeader
+    Friend WithEvents lblNome As Windows.Forms.Label
     Friend WithEvents txtNome As Windows.Forms.TextBox
     Friend WithEvents pnlTable4 As Panel
-    Friend WithEvents gbxPluvCum As Windows.Forms.GroupBox
+    Friend WithEvents gbxRapporto As Windows.Forms.GroupBox
     Friend WithEvents lblRapporto As Label
     Friend WithEvents TableLayoutPanel2 As Windows.Forms.TableLayoutPanel
     Friend WithEvents txtNumeroPunti As TextBox
     Friend WithEvents txtAltezzaTotale As Windows.Forms.TextBox
     Friend WithEvents btnDecimali As Button
     Friend WithEvents lblPrPlu As Label
-    Friend WithEvents lblAreaPluvCont As Windows.Forms.Label
-    Friend WithEvents lblCodePluvStat As Windows.Forms.Label
+    Friend WithEvents lblNumeroPunti As Windows.Forms.Label
+    Friend WithEvents lblAltezzaTotale As Windows.Forms.Label
     Friend WithEvents ToolStrip2 As ToolStrip
     Friend WithEvents btnPluviogramma As Windows.Forms.ToolStripSplitButton
     Friend WithEvents btnRipristinaGrafico As Windows.Forms.ToolStripMenuItem
@@ -722,7 +722,7 @@ Partial Class PluvUser
     Friend WithEvents btnGraficoCurva As ToolStripButton
     Friend WithEvents ToolTip1 As Windows.Forms.ToolTip
     Friend WithEvents ToolStripSeparator3 As Windows.Forms.ToolStripSeparator
-    Friend WithEvents ToolStripButton3 As Windows.Forms.ToolStripButton
+    Friend WithEvents btnHelp As Windows.Forms.ToolStripButton
     Friend WithEvents HelpProvider1 As Windows.Forms.HelpProvider
 End Class
 End Namespace

@@ -166,8 +166,8 @@ Namespace UserControls
                     Me.cmbPosPicco.Items.Add(idx)
                 Next
                 Me.cmbPosPicco.SelectedItem = puntipeventi.PosPicco
-                Me.rdoPR.Checked = puntipeventi.Direzione = Direzione.Destra
-                Me.rdoValue.Checked = puntipeventi.Direzione = Direzione.Sinistra
+                Me.rdoDestra.Checked = puntipeventi.Direzione = Direzione.Destra
+                Me.rdoSinistra.Checked = puntipeventi.Direzione = Direzione.Sinistra
             Case PosizionePicco.Chicago
                 Me.cmbTipo.SelectedIndex = 4
                 ' The control shows r as a whole percentage, e.g. r = 0.4 gives 40; CInt rounds
@@ -212,7 +212,7 @@ Namespace UserControls
             ' The slider is editable only for Chicago (4) and the step list only for a chosen peak
             ' position (3). Indexes 0 to 2 are fixed presets.
             trkRapporto.Enabled = cmbTipo.SelectedIndex = 4
-            gbxTempCrit.Enabled = cmbTipo.SelectedIndex = 3
+            gbxPosPicco.Enabled = cmbTipo.SelectedIndex = 3
             If cmbTipo.SelectedIndex = 0 Then
                 trkRapporto.Value = 50
                 posizione = PosizionePicco.Centrale
@@ -257,7 +257,7 @@ Namespace UserControls
             Dim picco As Integer
             If cmbPosPicco.SelectedIndex <> -1 Then
                 trkRapporto.Value = CInt(cmbPosPicco.SelectedIndex / (cmbPosPicco.Items.Count - 1) * 100)
-                verso = CType(IIf(rdoPR.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
+                verso = CType(IIf(rdoDestra.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
                 If cmbPosPicco.SelectedItem IsNot Nothing Then
                     ' Items are the step numbers 1 to punti, so picco is 1-based; -1 marks no
                     ' selection.
@@ -274,10 +274,10 @@ Namespace UserControls
             cmbPosPicco.SelectedItem = puntipeventi.PosPicco
         End Sub
 
-        Private Sub acy(ByVal sender As Object, ByVal e As EventArgs) Handles rdoPR.CheckedChanged
+        Private Sub acy(ByVal sender As Object, ByVal e As EventArgs) Handles rdoDestra.CheckedChanged
             Dim verso As Direzione
             If puntipeventi IsNot Nothing Then
-                verso = CType(IIf(rdoPR.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
+                verso = CType(IIf(rdoDestra.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
                 puntipeventi.Direzione = verso
             End If
         End Sub
@@ -551,7 +551,7 @@ Namespace UserControls
     End Sub
 
 #Region "Help"
-    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButton3.Click
+    Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnHelp.Click
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic, HelpProvider1.GetHelpKeyword(Me))
     End Sub
 
