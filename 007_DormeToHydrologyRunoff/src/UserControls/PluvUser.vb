@@ -68,17 +68,17 @@ Namespace UserControls
 
         Public Event RefLinkInvoke As ICtrl.RefLinkInvokeEventHandler Implements ICtrl.RefLinkInvoke
 
-    Private puntipeventi As Pluviogramma
+    Private _pluv As Pluviogramma
 
     Public CTCurvePiov As BaseObjectCollection(Of ICurvaPioggia)
 
     Public Property Pluv() As Pluviogramma
         Set(ByVal value As Pluviogramma)
-            puntipeventi = value
+            _pluv = value
             AggiornaInterfaccia()
         End Set
         Get
-            Return puntipeventi
+            Return _pluv
         End Get
     End Property
 
@@ -104,51 +104,51 @@ Namespace UserControls
     End Sub
 
     Private Sub PluvUser_Disposed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        acu(True)
+        ImpostaGestori(True)
         formPluviogramma.Dispose()
     End Sub
 
     Private Sub pbxTitolo_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles pbxTitolo.Paint
         ' Before an element is assigned no title is drawn.
-        If puntipeventi IsNot Nothing Then
-            Helper.DrawWindowTitle(e.Graphics, puntipeventi.NomeGenerico)
+        If _pluv IsNot Nothing Then
+            Helper.DrawWindowTitle(e.Graphics, _pluv.NomeGenerico)
         End If
     End Sub
 
 #Region "Interfaccia Utente"
     ''' <summary>
     ''' Runs from the Pluv setter. Setting SelectedIndex below raises the combo's
-    ''' SelectedIndexChanged, whose handler acw stores the same type back.
+    ''' SelectedIndexChanged, whose handler cmbTipo_SelectedIndexChanged stores the same type back.
     ''' </summary>
     Private Sub AggiornaInterfaccia()
         ' The combo can fire before any element is assigned; controls are then left as they are.
-        If puntipeventi Is Nothing Then
+        If _pluv Is Nothing Then
             Exit Sub
         End If
 
         ' Attaches the handlers on the element; PluvUser_Disposed detaches them.
-        acu(False)
-        Me.txtNome.Text = puntipeventi.Nome
-        If puntipeventi.Pioggia IsNot Nothing Then
-            Me.txtCurvaPioggia.Text = puntipeventi.Pioggia.Nome
+        ImpostaGestori(False)
+        Me.txtNome.Text = _pluv.Nome
+        If _pluv.Pioggia IsNot Nothing Then
+            Me.txtCurvaPioggia.Text = _pluv.Pioggia.Nome
         Else
             Me.txtCurvaPioggia.Text = "FileNameEmpty"
         End If
 
         ' An undefined (NaN) duration shows as an empty box rather than "NaN".
-        If Not Double.IsNaN(puntipeventi.Durata) Then
-            Me.txtDurata.Text = puntipeventi.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
+        If Not Double.IsNaN(_pluv.Durata) Then
+            Me.txtDurata.Text = _pluv.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
         Else
             Me.txtDurata.Text = ""
         End If
 
         ' Assigning a Value above the Maximum of a NumericUpDown throws, so the interval is
         ' clamped first; the clamp is written back to the model, not only shown.
-        If puntipeventi.Intervallo > Me.nudIntervallo.Maximum Then
-            puntipeventi.Intervallo = Me.nudIntervallo.Maximum
+        If _pluv.Intervallo > Me.nudIntervallo.Maximum Then
+            _pluv.Intervallo = Me.nudIntervallo.Maximum
         End If
-        Me.nudIntervallo.Value = puntipeventi.Intervallo
-        Select Case puntipeventi.Tipo
+        Me.nudIntervallo.Value = _pluv.Intervallo
+        Select Case _pluv.Tipo
             Case PosizionePicco.Centrale
                 Me.cmbTipo.SelectedIndex = 0
             Case PosizionePicco.Iniziale
@@ -162,23 +162,23 @@ Namespace UserControls
                 Me.cmbPosPicco.Items.Clear()
                 Dim idx As Integer
                 ' Peak positions are numbered from 1 up to the number of points.
-                For idx = 1 To puntipeventi.PuntiPluviogramma
+                For idx = 1 To _pluv.PuntiPluviogramma
                     Me.cmbPosPicco.Items.Add(idx)
                 Next
-                Me.cmbPosPicco.SelectedItem = puntipeventi.PosPicco
-                Me.rdoDestra.Checked = puntipeventi.Direzione = Direzione.Destra
-                Me.rdoSinistra.Checked = puntipeventi.Direzione = Direzione.Sinistra
+                Me.cmbPosPicco.SelectedItem = _pluv.PosPicco
+                Me.rdoDestra.Checked = _pluv.Direzione = Direzione.Destra
+                Me.rdoSinistra.Checked = _pluv.Direzione = Direzione.Sinistra
             Case PosizionePicco.Chicago
                 Me.cmbTipo.SelectedIndex = 4
                 ' The control shows r as a whole percentage, e.g. r = 0.4 gives 40; CInt rounds
                 ' rather than truncates.
-                Me.trkRapporto.Value = CInt(puntipeventi.r * 100)
+                Me.trkRapporto.Value = CInt(_pluv.r * 100)
         End Select
 
-        Me.DescrUser1.Element = puntipeventi
+        Me.DescrUser1.Element = _pluv
         ' Relinked on every refresh so undo follows the chart settings of the element currently
         ' shown.
-        puntipeventi.UndoReference.LinkToUndoMethod(CType(puntipeventi.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
+        _pluv.UndoReference.LinkToUndoMethod(CType(_pluv.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
     End Sub
 
 
@@ -190,24 +190,24 @@ Namespace UserControls
         AddHandler Me.txtCurvaPioggia.KeyPress, AddressOf Helper.FileName_TextBox_KeyPress
         ' Without AllowDrop the box never gets DragEnter, so no curve could be dropped on it.
         Me.txtCurvaPioggia.AllowDrop = True
-        adb(puntipeventi, System.EventArgs.Empty)
-        Me.btnPluviogramma.Enabled = puntipeventi.IsPluviogrammaCalcolato
+        Pluv_CurvaModificata(_pluv, System.EventArgs.Empty)
+        Me.btnPluviogramma.Enabled = _pluv.IsPluviogrammaCalcolato
     End Sub
 
 #End Region
 
 
-        Private Sub acu(ByVal a As Boolean)
-            If puntipeventi IsNot Nothing Then
-                ' The same flag is passed for all three handlers on puntipeventi. Nothing happens while puntipeventi
+        Private Sub ImpostaGestori(ByVal rimuovi As Boolean)
+            If _pluv IsNot Nothing Then
+                ' The same flag is passed for all three handlers on _pluv. Nothing happens while _pluv
                 ' is Nothing.
-                puntipeventi.PluviogrammaErrore(a) = New PluviogrammaErroreDelegate(AddressOf acu)
-                puntipeventi.PluviogrammaCalcolato(a) = New GenericEventDelegate(AddressOf adc)
-                If a Then RemoveHandler puntipeventi.CurvaModificata, AddressOf adb Else AddHandler puntipeventi.CurvaModificata, AddressOf adb
+                _pluv.PluviogrammaErrore(rimuovi) = New PluviogrammaErroreDelegate(AddressOf Pluv_PluviogrammaErrore)
+                _pluv.PluviogrammaCalcolato(rimuovi) = New GenericEventDelegate(AddressOf Pluv_PluviogrammaCalcolato)
+                If rimuovi Then RemoveHandler _pluv.CurvaModificata, AddressOf Pluv_CurvaModificata Else AddHandler _pluv.CurvaModificata, AddressOf Pluv_CurvaModificata
             End If
         End Sub
 
-        Private Sub acw(ByVal sender As Object, ByVal e As EventArgs) Handles cmbTipo.SelectedIndexChanged
+        Private Sub cmbTipo_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbTipo.SelectedIndexChanged
             Dim posizione As PosizionePicco
             ' The slider is editable only for Chicago (4) and the step list only for a chosen peak
             ' position (3). Indexes 0 to 2 are fixed presets.
@@ -223,7 +223,7 @@ Namespace UserControls
                 trkRapporto.Value = 100
                 posizione = PosizionePicco.Finale
             ElseIf cmbTipo.SelectedIndex = 3 Then
-                acx()
+                SelezionaPosPicco()
                 If cmbPosPicco.SelectedIndex <> -1 Then
                     ' The selected step maps to a percentage, e.g. index 2 of 5 items gives 2 / 4
                     ' * 100 = 50.
@@ -232,27 +232,27 @@ Namespace UserControls
                     trkRapporto.Value = 0
                 End If
                 posizione = PosizionePicco.PosizionePicco
-                acu(puntipeventi.Durata, puntipeventi.Intervallo)
-                acx(cmbPosPicco, EventArgs.Empty)
+                AggiornaElencoPassi(_pluv.Durata, _pluv.Intervallo)
+                cmbPosPicco_SelectedIndexChanged(cmbPosPicco, EventArgs.Empty)
             ElseIf cmbTipo.SelectedIndex = 4 Then
-                If puntipeventi IsNot Nothing AndAlso puntipeventi.Tipo = PosizionePicco.Chicago Then
+                If _pluv IsNot Nothing AndAlso _pluv.Tipo = PosizionePicco.Chicago Then
                     ' An existing Chicago ratio (0 to 1) is kept only when the type is already
                     ' Chicago. Otherwise the slider restarts at 0.5.
-                    trkRapporto.Value = CInt(puntipeventi.r * 100)
+                    trkRapporto.Value = CInt(_pluv.r * 100)
                 Else
                     trkRapporto.Value = 50
                 End If
                 posizione = PosizionePicco.Chicago
                 ' The Scroll handler is called directly because assigning trkRapporto.Value does not raise
-                ' Scroll. Without this call puntipeventi.r would keep its previous value.
-                ade(trkRapporto, EventArgs.Empty)
+                ' Scroll. Without this call _pluv.r would keep its previous value.
+                trkRapporto_Scroll(trkRapporto, EventArgs.Empty)
             End If
             ' This runs for every index; an index outside 0 to 4 stores the default value of
             ' PosizionePicco.
-            puntipeventi.Tipo = posizione
+            _pluv.Tipo = posizione
         End Sub
 
-        Private Sub acx(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPosPicco.SelectedIndexChanged
+        Private Sub cmbPosPicco_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs) Handles cmbPosPicco.SelectedIndexChanged
             Dim verso As Direzione
             Dim picco As Integer
             If cmbPosPicco.SelectedIndex <> -1 Then
@@ -265,41 +265,41 @@ Namespace UserControls
                 Else
                     picco = -1
                 End If
-                puntipeventi.PosPicco = picco
-                puntipeventi.Direzione = verso
+                _pluv.PosPicco = picco
+                _pluv.Direzione = verso
             End If
         End Sub
 
-        Private Sub acx()
-            cmbPosPicco.SelectedItem = puntipeventi.PosPicco
+        Private Sub SelezionaPosPicco()
+            cmbPosPicco.SelectedItem = _pluv.PosPicco
         End Sub
 
-        Private Sub acy(ByVal sender As Object, ByVal e As EventArgs) Handles rdoDestra.CheckedChanged
+        Private Sub rdoDestra_CheckedChanged(ByVal sender As Object, ByVal e As EventArgs) Handles rdoDestra.CheckedChanged
             Dim verso As Direzione
-            If puntipeventi IsNot Nothing Then
+            If _pluv IsNot Nothing Then
                 verso = CType(IIf(rdoDestra.Checked, Direzione.Destra, Direzione.Sinistra), Direzione)
-                puntipeventi.Direzione = verso
+                _pluv.Direzione = verso
             End If
         End Sub
 
-        Private Sub acz(ByVal sender As Object, ByVal e As EventArgs) Handles txtDurata.TextChanged
+        Private Sub txtDurata_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtDurata.TextChanged
             ErrorProvider1.Clear()
-            puntipeventi.Durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
+            _pluv.Durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
             ' The duration changes the number of steps, so the list is rebuilt before the stored
             ' peak position is selected again.
-            acu(puntipeventi.Durata, puntipeventi.Intervallo)
-            acx()
+            AggiornaElencoPassi(_pluv.Durata, _pluv.Intervallo)
+            SelezionaPosPicco()
         End Sub
 
-        Private Sub ada(ByVal sender As Object, ByVal e As EventArgs) Handles nudIntervallo.ValueChanged
-            If puntipeventi IsNot Nothing Then
-                puntipeventi.Intervallo = CInt(nudIntervallo.Value)
-                acu(puntipeventi.Durata, puntipeventi.Intervallo)
-                acx()
+        Private Sub nudIntervallo_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles nudIntervallo.ValueChanged
+            If _pluv IsNot Nothing Then
+                _pluv.Intervallo = CInt(nudIntervallo.Value)
+                AggiornaElencoPassi(_pluv.Durata, _pluv.Intervallo)
+                SelezionaPosPicco()
             End If
         End Sub
 
-        Private Sub acu(ByVal durata As Double, ByVal intervallo As Integer)
+        Private Sub AggiornaElencoPassi(ByVal durata As Double, ByVal intervallo As Integer)
             Dim punti As Integer = PluvBase.CalcolaPuntiPluviogramma(durata, intervallo)
             If punti > 0 Then
                 ' The list is rebuilt only when the point count changes, so an unchanged count
@@ -315,7 +315,7 @@ Namespace UserControls
             End If
         End Sub
 
-        Private Sub adb(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub Pluv_CurvaModificata(ByVal sender As Object, ByVal e As EventArgs)
             Dim grafico As DormeTo.Hydrology.Runoff.Interfaces.IPlottable
             Dim presente As Boolean = CType(sender, Pluviogramma).Pioggia IsNot Nothing
             If presente Then
@@ -329,12 +329,12 @@ Namespace UserControls
             ' Only a plottable rainfall links its chart settings to the undo list.
             If presente AndAlso TypeOf CType(sender, Pluviogramma).Pioggia Is DormeTo.Hydrology.Runoff.Interfaces.IPlottable Then
                 grafico = CType(CType(sender, Pluviogramma).Pioggia, DormeTo.Hydrology.Runoff.Interfaces.IPlottable)
-                puntipeventi.UndoReference.LinkToUndoMethod(CType(grafico.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
+                _pluv.UndoReference.LinkToUndoMethod(CType(grafico.ImpostazioniGrafico, DormeTo.Common.Undo.Interfaces.IRecordable))
             End If
-            acx()
+            SelezionaPosPicco()
         End Sub
 
-        Private Sub adc(ByVal sender As Object, ByVal e As EventArgs)
+        Private Sub Pluv_PluviogrammaCalcolato(ByVal sender As Object, ByVal e As EventArgs)
             Dim subItem As ListViewItem.ListViewSubItem
             Dim pluv As Pluviogramma = CType(sender, Pluviogramma)
             Dim valore As Double
@@ -360,13 +360,13 @@ Namespace UserControls
             If formPluviogramma.Visible Then
                 btnPluviogramma.PerformButtonClick()
             End If
-            txtNumeroPunti.Text = puntipeventi.PuntiPluviogramma.ToString()
-            txtAltezzaTotale.Text = puntipeventi.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
+            txtNumeroPunti.Text = _pluv.PuntiPluviogramma.ToString()
+            txtAltezzaTotale.Text = _pluv.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
             lblStato.Image = My.Resources.beh
             lblStato.Text = k.aud(28019)
         End Sub
 
-        Private Sub acu(ByVal sender As Object, ByVal e As PluviogrammaErroreEventArgs)
+        Private Sub Pluv_PluviogrammaErrore(ByVal sender As Object, ByVal e As PluviogrammaErroreEventArgs)
             lvwPluviogramma.Items.Clear()
             txtNumeroPunti.Text = ""
             txtAltezzaTotale.Text = ""
@@ -380,19 +380,19 @@ Namespace UserControls
             End If
         End Sub
 
-        Private Sub ade(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.Scroll
+        Private Sub trkRapporto_Scroll(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.Scroll
             lblRapporto.Text = k.aud(28583) & (trkRapporto.Value / 100).ToString(k.aud(28599))
             Dim rapporto As Double = trkRapporto.Value / 100
-            ' Only the Scroll handler writes puntipeventi.r. The ValueChanged handler in adf refreshes the
+            ' Only the Scroll handler writes _pluv.r. The ValueChanged handler trkRapporto_ValueChanged refreshes the
             ' label only, so setting trkRapporto.Value in code leaves the ratio unchanged.
-            puntipeventi.r = rapporto
+            _pluv.r = rapporto
         End Sub
 
-        Private Sub adf(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.ValueChanged
+        Private Sub trkRapporto_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles trkRapporto.ValueChanged
             lblRapporto.Text = k.aud(28583) & (trkRapporto.Value / 100).ToString(k.aud(28599))
         End Sub
 
-        Private Sub adg(ByVal sender As Object, ByVal e As EventArgs) Handles btnDecimaliTempo.Click
+        Private Sub btnDecimaliTempo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDecimaliTempo.Click
             Dim durata As Double
             Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.bf(txtDurata, formatoNumeri, ErrorProvider1), formatoNumeri)
             If dlg IsNot Nothing Then
@@ -400,7 +400,7 @@ Namespace UserControls
                 If dlg.DialogResult = DialogResult.OK Then
                     durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
                     If Not Double.IsNaN(durata) Then
-                        ' Assigning the text raises TextChanged, so acz recalculates the duration.
+                        ' Assigning the text raises TextChanged, so txtDurata_TextChanged recalculates the duration.
                         ' A NaN parse leaves the text untouched.
                         txtDurata.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
                     End If
@@ -446,7 +446,7 @@ Namespace UserControls
         ' The panel stays hidden while the chart is redrawn and is shown again once drawing ends.
         formPluviogramma.PanelGrafico.Hide()
 
-        puntipeventi.DisegnaPluviogramma(graficoPluviogramma)
+        _pluv.DisegnaPluviogramma(graficoPluviogramma)
 
         formPluviogramma.PanelGrafico.Show()
 
@@ -461,7 +461,7 @@ Namespace UserControls
     End Sub
 
     Private Sub txtNome_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtNome.TextChanged
-        CType(puntipeventi, BaseObject).Nome = txtNome.Text
+        CType(_pluv, BaseObject).Nome = txtNome.Text
     End Sub
 
     ''' <summary>
@@ -469,7 +469,7 @@ Namespace UserControls
     ''' back.
     ''' </summary>
     Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
-        txtNome.Text = puntipeventi.Nome
+        txtNome.Text = _pluv.Nome
     End Sub
 
     Private Sub txtCurvaPioggia_DragEnter(ByVal sender As Object, ByVal e As DragEventArgs) Handles txtCurvaPioggia.DragEnter
@@ -489,38 +489,38 @@ Namespace UserControls
 
     Private Sub btnSelezionaCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSelezionaCurva.Click
         Dim selezione As SelezioneOggetti
-        selezione = New SelezioneOggetti(CTCurvePiov, puntipeventi.Pioggia)
+        selezione = New SelezioneOggetti(CTCurvePiov, _pluv.Pioggia)
         Dim risultato As DialogResult = selezione.ShowDialog(Me)
         ' Only a non-null selection replaces the curve, updates the text box and raises ChangeRef.
         If selezione.Selezione IsNot Nothing Then
             txtCurvaPioggia.Text = selezione.Selezione.Nome
-            puntipeventi.Pioggia = selezione.Selezione
-            RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
+            _pluv.Pioggia = selezione.Selezione
+            RaiseEvent ChangeRef(_pluv.Pioggia, EventArgs.Empty)
         End If
         selezione.Dispose()
 
     End Sub
 
     Private Sub btnRimuoviCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnRimuoviCurva.Click
-        puntipeventi.Pioggia = Nothing
+        _pluv.Pioggia = Nothing
         ' ChangeRef is raised with Nothing as sender after clearing.
-        RaiseEvent ChangeRef(puntipeventi.Pioggia, EventArgs.Empty)
+        RaiseEvent ChangeRef(_pluv.Pioggia, EventArgs.Empty)
     End Sub
 
     Private Sub btnGraficoCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnGraficoCurva.Click
         Dim graficoCurva As Grafico
         ' A chart opens only for a set, already calculated curve; each click opens a new form.
-        If puntipeventi.Pioggia IsNot Nothing Then
-            If puntipeventi.Pioggia.CurvaCalcolata Then
+        If _pluv.Pioggia IsNot Nothing Then
+            If _pluv.Pioggia.CurvaCalcolata Then
                 Dim frm As New FormGrafico
-                Dim curvaDiretta As CurvaPioggiaDiretta = TryCast(puntipeventi.Pioggia, CurvaPioggiaDiretta)
+                Dim curvaDiretta As CurvaPioggiaDiretta = TryCast(_pluv.Pioggia, CurvaPioggiaDiretta)
                 If curvaDiretta IsNot Nothing Then
                     graficoCurva = CurvaPioggiaDiretta.FrmDefaultGHG(frm.PanelGrafico)
                 Else
                     graficoCurva = CurvaPioggia.CurvaPioggiaToImage(frm.PanelGrafico)
                 End If
                 frm.Graph = graficoCurva
-                puntipeventi.Pioggia.DisegnaCurva(graficoCurva)
+                _pluv.Pioggia.DisegnaCurva(graficoCurva)
                 frm.Show(Me)
             End If
         End If
@@ -529,8 +529,8 @@ Namespace UserControls
 
     Private Sub btnApriCurva_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnApriCurva.Click
 
-        If puntipeventi.Pioggia IsNot Nothing Then
-            RaiseEvent RefLinkInvoke(puntipeventi.Pioggia, EventArgs.Empty)
+        If _pluv.Pioggia IsNot Nothing Then
+            RaiseEvent RefLinkInvoke(_pluv.Pioggia, EventArgs.Empty)
         End If
 
     End Sub
@@ -539,8 +539,8 @@ Namespace UserControls
         Dim Conf As ConfermaImpGrafico
         ' Reset, recalculation and control refresh run in this order so the controls show the
         ' recalculated values.
-        puntipeventi.ImpostazioniGrafico.Reset()
-        puntipeventi.InizializzaImpostazioniGrafico()
+        _pluv.ImpostazioniGrafico.Reset()
+        _pluv.InizializzaImpostazioniGrafico()
         formPluviogramma.Dispose()
         SetGraph()
         If Globali.Opzioni.MostraAvvisoRipristinoGrafico = True Then
