@@ -90,10 +90,6 @@ Namespace Common
             Decimal_TextBox_KeyPress(sender, e)
         End Sub
 
-        Public Sub bg(ByVal sender As Object, ByVal e As KeyPressEventArgs)
-            Decimal_TextBox_KeyPress(sender, e)
-        End Sub
-
         Public Sub ValoriNumericiPuntoDecimale_KeyPress(ByVal sender As Object, ByVal e As KeyPressEventArgs)
             Decimal_TextBox_KeyPress(sender, e)
         End Sub

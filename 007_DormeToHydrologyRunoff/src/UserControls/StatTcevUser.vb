@@ -42,9 +42,9 @@ Namespace UserControls
         Private Sub StatTcevUser_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
             Common.Helper.SetHelp(HelpProvider1)
             ' Only Ts, Ls and L1 can become editable, so only they get the key filter.
-            AddHandler TsTextBox.KeyPress, AddressOf Common.Helper.bg
-            AddHandler LsTextBox.KeyPress, AddressOf Common.Helper.bg
-            AddHandler L1TextBox.KeyPress, AddressOf Common.Helper.bg
+            AddHandler TsTextBox.KeyPress, AddressOf Common.Helper.Decimal_TextBox_KeyPress
+            AddHandler LsTextBox.KeyPress, AddressOf Common.Helper.Decimal_TextBox_KeyPress
+            AddHandler L1TextBox.KeyPress, AddressOf Common.Helper.Decimal_TextBox_KeyPress
             ' _stat is set only in SetData, so SetData must run before the control loads, or this
             ' line throws NullReferenceException.
             GraficoToolStripButton.Enabled = _stat.IsCalcolato
@@ -214,11 +214,11 @@ Namespace UserControls
         Private Sub ConfermaAnnulla_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmToolStripButton.Click, CancelToolStripButton.Click
             If sender Is ConfirmToolStripButton Then
                 If _stat.Tipo = TipoStimaTcev.Livello_1 Then
-                    ' Typed values are read through Common.Helper.bf, which gets ErrorProvider1 to
+                    ' Typed values are read through Common.Helper.LeggiDouble, which gets ErrorProvider1 to
                     ' mark the text boxes.
-                    _stat.SetLiv1(Common.Helper.bf(LsTextBox, _nfi, ErrorProvider1), Common.Helper.bf(TsTextBox, _nfi, ErrorProvider1), "Ls=", False)
+                    _stat.SetLiv1(Common.Helper.LeggiDouble(LsTextBox, _nfi, ErrorProvider1), Common.Helper.LeggiDouble(TsTextBox, _nfi, ErrorProvider1), "Ls=", False)
                 ElseIf _stat.Tipo = TipoStimaTcev.Livello_2 Then
-                    _stat.SetLiv2(Common.Helper.bf(LsTextBox, _nfi, ErrorProvider1), Common.Helper.bf(TsTextBox, _nfi, ErrorProvider1), Common.Helper.bf(L1TextBox, _nfi, ErrorProvider1), "Ls=", False)
+                    _stat.SetLiv2(Common.Helper.LeggiDouble(LsTextBox, _nfi, ErrorProvider1), Common.Helper.LeggiDouble(TsTextBox, _nfi, ErrorProvider1), Common.Helper.LeggiDouble(L1TextBox, _nfi, ErrorProvider1), "Ls=", False)
                 End If
                 LabelDescrParametri.Text = _stat.DescrReg
             End If
