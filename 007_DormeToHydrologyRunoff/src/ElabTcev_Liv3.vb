@@ -204,7 +204,7 @@ Public Class ElabTcev_Liv3
         If Not ModifiedData Is Nothing Then ModifiedData.Invoke(Parent, New DormeTo.Common.Undo.UndoEventArgs.ModifiedEventArgs(String.Concat("Aggiunta elaborazione ", Nome), DormeTo.Common.Undo.Enums.ChangeType.Edit, Me, DormeTo.Common.Undo.Enums.Mode.Normal))
 
         Dim b As New StatisticaTcevLiv3(durata, Me)
-        b.kp()
+        b.StimaIniziale()
         ' The new analysis is inserted at the position that keeps _elaborazioni sorted by
         ' duration.
         If _elaborazioni.Count = 0 Then

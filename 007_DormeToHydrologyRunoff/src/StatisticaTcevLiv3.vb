@@ -289,7 +289,7 @@ Partial Public Class StatisticaTcevLiv3
     ''' Prima stima della durata appena aggiunta: finché i parametri regionali e la media non
     ''' sono assegnati (NaN) la stima fallisce e i dati restano vuoti.
     ''' </summary>
-    Friend Sub kp()
+    Friend Sub StimaIniziale()
         StimaLiv3()
     End Sub
 
