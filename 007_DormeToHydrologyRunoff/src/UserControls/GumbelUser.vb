@@ -70,21 +70,21 @@ Public Class GumbelUser : Implements ICtrl
         ' Runs the station-replacement branch once on load so the toolbar buttons, chart menu and
         ' status label match the bound data. SetData must have been called first, because that
         ' branch reads the sender's Dati and uses oUndo.
-        oDati(mOgg, New ElaborazioneModificataEventArgs(Enums.TipoModificaElaborazione.SostituzioneStazione))
+        mOgg_ElaborazioneModificata(mOgg, New ElaborazioneModificataEventArgs(Enums.TipoModificaElaborazione.SostituzioneStazione))
         mbInit = False
     End Sub
     Private Sub GumbelUser_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         If Not mOgg Is Nothing Then Helper.DrawWindowTitle(e.Graphics, mOgg.NomeGenerico)
     End Sub
-    Private Sub oDati(ByVal value As Boolean)
-        If Not mOgg Is Nothing Then mOgg.ElaborazioneModificata(value) = AddressOf oDati
+    Private Sub ImpostaGestore(ByVal value As Boolean)
+        If Not mOgg Is Nothing Then mOgg.ElaborazioneModificata(value) = AddressOf mOgg_ElaborazioneModificata
     End Sub
 #End Region
     Public Sub SetData(ByVal elab As ElabGumbel, ByVal undo As DormeTo.Common.Undo.MainUndoRedo)
         mOgg = elab
         oUndo = undo
         ' Binding attaches the change handler, and the Disposed handler detaches it.
-        oDati(False)
+        ImpostaGestore(False)
         TextBoxNome.Text = mOgg.Nome
         Dim s As IStazioneMisura = mOgg.Dati
         If (Not s Is Nothing) Then
@@ -128,7 +128,7 @@ Public Class GumbelUser : Implements ICtrl
     End Sub
 #End Region
 #Region "Stazioni"
-    Private Sub oDati(ByVal sender As Object, ByVal e As ElaborazioneModificataEventArgs)
+    Private Sub mOgg_ElaborazioneModificata(ByVal sender As Object, ByVal e As ElaborazioneModificataEventArgs)
         Select Case e.Stato
             Case Enums.TipoModificaElaborazione.SostituzioneStazione
                 Dim hasVal As Boolean = Not (DirectCast(sender, ElabStimaMista).Dati Is Nothing)
@@ -198,7 +198,7 @@ Public Class GumbelUser : Implements ICtrl
     End Sub
 
     Private Sub GumbelUser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        oDati(True)
+        ImpostaGestore(True)
     End Sub
 
     Private Sub ToolStripTextBoxStazione_DragEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DragEventArgs) Handles ToolStripTextBoxStazione.DragEnter
