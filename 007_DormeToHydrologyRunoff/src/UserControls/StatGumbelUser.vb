@@ -20,7 +20,7 @@ Public Class StatGumbelUser
         nf.NumberDecimalSeparator = NumberFormatInfo.InvariantInfo.NumberDecimalSeparator
         ' Creates frmgrafico here so StringaEnableModifica can read frmgrafico.Visible before any
         ' chart has been shown.
-        GrafAn()
+        InizializzaGrafico()
     End Sub
 
     Private Sub StatGumbelUser_Load(ByVal Sender As System.Object, ByVal e As System.EventArgs) _
@@ -122,7 +122,7 @@ Public Class StatGumbelUser
         _Stat.InizializzaImpostazioni()
         ' Replaces frmgrafico and _grafico, so later Grafico clicks plot into a new window.
         frmgrafico.Dispose()
-        GrafAn()
+        InizializzaGrafico()
 
         If My.Settings.MostraAvvisoRipristinoGrafico Then
             Dim c As New ConfermaImpGrafico
@@ -135,7 +135,7 @@ Public Class StatGumbelUser
         Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic, HelpProvider1.GetHelpKeyword(Me))
     End Sub
 
-    Private Sub GrafAn()
+    Private Sub InizializzaGrafico()
         frmgrafico = New FormGrafico
         _grafico = ElabStimaMista.PrepareChart(frmgrafico.PanelGrafico)
         frmgrafico.Graph = _grafico
