@@ -115,7 +115,7 @@ Public Class StazUser
         Me.LonTextBox.Text = Me._stz.Longitudine
         Me.DescrUser1.Element = Me._stz
 
-        ' The undo object must be set before the tabs are built, because Crtab calls _undo for
+        ' The undo object must be set before the tabs are built, because AggiungiTabSerie calls _undo for
         ' every series.
         Me._undo = undo
 
@@ -124,10 +124,10 @@ Public Class StazUser
 
         Dim ss As SerieOsservazioni
         For Each ss In Me._stz.SerieDati
-            Me.Crtab(ss)
+            Me.AggiungiTabSerie(ss)
         Next
 
-        ' Crtab selects every tab it adds, which would leave the last series showing. This
+        ' AggiungiTabSerie selects every tab it adds, which would leave the last series showing. This
         ' reselects the first one.
         If Me.TabControl1.TabPages.Count > 0 Then
             Me.TabControl1.SelectedTab = Me.TabControl1.TabPages(0)
@@ -143,7 +143,7 @@ Public Class StazUser
         Me._stz.Nome = Me.TextBoxNome.Text
     End Sub
 
-    Private Sub Crtab(ByVal sr As SerieOsservazioni)
+    Private Sub AggiungiTabSerie(ByVal sr As SerieOsservazioni)
         'Aggiunge Undo
         Me._undo.LinkToUndoMethod(sr)
 
@@ -245,7 +245,7 @@ Public Class StazUser
 #End Region
 
     Private Sub AddSerieToolStripButton_Click_1(ByVal sender As Object, ByVal e As EventArgs) Handles AddSerieToolStripButton.Click
-        Me.Crtab(Me._stz.AddSerie())
+        Me.AggiungiTabSerie(Me._stz.AddSerie())
     End Sub
 
     Private Sub ToolStripButtonRemoveAllSerie_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RemoveAllToolStripButton.Click
