@@ -27,7 +27,7 @@ Public Class DescrOggetto
         Me.Close()
     End Sub
 
-    Private Sub Barra3000_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub DescrOggetto_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Label1.Text = "Testo descrizione (massimo " + lunghezzaMax.ToString + " caratteri):"
         Text = "Note " + oggetto.NomeOggetto
         TextBoxDescrizione.Text = oggetto.Descrizione
@@ -36,10 +36,10 @@ Public Class DescrOggetto
         TextBoxDescrizione.MaxLength = lunghezzaMax
         ' Setting Text raises TextChanged only if the text changes, so for an empty note the
         ' counter is filled here.
-        Barra3000_TextChanged(Label2, EventArgs.Empty)
+        TextBoxDescrizione_TextChanged(Label2, EventArgs.Empty)
     End Sub
 
-    Private Sub Barra3000_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxDescrizione.TextChanged
+    Private Sub TextBoxDescrizione_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBoxDescrizione.TextChanged
         ' With a limit of 5000 and 120 characters typed, this shows 4880.
         Label2.Text = "Caratteri residui:" + (lunghezzaMax - TextBoxDescrizione.TextLength).ToString
     End Sub
