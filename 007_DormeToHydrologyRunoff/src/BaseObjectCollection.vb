@@ -50,10 +50,10 @@ Public Class BaseObjectCollection(Of T As IBaseObject)
         ' duplicate keeps its name plus the divider and the counter, and an empty name starts
         ' from NomeGenerico. For example, adding a second "Idr" when max is 0 gives "Idr", the
         ' "nome_serie_divisore" text, then "1".
-        If value.Nome Is Nothing OrElse value.Nome = String.Empty OrElse At(value.Nome) Then
+        If value.Nome Is Nothing OrElse value.Nome = String.Empty OrElse EsisteNome(value.Nome) Then
             max += 1
             ' The same test is repeated to tell apart the two reasons the block was entered.
-            If (At(value.Nome)) Then
+            If (EsisteNome(value.Nome)) Then
                 value.Nome = value.Nome & Res("nome_serie_divisore") & max.ToString
             Else
                 value.Nome = value.NomeGenerico & Res("nome_serie_divisore") & max.ToString
@@ -110,7 +110,7 @@ Public Class BaseObjectCollection(Of T As IBaseObject)
     ''' <param name="nome">IN: Nome parametro</param>
     ''' <returns>boolean con il controllo eseguito</returns>
     ''' <remarks>la funzione è privata e non esposta</remarks>
-    Private Function At(ByVal nome As String) As Boolean
+    Private Function EsisteNome(ByVal nome As String) As Boolean
         If Me.Count <= 0 Then Return False
         For Each fase As IBaseObject In Me.GetRange(0, Me.Count)
             If fase.Nome = nome Then Return True
