@@ -10,14 +10,14 @@ Namespace Common
     Public Class AssemblyVersionTypeAttribute
         Inherits Attribute
 
-        Private av As String
+        Private _version As String
 
         Public Sub New()
-            av = "VERSION_PLACEHOLDER"
+            _version = "VERSION_PLACEHOLDER"
         End Sub
 
         Public Sub New(ByVal value As String)
-            av = value
+            _version = value
         End Sub
 
         <Browsable(True), Description("Specifica la versione dell'assembly"),
@@ -25,7 +25,7 @@ Namespace Common
             Bindable(False), Category("Data"), DefaultValue("0")>
         Public ReadOnly Property Version As String
             Get
-                Return av
+                Return _version
             End Get
         End Property
 
