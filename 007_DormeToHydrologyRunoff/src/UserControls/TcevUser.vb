@@ -135,10 +135,10 @@ Public Class TcevUser
                         tler.Tag = serie
                         tler.Size = New System.Drawing.Size(152, 22)
                         tler.Text = serie.Nome
-                        ' Series with no observations get a disabled item, so grafci_Elaborazione
+                        ' Series with no observations get a disabled item, so grafico_Elaborazione
                         ' never draws an empty series.
                         tler.Enabled = serie.Dati.Count > 0
-                        AddHandler tler.Click, AddressOf Me.grafci_Elaborazione
+                        AddHandler tler.Click, AddressOf Me.grafico_Elaborazione
                     Next
                 End If
                 If Not Me.bndAgg Then
@@ -232,7 +232,7 @@ Public Class TcevUser
         ' Listeners get Nothing as sender here.
         RaiseEvent ChangeRef(Me._elaborazione.Dati, EventArgs.Empty)
     End Sub
-    Private Sub grafci_Elaborazione(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub grafico_Elaborazione(ByVal sender As Object, ByVal e As System.EventArgs)
 
         Dim gr As DormeTo.Hydrology.Common.HydrologicGraph.Grafico
         Dim frm As New FormGrafico()
