@@ -188,7 +188,7 @@ Partial Public Class StatisticaGumbel
         calc.Reset()
         ' An invalid series yields empty data and notifies listeners instead of fitting.
         If Not Me._serieDati.IsSerieValida Then
-            FrattLogNorma900Ricalc()
+            ImpostaDatiVuoti()
             Exit Sub
         End If
 
@@ -197,7 +197,7 @@ Partial Public Class StatisticaGumbel
         Next
         calc.StimaGumbel(_tipo)
     End Sub
-    Private Sub FrattLogNorma900Ricalc()
+    Private Sub ImpostaDatiVuoti()
         Dim nuovoDatDist = DatiGumbel.Empty
         Me._datiDistribuzione = nuovoDatDist
         If Me.ParametriRicalcolati(False) IsNot Nothing Then
@@ -219,7 +219,7 @@ Partial Public Class StatisticaGumbel
     ''' <summary>
     ''' Unlike the invalid-series path, no listener is notified here.
     ''' </summary>
-    Private Sub FrattLogNorma900Fallita(sender As Object, e As StimaFallitaEventArgs) Handles calc.StimaFallita
+    Private Sub calc_StimaFallita(sender As Object, e As StimaFallitaEventArgs) Handles calc.StimaFallita
         Me._datiDistribuzione = DatiGumbel.Empty
     End Sub
 
