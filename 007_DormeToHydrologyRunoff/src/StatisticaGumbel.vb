@@ -198,8 +198,7 @@ Partial Public Class StatisticaGumbel
         calc.StimaGumbel(_tipo)
     End Sub
     Private Sub ImpostaDatiVuoti()
-        Dim nuovoDatDist = DatiGumbel.Empty
-        Me._datiDistribuzione = nuovoDatDist
+        Me._datiDistribuzione = DatiGumbel.Empty
         If Me.ParametriRicalcolati(False) IsNot Nothing Then
             Me.ParametriRicalcolati(False).Invoke(Me, EventArgs.Empty)
         End If
