@@ -1,4 +1,4 @@
-' Testi nascosti (vedi GUIDE, "Hidden strings"): le ricerche restituiscono String.Empty.
+' Testi nascosti (vedi README, "Hidden texts"): le ricerche restituiscono String.Empty.
 
 Friend Module StringTable
     Friend Function Lookup(ByVal id As Integer) As String

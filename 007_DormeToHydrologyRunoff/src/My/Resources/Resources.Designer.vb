@@ -815,7 +815,7 @@ Namespace My.Resources
             End Get
         End Property
 
-        ' Risorse aggiunte (testi vuoti e immagini vuote, vedi GUIDE).
+        ' Risorse aggiunte (testi vuoti e immagini vuote, vedi README, "Hidden texts").
 
         Friend ReadOnly Property bcf() As System.Drawing.Bitmap
             Get
