@@ -17,7 +17,7 @@ Public Class SelMultipla
             Return Me.oSelezione
         End Get
     End Property
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
+    Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         ' The caller's list is cleared and refilled in place, so the caller sees the new selection
         ' through its own reference. Cancel leaves it untouched.
@@ -27,7 +27,7 @@ Public Class SelMultipla
         Next
         Me.Close()
     End Sub
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
+    Private Sub Cancel_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.Close()
     End Sub

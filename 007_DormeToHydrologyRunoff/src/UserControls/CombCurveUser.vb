@@ -171,7 +171,7 @@ Namespace UserControls
         Public Sub SetName(ByVal value As String) Implements ICtrl.SetName
             TextBoxNome.Text = value
         End Sub
-        Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBoxNome.TextChanged
+        Private Sub TextBoxNome_TextChanged(sender As Object, e As EventArgs) Handles TextBoxNome.TextChanged
 
             ' Every keystroke renames the combination immediately, so a combination must be set
             ' before the box can change.
@@ -350,7 +350,7 @@ Namespace UserControls
         End Sub
 
 
-        Private Sub HelpButton1_Click(sender As Object, e As EventArgs) Handles HelpToolStripButton.Click
+        Private Sub HelpToolStripButton_Click(sender As Object, e As EventArgs) Handles HelpToolStripButton.Click
             Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic, HelpProvider1.GetHelpKeyword(Me))
         End Sub
 

@@ -139,7 +139,7 @@ Public Class StazUser
         Me.TextBoxNome.Text = Me._stz.Nome
     End Sub
 
-    Private Sub TextBox5_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNome.TextChanged
+    Private Sub TextBoxNome_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBoxNome.TextChanged
         Me._stz.Nome = Me.TextBoxNome.Text
     End Sub
 
