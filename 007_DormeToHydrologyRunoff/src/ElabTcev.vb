@@ -161,14 +161,14 @@ Public MustInherit Class ElabTcev
        ''' </summary>
        Public Overrides Function Match(ByVal el As IBaseObject) As Boolean
            If Not Me.GetType Is el.GetType Then Return False
-           Dim ala As ElabTcev = el
+           Dim altra As ElabTcev = el
 
-           If Not Dati.Match(ala.Dati) Then Return False 'comp a livello StatinMisura-->MatchAnagrafiche
+           If Not Dati.Match(altra.Dati) Then Return False 'comp a livello StatinMisura-->MatchAnagrafiche
 
-           ' Checked before the loop so that ala.Elaborazioni(i) cannot go out of range.
-           If ala.Elaborazioni.Count <> Elaborazioni.Count Then Return False
+           ' Checked before the loop so that altra.Elaborazioni(i) cannot go out of range.
+           If altra.Elaborazioni.Count <> Elaborazioni.Count Then Return False
            For i As Integer = 0 To Elaborazioni.Count - 1
-               If Not Elaborazioni(i).Match(ala.Elaborazioni(i)) Then Return False
+               If Not Elaborazioni(i).Match(altra.Elaborazioni(i)) Then Return False
            Next
            Return True
        End Function

@@ -86,18 +86,18 @@ Public Class ElabTcev_Liv3
     ''' </summary>
     Public Overrides ReadOnly Property DurateRipetute As Boolean
         Get
-            Dim nnp As New List(Of Integer)
+            Dim durateViste As New List(Of Integer)
 
             For Each el As StatisticaTcevLiv3 In _elaborazioni
                 ' Returns True at the first duration that has already been seen.
-                If nnp.Contains(el.Durata) Then
+                If durateViste.Contains(el.Durata) Then
                     Return True
                 Else
-                    nnp.Add(el.Durata)
+                    durateViste.Add(el.Durata)
                 End If
             Next
 
-            Return nnp.Count <> _elaborazioni.Count
+            Return durateViste.Count <> _elaborazioni.Count
         End Get
     End Property
 
@@ -238,7 +238,7 @@ Public Class ElabTcev_Liv3
         ' for the whole clear-out, and the per-item entries raised by RimuoviElaborazione are
         ' not added on top of it. The previous setting is restored afterwards rather than
         ' forced back to True.
-        Dim xx As Boolean = DormeTo.Common.Undo.MainUndoRedo.AddToHistory
+        Dim oldAddToHistory As Boolean = DormeTo.Common.Undo.MainUndoRedo.AddToHistory
         DormeTo.Common.Undo.MainUndoRedo.AddToHistory = False
         ' Removing while enumerating _elaborazioni would change the list under the For Each
         ' and throw InvalidOperationException, so the items are first copied into a separate
@@ -252,7 +252,7 @@ Public Class ElabTcev_Liv3
             Me.RimuoviElaborazione(el)
         Next
         elRem.Clear()
-        DormeTo.Common.Undo.MainUndoRedo.AddToHistory = xx
+        DormeTo.Common.Undo.MainUndoRedo.AddToHistory = oldAddToHistory
 
     End Sub
 

@@ -353,15 +353,15 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            MainUndoRedo.AddToHistory = False
            ' Removals are done from a snapshot, because RemoveSerie changes _serieDati and that
            ' collection must not change while it is being enumerated.
-           Dim aa As New Microsoft.VisualBasic.Collection
+           Dim daRimuovere As New Microsoft.VisualBasic.Collection
            Dim w As SerieOsservazioni
            For Each w In _serieDati
-               aa.Add(w)
+               daRimuovere.Add(w)
            Next
-           For Each w In aa
+           For Each w In daRimuovere
                RemoveSerie(w)
            Next
-           aa.Clear()
+           daRimuovere.Clear()
            MainUndoRedo.AddToHistory = x
        End Sub
        ''' <summary>
@@ -373,9 +373,9 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            m.CodiceStazione = CodiceStazione
 
            For Each ps As ISerie In _serieDati
-               Dim ew As ISerie = ps.Copy
-               m.SerieDati.Add(ew)
-               m.addEvent(ew, False)
+               Dim copia As ISerie = ps.Copy
+               m.SerieDati.Add(copia)
+               m.addEvent(copia, False)
            Next
 
            CopyProperties(m)
@@ -626,46 +626,46 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
                rep.AddCell(TestoDurata(s.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
            Next
            rep.EndTableHeader()
-           Dim sterMisure As New List(Of Stat.Serie)
+           Dim serieStatistiche As New List(Of Stat.Serie)
            For j = 0 To _serieDati.Count - 1
                ' Statistics are computed once per series and kept in the same order as the header
                ' columns, so each row lines up.
                Dim ser As New Stat.Serie(_serieDati(j).Dati, _serieDati(j))
                ser.StatisticheCampione()
-               sterMisure.Add(ser)
+               serieStatistiche.Add(ser)
            Next
            rep.AddCell("Numero elementi", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.NumeroDati, 0), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.NumeroDati, 0), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Somma", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.Somma, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.Somma, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Minimo", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.Min, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.Min, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
 
            rep.AddCell("Massimo", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.Max, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.Max, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Media", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.Media, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.Media, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Varianza", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.Sqm, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.Sqm, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Coeff.ne Variazione", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.CoeffVariazione, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.CoeffVariazione, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
            rep.AddCell("Coeff.ne Asimmetria", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
-           For Each ks As Stat.Serie In sterMisure
-               rep.AddCell(rep.NumberToString(ks.CoeffAsimmetria, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+           For Each serieStat As Stat.Serie In serieStatistiche
+               rep.AddCell(rep.NumberToString(serieStat.CoeffAsimmetria, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
 
            rep.AddTable()

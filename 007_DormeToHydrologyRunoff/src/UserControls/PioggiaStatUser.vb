@@ -380,12 +380,12 @@ Public Class PioggiaStatUser
     ''' a preset: 10.0 checks T10, while 10.5, 7 or NaN leaves all of them cleared.
     ''' </summary>
     Private Sub AggiornaTr(ByVal value As Double)
-        Dim ras As RadioButton
-        For Each ras In Me.GroupBox1.Controls
+        Dim radio As RadioButton
+        For Each radio In Me.GroupBox1.Controls
             ' VB matches a new delegate to the same method, so this removes the handler added
             ' below. That keeps at most one handler per radio across repeated calls.
-            RemoveHandler ras.CheckedChanged, New EventHandler(AddressOf TempoRitornoTextBox_KeyPress)
-            ras.Checked = False
+            RemoveHandler radio.CheckedChanged, New EventHandler(AddressOf TempoRitornoTextBox_KeyPress)
+            radio.Checked = False
         Next
         Dim tr As Integer
         If Math.Floor(value) = value Then
@@ -412,8 +412,8 @@ Public Class PioggiaStatUser
             End Select
         End If
 
-        For Each ras In Me.GroupBox1.Controls
-            AddHandler ras.CheckedChanged, New EventHandler(AddressOf TempoRitornoTextBox_KeyPress)
+        For Each radio In Me.GroupBox1.Controls
+            AddHandler radio.CheckedChanged, New EventHandler(AddressOf TempoRitornoTextBox_KeyPress)
         Next
     End Sub
     ''' <summary>

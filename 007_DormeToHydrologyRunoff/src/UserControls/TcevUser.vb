@@ -128,17 +128,17 @@ Public Class TcevUser
                     ' Cleared first so repeated replacements don't pile up menu items.
                     Me.ToolStripDropDownButtonGrafico.DropDownItems.Clear()
                     For Each serie In CType(sender, ElabStimaMista).Dati.SerieDati
-                        Dim tler As New System.Windows.Forms.ToolStripMenuItem()
+                        Dim voce As New System.Windows.Forms.ToolStripMenuItem()
                         ' Uses _undo, so this needs SetData to have run.
                         _undo.LinkToUndoMethod(CType(serie, SerieOsservazioni).ImpostazioniGrafico)
-                        Me.ToolStripDropDownButtonGrafico.DropDownItems.Add(tler)
-                        tler.Tag = serie
-                        tler.Size = New System.Drawing.Size(152, 22)
-                        tler.Text = serie.Nome
+                        Me.ToolStripDropDownButtonGrafico.DropDownItems.Add(voce)
+                        voce.Tag = serie
+                        voce.Size = New System.Drawing.Size(152, 22)
+                        voce.Text = serie.Nome
                         ' Series with no observations get a disabled item, so grafico_Elaborazione
                         ' never draws an empty series.
-                        tler.Enabled = serie.Dati.Count > 0
-                        AddHandler tler.Click, AddressOf Me.grafico_Elaborazione
+                        voce.Enabled = serie.Dati.Count > 0
+                        AddHandler voce.Click, AddressOf Me.grafico_Elaborazione
                     Next
                 End If
                 If Not Me.bndAgg Then
