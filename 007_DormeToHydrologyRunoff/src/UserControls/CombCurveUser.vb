@@ -200,7 +200,6 @@ Namespace UserControls
 
         End Sub
         Private Sub ListView1_DragDrop(sender As Object, e As DragEventArgs) Handles ListView1.DragDrop
-            Dim sourcebellist As List(Of IBaseObject) = New List(Of IBaseObject)()
             If e.Data.GetDataPresent(GetType(List(Of Object))) Then
                 Dim senderList As List(Of Object) = CType(e.Data.GetData(GetType(List(Of Object))), List(Of Object))
                 Me._curvasel.AddCurva(senderList)
