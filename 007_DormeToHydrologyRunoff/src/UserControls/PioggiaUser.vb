@@ -51,7 +51,7 @@ Public Class PioggiaUser : Implements ICtrl
         ' This syncs the buttons with the initial 60 min and attaches their handlers, but only
         ' when Curva is already set at Load.
         DurataNumericUpDown_ValueChanged(DurataNumericUpDown, System.EventArgs.Empty)
-        ActualizainverseStato()
+        AggiornaPulsanti()
     End Sub
 
     Private Sub SetControlData()
@@ -104,7 +104,7 @@ Public Class PioggiaUser : Implements ICtrl
         End If
     End Sub
 
-    Private Sub ActualizainverseStato()
+    Private Sub AggiornaPulsanti()
         ' Delete needs at least one checked row, and Delete all needs at least one row. The chart
         ' needs a computed curve.
         DeleteAllToolStripButton.Enabled = ListView1.Items.Count > 0
@@ -131,7 +131,7 @@ Public Class PioggiaUser : Implements ICtrl
         TextBoxA.Text = e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
         TextBoxN.Text = e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
         TextBoxR.Text = e.r.ToString(Helper.StringaFormato(ccg.nbDecR), nfi)
-        ActualizainverseStato()
+        AggiornaPulsanti()
         ' An open chart window is redrawn with the new coefficients, or hidden if the chart cannot
         ' be enabled.
         If m_Form.Visible Then
@@ -161,7 +161,7 @@ Public Class PioggiaUser : Implements ICtrl
             ToolStripStatusLabel1.Text = .Motivo & " N= " & .NumDati.ToString
         End With
         ClearCoefficients()
-        ActualizainverseStato()
+        AggiornaPulsanti()
         ' The chart is hidden because there are no valid coefficients left to draw.
         If m_Form.Visible Then
             m_Form.Hide()
@@ -177,7 +177,7 @@ Public Class PioggiaUser : Implements ICtrl
         With Me.ListView1.Items
             .Clear()
 
-            ActualizainverseStato()
+            AggiornaPulsanti()
             For Each n As CurvaPioggia.Punto In Curva.PuntiCurva
                 Dim it As ListViewItem
                 Dim itertxt As Integer
@@ -195,7 +195,7 @@ Public Class PioggiaUser : Implements ICtrl
                 itt = New ListViewItem.ListViewSubItem(it, n.Altezza.ToString(Helper.StringaFormato(ccg.nbDecPiogge), nfi))
                 it.SubItems.Add(itt)
                 Me.ListView1.Items.Add(it)
-                ActualizainverseStato()
+                AggiornaPulsanti()
             Next
         End With
     End Sub
@@ -271,7 +271,7 @@ Public Class PioggiaUser : Implements ICtrl
         Curva.ClearDati()
         ' The list is emptied directly, not rebuilt from the curve.
         ListView1.Items.Clear()
-        ActualizainverseStato()
+        AggiornaPulsanti()
     End Sub
 
     Private Sub AddToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddToolStripButton.Click
@@ -396,7 +396,7 @@ Public Class PioggiaUser : Implements ICtrl
     End Sub
 
     Private Sub ListView1_ItemChecked(ByVal sender As Object, ByVal e As System.Windows.Forms.ItemCheckedEventArgs) Handles ListView1.ItemChecked
-        ActualizainverseStato()
+        AggiornaPulsanti()
     End Sub
 
 #End Region
