@@ -23,10 +23,6 @@ Namespace Common
             Return Double.NaN
         End Function
 
-        Public Function bf(ByVal casella As Control, ByVal formato As NumberFormatInfo, ByVal errori As ErrorProvider) As Double
-            Return LeggiDouble(casella, formato, errori)
-        End Function
-
         Public Function ReadDataFromControl(ByVal casella As Control, ByVal formato As NumberFormatInfo, ByVal errori As ErrorProvider) As Double
             Return LeggiDouble(casella, formato, errori)
         End Function

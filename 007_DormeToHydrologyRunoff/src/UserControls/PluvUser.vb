@@ -284,7 +284,7 @@ Namespace UserControls
 
         Private Sub txtDurata_TextChanged(ByVal sender As Object, ByVal e As EventArgs) Handles txtDurata.TextChanged
             ErrorProvider1.Clear()
-            _pluv.Durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
+            _pluv.Durata = Helper.LeggiDouble(txtDurata, formatoNumeri, ErrorProvider1)
             ' The duration changes the number of steps, so the list is rebuilt before the stored
             ' peak position is selected again.
             AggiornaElencoPassi(_pluv.Durata, _pluv.Intervallo)
@@ -394,11 +394,11 @@ Namespace UserControls
 
         Private Sub btnDecimaliTempo_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnDecimaliTempo.Click
             Dim durata As Double
-            Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.bf(txtDurata, formatoNumeri, ErrorProvider1), formatoNumeri)
+            Dim dlg As New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(txtDurata, formatoNumeri, ErrorProvider1), formatoNumeri)
             If dlg IsNot Nothing Then
                 dlg.ShowDialog(Me)
                 If dlg.DialogResult = DialogResult.OK Then
-                    durata = Helper.bf(txtDurata, formatoNumeri, ErrorProvider1)
+                    durata = Helper.LeggiDouble(txtDurata, formatoNumeri, ErrorProvider1)
                     If Not Double.IsNaN(durata) Then
                         ' Assigning the text raises TextChanged, so txtDurata_TextChanged recalculates the duration.
                         ' A NaN parse leaves the text untouched.
