@@ -281,12 +281,12 @@ Public Class CurvaPioggiaDiretta
     End Function
 
 
-    Friend Shared Function FrmDefaultGHG(width As Integer, height As Integer) As Grafico
+    Friend Shared Function CreaGrafico(width As Integer, height As Integer) As Grafico
         'Disegno il grafico
 
         Dim pnlGrafico As New Panel
         pnlGrafico.Size = New System.Drawing.Size(width, height)
-        Return FrmDefaultGHG(pnlGrafico)
+        Return CreaGrafico(pnlGrafico)
 
     End Function
 
@@ -294,7 +294,7 @@ Public Class CurvaPioggiaDiretta
     ''' Restituisce un oggetto Grafico definito con tutti i default
     ''' </summary>
     ''' <param name="pnlGrafico"></param>
-    Friend Shared Function FrmDefaultGHG(pnlGrafico As Panel) As Grafico
+    Friend Shared Function CreaGrafico(pnlGrafico As Panel) As Grafico
         'Disegno il grafico
 
         Dim grf As New Grafico(TipoGrafico.FigurePioggia, pnlGrafico)
@@ -480,7 +480,7 @@ Public Class CurvaPioggiaDiretta
         If addGraph AndAlso CurvaCalcolata Then
             ' This is a fresh chart with the default series, so the report never alters a
             ' chart shown on screen.
-            Dim g As Grafico = FrmDefaultGHG(AppSettings.LarghGraficoReport, AppSettings.AltGraficoReport)
+            Dim g As Grafico = CreaGrafico(AppSettings.LarghGraficoReport, AppSettings.AltGraficoReport)
             DisegnaCurva(g)
             rep.AddImage(g.GetGrafico, MyBase.Nome, 100)
         End If

@@ -41,7 +41,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
 
     Private Sub InizializzaGrafico()
         m_Form = New FormGrafico
-        m_Grafico = CurvaPioggiaDiretta.FrmDefaultGHG(m_Form.PanelGrafico)
+        m_Grafico = CurvaPioggiaDiretta.CreaGrafico(m_Form.PanelGrafico)
         m_Form.Graph = m_Grafico
     End Sub
 

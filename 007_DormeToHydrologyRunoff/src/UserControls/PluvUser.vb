@@ -515,7 +515,7 @@ Namespace UserControls
                 Dim frm As New FormGrafico
                 Dim curvaDiretta As CurvaPioggiaDiretta = TryCast(_pluv.Pioggia, CurvaPioggiaDiretta)
                 If curvaDiretta IsNot Nothing Then
-                    graficoCurva = CurvaPioggiaDiretta.FrmDefaultGHG(frm.PanelGrafico)
+                    graficoCurva = CurvaPioggiaDiretta.CreaGrafico(frm.PanelGrafico)
                 Else
                     graficoCurva = CurvaPioggia.CurvaPioggiaToImage(frm.PanelGrafico)
                 End If
