@@ -97,7 +97,7 @@ Partial Public Class ScsUser
 
     Public ReadOnly Property ToolStripTextBoxPluviogrammaCalcolo As System.Windows.Forms.ToolStripTextBox
         Get
-            Return bte
+            Return ToolStripTextBoxPluviogramma
         End Get
     End Property
 
@@ -116,22 +116,22 @@ Partial Public Class ScsUser
     End Sub
 
     Private Sub ScsUser_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        Helper.SetHelp(bts)
-        AddHandler bqw.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
-        AddHandler brc.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
-        AddHandler brm.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
-        AddHandler brg.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
-        AddHandler bri.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
-        AddHandler bro.KeyPress, AddressOf Helper.PositiveInteger_TextBox_KeyPress
+        Helper.SetHelp(HelpProvider1)
+        AddHandler TextBoxNome.KeyPress, AddressOf Helper.StringName_TextBox_KeyPress
+        AddHandler TextBoxArea.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
+        AddHandler TextBoxTlag.KeyPress, AddressOf Helper.Double_TextBox_KeyPress
+        AddHandler NumericUpDownIA.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler NumericUpDownCN.KeyPress, AddressOf Helper.Integer_TextBox_KeyPress
+        AddHandler NumericUpDownDt.KeyPress, AddressOf Helper.PositiveInteger_TextBox_KeyPress
         ' The rainfall box cannot be typed into but accepts drops.
-        AddHandler bte.KeyPress, AddressOf Helper.NoEdit_TextBox_KeyPress
-        bte.AllowDrop = True
+        AddHandler ToolStripTextBoxPluviogramma.KeyPress, AddressOf Helper.NoEdit_TextBox_KeyPress
+        ToolStripTextBoxPluviogramma.AllowDrop = True
         ' This is the same routine the basin calls when its rainfall changes. Here the current
         ' basin is passed as sender.
         SCSCN_InputPluviogrammaChanged(_scs, EventArgs.Empty)
     End Sub
 
-    Private Sub ScsUser_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles btm.Paint
+    Private Sub ScsUser_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PictureBox1.Paint
         ' No title is drawn until a basin is assigned.
         If Not _scs Is Nothing Then
             Helper.DrawWindowTitle(e.Graphics, _scs.NomeGenerico)
@@ -145,34 +145,34 @@ Partial Public Class ScsUser
         If ScsCN Is Nothing Then Exit Sub
 
         Visualizza(False)
-        bqw.Text = ScsCN.Nome
+        TextBoxNome.Text = ScsCN.Nome
         If ScsCN.InputPioggia IsNot Nothing Then
-            bte.Text = ScsCN.InputPioggia.Nome
+            ToolStripTextBoxPluviogramma.Text = ScsCN.InputPioggia.Nome
         Else
-            bte.Text = My.Resources.NoPluviogramma
+            ToolStripTextBoxPluviogramma.Text = My.Resources.NoPluviogramma
         End If
         ' NaN marks an unset value and is shown as an empty box.
         If Not Double.IsNaN(ScsCN.Area) Then
-            brc.Text = ScsCN.Area.ToString(Helper.StringaFormato(LineeCertificazione.nbDecSuperfici), numFormatInfo)
+            TextBoxArea.Text = ScsCN.Area.ToString(Helper.StringaFormato(LineeCertificazione.nbDecSuperfici), numFormatInfo)
         Else
-            brc.Text = ""
+            TextBoxArea.Text = ""
         End If
         If Not Double.IsNaN(ScsCN.Tlag) Then
-            brm.Text = ScsCN.Tlag.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+            TextBoxTlag.Text = ScsCN.Tlag.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
         Else
-            brm.Text = ""
+            TextBoxTlag.Text = ""
         End If
-        brg.Value = ScsCN.IA
-        bri.Value = ScsCN.CN
+        NumericUpDownIA.Value = ScsCN.IA
+        NumericUpDownCN.Value = ScsCN.CN
         ' The control only takes values up to its Maximum. A larger DT is written back to the
         ' basin first, so the basin and the control show the same step.
-        If Decimal.Compare(New Decimal(ScsCN.DT), bro.Maximum) > 0 Then
-            ScsCN.DT = bro.Maximum
+        If Decimal.Compare(New Decimal(ScsCN.DT), NumericUpDownDt.Maximum) > 0 Then
+            ScsCN.DT = NumericUpDownDt.Maximum
         End If
-        bro.Value = ScsCN.DT
+        NumericUpDownDt.Value = ScsCN.DT
 
         ' idrogramma
-        Me.bsv.Element = ScsCN
+        Me.DescrUser1.Element = ScsCN
         ' The hydrograph is recomputed every time a basin is shown, after the table is bound to
         ' it.
         ScsCN.CalcolaIdrogramma()
@@ -199,7 +199,7 @@ Partial Public Class ScsUser
         Dim row As ListViewItem
         Dim r As Integer
         Dim Rigasub As ListViewItem.ListViewSubItem
-        With brq.Items
+        With ListViewIdrogramma.Items
             ' The list is emptied first so a recalculation never appends to old rows.
             .Clear()
             With temp
@@ -232,25 +232,25 @@ Partial Public Class ScsUser
                     Rigasub = New ListViewItem.ListViewSubItem(row, ((.Portata(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))))
                     row.SubItems.Add(Rigasub)
 
-                    brq.Items.Add(row)
+                    ListViewIdrogramma.Items.Add(row)
                 Next r
                 ' The totals are read from ScsCN, while the rows above come from the sender.
-                bsa.Text = ScsCN.QMax.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo)
-                bsf.Text = ScsCN.VolumeDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
-                bss.Text = ScsCN.CoeffUdom.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffUdometrico), numFormatInfo)
-                bsx.Text = ScsCN.TempoPicco.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
-                bsj.Text = ScsCN.AltezzaAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
-                bsp.Text = ScsCN.CoeffDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffDeflusso), numFormatInfo)
+                TextBoxQMax.Text = ScsCN.QMax.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo)
+                TextBoxVolumeDeflusso.Text = ScsCN.VolumeDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
+                TextBoxCoeffUdom.Text = ScsCN.CoeffUdom.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffUdometrico), numFormatInfo)
+                TextBoxTempoPicco.Text = ScsCN.TempoPicco.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+                TextBoxAltezzaAfflusso.Text = ScsCN.AltezzaAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
+                TextBoxCoeffDeflusso.Text = ScsCN.CoeffDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffDeflusso), numFormatInfo)
                 ' The chart becomes available only once results exist.
-                bto.Enabled = True
-                bsd.Text = ScsCN.VolumeAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
-                bta.Text = ScsCN.Durata.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
-                bsm.Text = ScsCN.AltezzaDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
+                GraficoToolStripButton.Enabled = True
+                TextBoxVolumeAfflusso.Text = ScsCN.VolumeAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
+                TextBoxDurata.Text = ScsCN.Durata.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+                TextBoxAltezzaDeflusso.Text = ScsCN.AltezzaDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
                 ' _formGrafico must already exist here. When the chart window is open, it is
                 ' redrawn with the new results.
-                If _formGrafico.Visible Then bto.PerformButtonClick()
+                If _formGrafico.Visible Then GraficoToolStripButton.PerformButtonClick()
 
-                With brp
+                With ToolStripStatusLabel1
                     .Image = My.Resources.beh
                     .Text = "Pluviogram"
                 End With
@@ -259,7 +259,7 @@ Partial Public Class ScsUser
         End With
     End Sub
 
-    Private Sub disegnaGrafico(sender As Object, e As System.EventArgs) Handles bto.ButtonClick
+    Private Sub disegnaGrafico(sender As Object, e As System.EventArgs) Handles GraficoToolStripButton.ButtonClick
 
         Me._formGrafico.PanelGrafico.Hide()
         ' The panel is hidden while the hydrograph is drawn into the shared graph and shown again
@@ -279,25 +279,25 @@ Partial Public Class ScsUser
     Private Sub scs_IdrogrammaError(sender As Object, e As IdrogrammaErroreEventArgs) 
         ' On a calculation error every result field is emptied, so values from an earlier run are
         ' not shown next to the error.
-        brq.Items.Clear()
-        Me.bsa.Text = ""
-        Me.bsx.Text = ""
-        Me.bta.Text = ""
-        Me.bsf.Text = ""
-        Me.bsd.Text = ""
-        Me.bsm.Text = ""
-        Me.bsj.Text = ""
-        Me.bsp.Text = ""
-        Me.bss.Text = ""
+        ListViewIdrogramma.Items.Clear()
+        Me.TextBoxQMax.Text = ""
+        Me.TextBoxTempoPicco.Text = ""
+        Me.TextBoxDurata.Text = ""
+        Me.TextBoxVolumeDeflusso.Text = ""
+        Me.TextBoxVolumeAfflusso.Text = ""
+        Me.TextBoxAltezzaDeflusso.Text = ""
+        Me.TextBoxAltezzaAfflusso.Text = ""
+        Me.TextBoxCoeffDeflusso.Text = ""
+        Me.TextBoxCoeffUdom.Text = ""
 
-        Me.brp.Image = My.Resources.bei
+        Me.ToolStripStatusLabel1.Image = My.Resources.bei
 
         ' The message reads as the error code, " : ", then its description.
-        Me.brp.Text = e.Errore.ToString() & " : " & e.Descrizione
+        Me.ToolStripStatusLabel1.Text = e.Errore.ToString() & " : " & e.Descrizione
 
         ' The hydrograph button stays disabled and any open chart is hidden until a new result
         ' exists.
-        Me.bto.Enabled = False
+        Me.GraficoToolStripButton.Enabled = False
         If Me._formGrafico.Visible = True Then
             Me._formGrafico.Hide()
         End If
@@ -309,16 +309,16 @@ Partial Public Class ScsUser
         Dim visible As Boolean = (CType(sender, SCSCN).InputPioggia IsNot Nothing)
 
         If visible Then
-            Me.bte.Text = CType(sender, SCSCN).InputPioggia.Nome
+            Me.ToolStripTextBoxPluviogramma.Text = CType(sender, SCSCN).InputPioggia.Nome
         Else
-            Me.bte.Text = ""
+            Me.ToolStripTextBoxPluviogramma.Text = ""
         End If
 
-        Me.bti.Enabled = visible
+        Me.ToolStripButtonGoRef.Enabled = visible
         ' AndAlso keeps IsPluviogrammaCalcolato from being read when no rainfall input is linked.
-        Me.btk.Enabled = visible AndAlso CType(sender, SCSCN).InputPioggia.IsPluviogrammaCalcolato
+        Me.ToolStripButtonGrafico.Enabled = visible AndAlso CType(sender, SCSCN).InputPioggia.IsPluviogrammaCalcolato
 
-        Me.bth.Enabled = visible
+        Me.ToolStripButtonAnnullaSelezione.Enabled = visible
 
         If Not visible Then GoTo none
 
@@ -330,41 +330,41 @@ Partial Public Class ScsUser
 none:
     End Sub
 
-    Private Sub scs_UpdateValue(sender As System.Object, e As System.EventArgs) Handles brb.Click, bsh.Click, bsb.Click, bsk.Click, bsn.Click, bsg.Click, bst.Click, bsq.Click, brl.Click, bsy.Click, btb.Click
+    Private Sub scs_UpdateValue(sender As System.Object, e As System.EventArgs) Handles DecAreaButton.Click, DecVolumeDeflussoButton.Click, DecQMaxButton.Click, DecAltezzaAfflussoButton.Click, DecAltezzaDeflussoButton.Click, DecVolumeAfflussoButton.Click, DecCoeffUdomButton.Click, DecCoeffDeflussoButton.Click, DecTlagButton.Click, DecTempoPiccoButton.Click, DecDurataButton.Click
 
         ' frm stays Nothing for any sender not listed below, and the handler then does nothing.
         Dim frm As Decimali = Nothing
 
-        If sender Is Me.brb Then
-            frm = New Decimali(TipoCifreDecimali.Superficie, Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.brl Then
-            ' brm holds the lag time (see tbx_tlag_TextChanged), so it uses the time decimals.
-            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsb Then
+        If sender Is Me.DecAreaButton Then
+            frm = New Decimali(TipoCifreDecimali.Superficie, Helper.LeggiDouble(Me.TextBoxArea, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecTlagButton Then
+            ' TextBoxTlag holds the lag time (see tbx_tlag_TextChanged), so it uses the time decimals.
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.TextBoxTlag, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecQMaxButton Then
 
-            frm = New Decimali(TipoCifreDecimali.Portata, Helper.LeggiDouble(Me.bsa, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+            frm = New Decimali(TipoCifreDecimali.Portata, Helper.LeggiDouble(Me.TextBoxQMax, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
 
-        ElseIf sender Is Me.bsh Then
+        ElseIf sender Is Me.DecVolumeDeflussoButton Then
 
-            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.bsf, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsg Then
+            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.TextBoxVolumeDeflusso, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecVolumeAfflussoButton Then
 
             ' Gross rainfall uses the same volume decimals as net volume.
-            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.bsd, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsn Then
+            frm = New Decimali(TipoCifreDecimali.Volume, Helper.LeggiDouble(Me.TextBoxVolumeAfflusso, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecAltezzaDeflussoButton Then
 
-            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.bsm, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsk Then
+            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.TextBoxAltezzaDeflusso, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecAltezzaAfflussoButton Then
             ' This field uses the rainfall-height decimals.
-            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.bsj, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsq Then
-            frm = New Decimali(TipoCifreDecimali.CoefficienteDeflusso, Helper.LeggiDouble(Me.bsp, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bst Then
-            frm = New Decimali(TipoCifreDecimali.CoefficienteUdometrico, Helper.LeggiDouble(Me.bss, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.bsy Then
-            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.bsx, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
-        ElseIf sender Is Me.btb Then
-            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.bta, Me.numFormatInfo, Me.bre), Me.numFormatInfo)
+            frm = New Decimali(TipoCifreDecimali.AltezzaPioggia, Helper.LeggiDouble(Me.TextBoxAltezzaAfflusso, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecCoeffDeflussoButton Then
+            frm = New Decimali(TipoCifreDecimali.CoefficienteDeflusso, Helper.LeggiDouble(Me.TextBoxCoeffDeflusso, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecCoeffUdomButton Then
+            frm = New Decimali(TipoCifreDecimali.CoefficienteUdometrico, Helper.LeggiDouble(Me.TextBoxCoeffUdom, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecTempoPiccoButton Then
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.TextBoxTempoPicco, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
+        ElseIf sender Is Me.DecDurataButton Then
+            frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.TextBoxDurata, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
         End If
 
         If frm Is Nothing Then Exit Sub
@@ -377,88 +377,88 @@ none:
 
         ' After OK, the same field is read again and rewritten with the decimal count stored in
         ' CommonClassManager.Stai for its category.
-        If sender Is Me.brb Then
+        If sender Is Me.DecAreaButton Then
 
-            Dim tu As Double = Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre)
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxArea, Me.numFormatInfo, Me.ErrorProvider1)
             ' A NaN reading leaves the text as typed rather than writing NaN into the field.
             If Double.IsNaN(tu) Then Exit Sub
             ' numFormatInfo is used for both reading and writing, so the decimal separator stays
             ' consistent.
-            Me.brc.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecSuperfici), Me.numFormatInfo)
+            Me.TextBoxArea.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecSuperfici), Me.numFormatInfo)
 
-        ElseIf sender Is Me.brl Then
+        ElseIf sender Is Me.DecTlagButton Then
 
 
-            Dim tu As Double = Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre)
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxTlag, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.brm.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+            Me.TextBoxTlag.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
 
 
-        ElseIf sender Is Me.bsb Then
+        ElseIf sender Is Me.DecQMaxButton Then
 
-            Dim tu As Double = Helper.LeggiDouble(Me.bsa, Me.numFormatInfo, Me.bre)
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxQMax, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.bsa.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPortate), Me.numFormatInfo)
+            Me.TextBoxQMax.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPortate), Me.numFormatInfo)
 
-        ElseIf sender Is Me.bsh Then
+        ElseIf sender Is Me.DecVolumeDeflussoButton Then
 
-            Dim tu As Double = Helper.LeggiDouble(Me.bsf, Me.numFormatInfo, Me.bre)
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxVolumeDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.bsf.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
-        ElseIf sender Is Me.bsg Then
-            Dim tu As Double = Helper.LeggiDouble(Me.bsd, Me.numFormatInfo, Me.bre)
+            Me.TextBoxVolumeDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+        ElseIf sender Is Me.DecVolumeAfflussoButton Then
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxVolumeAfflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.bsd.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+            Me.TextBoxVolumeAfflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
 
-        ElseIf sender Is Me.bsn Then
-            Dim tu As Double = Helper.LeggiDouble(Me.bsm, Me.numFormatInfo, Me.bre)
+        ElseIf sender Is Me.DecAltezzaDeflussoButton Then
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxAltezzaDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.bsm.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+            Me.TextBoxAltezzaDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
 
-        ElseIf sender Is Me.bsk Then
-            Dim tu As Double = Helper.LeggiDouble(Me.bsj, Me.numFormatInfo, Me.bre)
+        ElseIf sender Is Me.DecAltezzaAfflussoButton Then
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxAltezzaAfflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.bsj.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
-        ElseIf sender Is Me.bsq Then
-            Dim tu As Double = Helper.LeggiDouble(Me.bsp, Me.numFormatInfo, Me.bre)
+            Me.TextBoxAltezzaAfflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+        ElseIf sender Is Me.DecCoeffDeflussoButton Then
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxCoeffDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.bsp.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffDeflusso), Me.numFormatInfo)
-        ElseIf sender Is Me.bst Then
+            Me.TextBoxCoeffDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffDeflusso), Me.numFormatInfo)
+        ElseIf sender Is Me.DecCoeffUdomButton Then
 
-            Dim tu As Double = Helper.LeggiDouble(Me.bss, Me.numFormatInfo, Me.bre)
-            If Double.IsNaN(tu) Then Exit Sub
-
-            Me.bss.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffUdometrico), Me.numFormatInfo)
-        ElseIf sender Is Me.bsy Then
-            Dim tu As Double = Helper.LeggiDouble(Me.bsx, Me.numFormatInfo, Me.bre)
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxCoeffUdom, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.bsx.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
-        ElseIf sender Is Me.btb Then
+            Me.TextBoxCoeffUdom.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffUdometrico), Me.numFormatInfo)
+        ElseIf sender Is Me.DecTempoPiccoButton Then
+            Dim tu As Double = Helper.LeggiDouble(Me.TextBoxTempoPicco, Me.numFormatInfo, Me.ErrorProvider1)
+            If Double.IsNaN(tu) Then Exit Sub
 
-            Dim f As Double = Helper.LeggiDouble(Me.bta, Me.numFormatInfo, Me.bre)
+            Me.TextBoxTempoPicco.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+        ElseIf sender Is Me.DecDurataButton Then
+
+            Dim f As Double = Helper.LeggiDouble(Me.TextBoxDurata, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(f) Then Exit Sub
-            Me.bta.Text = f.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+            Me.TextBoxDurata.Text = f.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
 
         End If
 
     End Sub
 
-    Private Sub NomeMetodoCN_textchanged(sender As Object, e As System.EventArgs) Handles bqw.TextChanged
+    Private Sub NomeMetodoCN_textchanged(sender As Object, e As System.EventArgs) Handles TextBoxNome.TextChanged
         ' The model name follows every keystroke.
-        CType(Me._scs, BaseObject).Nome = Me.bqw.Text
+        CType(Me._scs, BaseObject).Nome = Me.TextBoxNome.Text
     End Sub
 
     ''' <summary>
     ''' Set the name 
     ''' </summary>
     Public Overloads Sub SetName(value As String) Implements ICtrl.SetName
-        Me.bqw.Text = Me._scs.Nome
+        Me.TextBoxNome.Text = Me._scs.Nome
     End Sub
 
-    Private Sub SelezionaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btg.Click
+    Private Sub SelezionaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonSelezione.Click
         ' The dialog receives the available rainfall inputs and the current link.
         Dim slp As New SelezioneOggetti(Me.Pluviogrammi, Me._scs.InputPioggia)
         With slp
@@ -467,7 +467,7 @@ none:
             ' Only a non-Nothing Selezione changes the link. The dialog result itself is not
             ' tested.
             If (slp.Selezione IsNot Nothing) Then
-                Me.bte.Text = slp.Selezione.Nome
+                Me.ToolStripTextBoxPluviogramma.Text = slp.Selezione.Nome
                 Me._scs.InputPioggia = slp.Selezione
                 ' The new input is sent as sender so listeners can update their combos.
                 RaiseEvent ChangeRef(Me._scs.InputPioggia, EventArgs.Empty)
@@ -477,14 +477,14 @@ none:
         slp.Dispose()
     End Sub
 
-    Private Sub AssociatoAPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bth.Click
+    Private Sub AssociatoAPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonAnnullaSelezione.Click
         ' Unlinking raises the same event with Nothing as sender.
         Me._scs.InputPioggia = Nothing
         RaiseEvent ChangeRef(Me._scs.InputPioggia, EventArgs.Empty)
 
     End Sub
 
-    Private Sub CalcoloIdrogrammaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btk.Click
+    Private Sub CalcoloIdrogrammaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonGrafico.Click
 
         Dim p As IPluviogramma = Me._scs.InputPioggia
         If p Is Nothing Then Exit Sub
@@ -499,7 +499,7 @@ none:
 
     End Sub
 
-    Private Sub InDragEnter(sender As System.Object, e As System.Windows.Forms.DragEventArgs) Handles bte.DragEnter
+    Private Sub InDragEnter(sender As System.Object, e As System.Windows.Forms.DragEventArgs) Handles ToolStripTextBoxPluviogramma.DragEnter
         ' Only a dragged List(Of Object) is considered, and only its first item decides the drop
         ' effect.
         Dim canDragAndDrop As Boolean = e.Data.GetDataPresent(GetType(List(Of Object)))
@@ -513,22 +513,22 @@ none:
         End If
     End Sub
 
-    Private Sub tbx_tlag_TextChanged(sender As Object, e As System.EventArgs) Handles brc.TextChanged, brm.TextChanged
+    Private Sub tbx_tlag_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxArea.TextChanged, TextBoxTlag.TextChanged
         Dim d As Double
 
         ' The error marks on all controls are cleared on every edit. Only the field being read can
         ' be flagged again.
-        Me.bre.Clear()
+        Me.ErrorProvider1.Clear()
 
-        If sender Is Me.brc Then
+        If sender Is Me.TextBoxArea Then
 
-            d = Helper.LeggiDouble(Me.brc, Me.numFormatInfo, Me.bre)
+            d = Helper.LeggiDouble(Me.TextBoxArea, Me.numFormatInfo, Me.ErrorProvider1)
             ' Area and lag time go to the model on every edit, not on leaving the field.
             Me._scs.Area = d
 
         Else
 
-            Dim tlag As Double = Helper.LeggiDouble(Me.brm, Me.numFormatInfo, Me.bre)
+            Dim tlag As Double = Helper.LeggiDouble(Me.TextBoxTlag, Me.numFormatInfo, Me.ErrorProvider1)
             Me._scs.Tlag = tlag
 
         End If
@@ -536,28 +536,28 @@ none:
     End Sub
 
 
-	Private Sub ParametroScs_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles brg.ValueChanged, bri.ValueChanged, bro.ValueChanged
+	Private Sub ParametroScs_ValueChanged(ByVal sender As Object, ByVal e As EventArgs) Handles NumericUpDownIA.ValueChanged, NumericUpDownCN.ValueChanged, NumericUpDownDt.ValueChanged
 		' ValueChanged can fire before a model is attached; such edits are dropped, not kept.
 		If _scs Is Nothing Then Return
-		If sender Is brg Then
-			_scs.IA = CDbl(brg.Value)
-		ElseIf sender Is bri Then
-			_scs.CN = CDbl(bri.Value)
-		ElseIf sender Is bro Then
+		If sender Is NumericUpDownIA Then
+			_scs.IA = CDbl(NumericUpDownIA.Value)
+		ElseIf sender Is NumericUpDownCN Then
+			_scs.CN = CDbl(NumericUpDownCN.Value)
+		ElseIf sender Is NumericUpDownDt Then
 			' CInt rounds to the nearest integer, with halves going to the even value: 2.5 gives 2
 			' and 3.5 gives 4.
-			_scs.DT = CInt(bro.Value)
+			_scs.DT = CInt(NumericUpDownDt.Value)
 		End If
 	End Sub
 
-	Private Sub btnPioggia_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bti.Click
+	Private Sub btnPioggia_Click(ByVal sender As Object, ByVal e As EventArgs) Handles ToolStripButtonGoRef.Click
 		If _scs.InputPioggia IsNot Nothing Then
 			' The rainfall input itself is passed as sender, not the button.
 			RaiseEvent RefLinkInvoke(_scs.InputPioggia, EventArgs.Empty)
 		End If
 	End Sub
 
-	Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btp.Click
+	Private Sub btnRipristinaGrafico_Click(ByVal sender As Object, ByVal e As EventArgs) Handles RipristinaImpostazioniToolStripMenuItem.Click
 		_scs.ImpostazioniGrafico.Reset()
 		_scs.InizializzaImpostazioniGrafico()
 		_formGrafico.Dispose()
@@ -570,8 +570,8 @@ none:
 		End If
 	End Sub
 
-	Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btr.Click
-		Help.ShowHelp(Me, bts.HelpNamespace, HelpNavigator.Topic, bts.GetHelpKeyword(Me))
+	Private Sub btnHelp_Click(ByVal sender As Object, ByVal e As EventArgs) Handles HelpToolStripButton.Click
+		Help.ShowHelp(Me, HelpProvider1.HelpNamespace, HelpNavigator.Topic, HelpProvider1.GetHelpKeyword(Me))
 	End Sub
 End Class
 End Namespace
