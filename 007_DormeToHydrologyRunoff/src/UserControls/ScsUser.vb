@@ -110,8 +110,8 @@ Partial Public Class ScsUser
         _formGrafico.Graph = _graph
     End Sub
 
-    Private Sub Visualizza(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Visualizza(True)
+    Private Sub ScsUser_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        ImpostaGestori(True)
         _formGrafico.Dispose()
     End Sub
 
@@ -144,7 +144,7 @@ Partial Public Class ScsUser
     Private Sub Visualizza()
         If ScsCN Is Nothing Then Exit Sub
 
-        Visualizza(False)
+        ImpostaGestori(False)
         TextBoxNome.Text = ScsCN.Nome
         If ScsCN.InputPioggia IsNot Nothing Then
             ToolStripTextBoxPluviogramma.Text = ScsCN.InputPioggia.Nome
@@ -180,13 +180,13 @@ Partial Public Class ScsUser
 
     End Sub
 
-    Private Sub Visualizza(ByVal Aggiungi As Boolean)
+    Private Sub ImpostaGestori(ByVal rimuovi As Boolean)
         If ScsCN Is Nothing Then Exit Sub
-        ScsCN.IdrogrammaErrore(Aggiungi) = New Runoff.Delegates.IdrogrammaErroreDelegate(AddressOf scs_IdrogrammaError)
+        ScsCN.IdrogrammaErrore(rimuovi) = New Runoff.Delegates.IdrogrammaErroreDelegate(AddressOf scs_IdrogrammaError)
         ' The same flag goes to all three delegate properties, so the error, hydrograph and
         ' rain-change handlers always switch together.
-        ScsCN.IdrogrammaCalcolato(Aggiungi) = New Runoff.Delegates.GenericEventDelegate(AddressOf VisualizzaIdrogramma)
-        ScsCN.PluviogrammaModificato(Aggiungi) = New Runoff.Delegates.GenericEventDelegate(AddressOf SCSCN_InputPluviogrammaChanged)
+        ScsCN.IdrogrammaCalcolato(rimuovi) = New Runoff.Delegates.GenericEventDelegate(AddressOf VisualizzaIdrogramma)
+        ScsCN.PluviogrammaModificato(rimuovi) = New Runoff.Delegates.GenericEventDelegate(AddressOf SCSCN_InputPluviogrammaChanged)
 
     End Sub
 
@@ -338,7 +338,7 @@ none:
         If sender Is Me.DecAreaButton Then
             frm = New Decimali(TipoCifreDecimali.Superficie, Helper.LeggiDouble(Me.TextBoxArea, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
         ElseIf sender Is Me.DecTlagButton Then
-            ' TextBoxTlag holds the lag time (see tbx_tlag_TextChanged), so it uses the time decimals.
+            ' TextBoxTlag holds the lag time (see AreaTlag_TextChanged), so it uses the time decimals.
             frm = New Decimali(TipoCifreDecimali.Tempo, Helper.LeggiDouble(Me.TextBoxTlag, Me.numFormatInfo, Me.ErrorProvider1), Me.numFormatInfo)
         ElseIf sender Is Me.DecQMaxButton Then
 
@@ -477,14 +477,14 @@ none:
         slp.Dispose()
     End Sub
 
-    Private Sub AssociatoAPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonAnnullaSelezione.Click
+    Private Sub AnnullaSelezionePluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonAnnullaSelezione.Click
         ' Unlinking raises the same event with Nothing as sender.
         Me._scs.InputPioggia = Nothing
         RaiseEvent ChangeRef(Me._scs.InputPioggia, EventArgs.Empty)
 
     End Sub
 
-    Private Sub CalcoloIdrogrammaPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonGrafico.Click
+    Private Sub MostraGraficoPluviogramma(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButtonGrafico.Click
 
         Dim p As IPluviogramma = Me._scs.InputPioggia
         If p Is Nothing Then Exit Sub
@@ -513,7 +513,7 @@ none:
         End If
     End Sub
 
-    Private Sub tbx_tlag_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxArea.TextChanged, TextBoxTlag.TextChanged
+    Private Sub AreaTlag_TextChanged(sender As Object, e As System.EventArgs) Handles TextBoxArea.TextChanged, TextBoxTlag.TextChanged
         Dim d As Double
 
         ' The error marks on all controls are cleared on every edit. Only the field being read can
