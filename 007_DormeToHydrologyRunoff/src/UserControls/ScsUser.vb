@@ -1,4 +1,3 @@
-Imports Rtf = DormeTo.Hydrology.Runoff.RtfStringBuilder
 Imports DormeTo.Hydrology.Runoff.Metodi
 Imports DormeTo.Hydrology.Runoff.Interfaces
 Imports DormeTo.Hydrology.Common.HydrologicGraph
