@@ -461,8 +461,7 @@ none:
         ' The dialog receives the available rainfall inputs and the current link.
         Dim slp As New SelezioneOggetti(Me.Pluviogrammi, Me._scs.InputPioggia)
         With slp
-            Dim dlt As DialogResult
-            dlt = slp.ShowDialog(Me)
+            slp.ShowDialog(Me)
             ' Only a non-Nothing Selezione changes the link. The dialog result itself is not
             ' tested.
             If (slp.Selezione IsNot Nothing) Then
