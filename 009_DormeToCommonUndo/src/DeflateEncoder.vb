@@ -283,7 +283,7 @@ Partial Friend NotInheritable Class DeflateEncoder
             Else
                 ' An empty fixed-code block holds only the end-of-block code.
                 Call mWriter.WriteBits(1, 2)
-                Dim endCode As ValuePair = DeflateTables.cl(256)
+                Dim endCode As ValuePair = DeflateTables.FixedLiteralCodes(256)
                 Call mWriter.WriteCode(endCode.FirstValue, endCode.SecondValue)
             End If
 
@@ -318,8 +318,8 @@ Partial Friend NotInheritable Class DeflateEncoder
             Dim litFreq() As Integer = Nothing, distFreq() As Integer = Nothing, extraBits As Integer
             Call CountFrequencies(block, litFreq, distFreq, extraBits)
 
-            Dim litLengths() As Integer = DeflateTables.id(litFreq)
-            Dim distLengths() As Integer = DeflateTables.id(distFreq)
+            Dim litLengths() As Integer = DeflateTables.CodeLengths(litFreq)
+            Dim distLengths() As Integer = DeflateTables.CodeLengths(distFreq)
 
             ' A stored block costs LEN and NLEN (4 bytes) plus the data, plus padding to the next
             ' byte after the 3 header bits.
@@ -333,8 +333,8 @@ Partial Friend NotInheritable Class DeflateEncoder
                 storedLength += mWriter.UnusedBits - 3
             End If
 
-            Dim dynamicLength As Integer = DeflateTables.ct(litLengths, litFreq) + DeflateTables.ct(distLengths, distFreq) + extraBits
-            Dim fixedLength As Integer = DeflateTables.cu(litFreq, distFreq) + extraBits
+            Dim dynamicLength As Integer = DeflateTables.CodedBits(litLengths, litFreq) + DeflateTables.CodedBits(distLengths, distFreq) + extraBits
+            Dim fixedLength As Integer = DeflateTables.FixedCodedBits(litFreq, distFreq) + extraBits
 
             Dim useFixed As Boolean = (fixedLength <= dynamicLength) OrElse ((storedLength > dynamicLength) = False)
 
@@ -374,13 +374,13 @@ Partial Friend NotInheritable Class DeflateEncoder
 
                 If useFixed = True Then
                     Call mWriter.WriteBits(1, 2)
-                    litCodes = DeflateTables.cl
-                    distCodes = DeflateTables.cm
+                    litCodes = DeflateTables.FixedLiteralCodes
+                    distCodes = DeflateTables.FixedDistanceCodes
                 Else
                     Call mWriter.WriteBits(2, 2)
                     Call WriteTrees(litLengths, distLengths)
-                    litCodes = DeflateTables.cv(litLengths)
-                    distCodes = DeflateTables.cv(distLengths)
+                    litCodes = DeflateTables.CanonicalCodes(litLengths)
+                    distCodes = DeflateTables.CanonicalCodes(distLengths)
                 End If
 
                 Call WriteSymbols(block, litCodes, distCodes)
@@ -458,7 +458,7 @@ Partial Friend NotInheritable Class DeflateEncoder
             Call Array.Copy(litLengths, 0, allLengths, 0, litCount)
             Call Array.Copy(distLengths, 0, allLengths, litCount, distCount)
 
-            Dim runs() As Integer = DeflateTables.cv(allLengths, 0, allLengths.Length)
+            Dim runs() As Integer = DeflateTables.CodeLengthRuns(allLengths, 0, allLengths.Length)
             Dim c As Integer = 0
 
             ' An entry of 16 or more is followed by its repeat count, which is skipped here and
@@ -475,8 +475,8 @@ Partial Friend NotInheritable Class DeflateEncoder
 
             End While
 
-            Dim blLengths() As Integer = DeflateTables.cv(blFreq, 7)
-            Dim blOrder() As Integer = DeflateTables.co
+            Dim blLengths() As Integer = DeflateTables.CodeLengths(blFreq, 7)
+            Dim blOrder() As Integer = DeflateTables.CodeLengthOrder
             Dim blCount As Integer = 19
 
             ' At least 4 code-length codes are always sent. They are sent in the order blOrder
@@ -488,7 +488,7 @@ Partial Friend NotInheritable Class DeflateEncoder
             Dim lit_count As Integer = litCount - 257
             Dim dist_count As Integer = distCount - 1
             Dim bl_count As Integer = blCount - 4
-            Dim blCodes() As ValuePair = DeflateTables.cv(blLengths)
+            Dim blCodes() As ValuePair = DeflateTables.CanonicalCodes(blLengths)
 
             Call mWriter.WriteBits(lit_count, 5)
             Call mWriter.WriteBits(dist_count, 5)
@@ -508,7 +508,7 @@ Partial Friend NotInheritable Class DeflateEncoder
 
                 If symbol >= 16 Then
                     index += 1
-                    Call mWriter.WriteBits(runs(index), DeflateTables.cv(symbol))
+                    Call mWriter.WriteBits(runs(index), DeflateTables.RunExtraBits(symbol))
                 End If
 
                 index += 1
@@ -528,7 +528,7 @@ Partial Friend NotInheritable Class DeflateEncoder
                 litCount -= 1
             End While
 
-            Dim litRuns() As Integer = DeflateTables.cv(litLengths, 0, litCount)
+            Dim litRuns() As Integer = DeflateTables.CodeLengthRuns(litLengths, 0, litCount)
             Dim index As Integer = 0
 
             While index < litRuns.Length
@@ -536,7 +536,7 @@ Partial Friend NotInheritable Class DeflateEncoder
                 blFreq(litRuns(index)) += 1
 
                 If litRuns(index) >= 16 Then
-                    extraBits += DeflateTables.cv(litRuns(index))
+                    extraBits += DeflateTables.RunExtraBits(litRuns(index))
                     index += 1
                 End If
 
@@ -550,7 +550,7 @@ Partial Friend NotInheritable Class DeflateEncoder
                 distCount -= 1
             End While
 
-            Dim distRuns() As Integer = DeflateTables.cv(distLengths, 0, distCount)
+            Dim distRuns() As Integer = DeflateTables.CodeLengthRuns(distLengths, 0, distCount)
             Dim index2 As Integer = 0
 
             While index2 < distRuns.Length
@@ -558,7 +558,7 @@ Partial Friend NotInheritable Class DeflateEncoder
                 blFreq(distRuns(index2)) += 1
 
                 If distRuns(index2) >= 16 Then
-                    extraBits += DeflateTables.cv(distRuns(index2))
+                    extraBits += DeflateTables.RunExtraBits(distRuns(index2))
                     index2 += 1
                 End If
 
@@ -566,9 +566,9 @@ Partial Friend NotInheritable Class DeflateEncoder
 
             End While
 
-            Dim blLengths() As Integer = DeflateTables.id(blFreq)
-            Dim blBits As Integer = DeflateTables.ct(blFreq, blLengths)
-            Dim blOrder() As Integer = DeflateTables.co
+            Dim blLengths() As Integer = DeflateTables.CodeLengths(blFreq)
+            Dim blBits As Integer = DeflateTables.CodedBits(blFreq, blLengths)
+            Dim blOrder() As Integer = DeflateTables.CodeLengthOrder
             Dim blCount As Integer = 19
 
             While blCount > 4 AndAlso blLengths(blOrder(blCount - 1)) = 0
@@ -1087,8 +1087,8 @@ Partial Friend NotInheritable Class DeflateEncoder
             Dim lengthCode As Integer, lengthExtra As Integer, lengthBits As Integer
             Dim distCode As Integer, distExtra As Integer, distBits As Integer
 
-            DeflateTables.cw(length, lengthCode, lengthExtra, lengthBits)
-            DeflateTables.cx(distance, distCode, distExtra, distBits)
+            DeflateTables.EncodeLength(length, lengthCode, lengthExtra, lengthBits)
+            DeflateTables.EncodeDistance(distance, distCode, distExtra, distBits)
 
             _symbols.Add(CUShort(lengthCode))
             _symbols.Add(CUShort(lengthExtra))

@@ -5,34 +5,34 @@ Friend NotInheritable Class HuffmanTable
     ''' <summary>
     ''' Literal/length tree
     ''' </summary>
-    Friend dj As HuffmanNode
+    Friend LiteralTree As HuffmanNode
     ''' <summary>
     ''' Distance tree
     ''' </summary>
-    Friend dk As HuffmanNode
+    Friend DistanceTree As HuffmanNode
 End Class
 
 ''' <summary>
-''' Node of a decoding tree. A code is followed from its most significant bit: 0 goes to dh, 1 to
-''' di, until a leaf is reached.
+''' Node of a decoding tree. A code is followed from its most significant bit: 0 goes to
+''' ZeroBranch, 1 to OneBranch, until a leaf is reached.
 ''' </summary>
 Friend NotInheritable Class HuffmanNode
     ''' <summary>
     ''' True for a leaf
     ''' </summary>
-    Friend df As Boolean
+    Friend IsLeaf As Boolean
     ''' <summary>
     ''' Symbol of a leaf
     ''' </summary>
-    Friend dg As Integer
+    Friend Symbol As Integer
     ''' <summary>
     ''' Branch for bit 0
     ''' </summary>
-    Friend dh As HuffmanNode
+    Friend ZeroBranch As HuffmanNode
     ''' <summary>
     ''' Branch for bit 1
     ''' </summary>
-    Friend di As HuffmanNode
+    Friend OneBranch As HuffmanNode
 End Class
 
 ''' <summary>
@@ -54,29 +54,29 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Base distances of the distance codes 0 to 29
     ''' </summary>
-    Friend ReadOnly cr As Integer() = {1, 2, 3, 4, 5, 7, 9, 13, 17, 25, 33, 49, 65, 97, 129, 193, 257, 385, 513, 769, 1025, 1537, 2049, 3073, 4097, 6145, 8193, 12289, 16385, 24577}
+    Friend ReadOnly DistanceBase As Integer() = {1, 2, 3, 4, 5, 7, 9, 13, 17, 25, 33, 49, 65, 97, 129, 193, 257, 385, 513, 769, 1025, 1537, 2049, 3073, 4097, 6145, 8193, 12289, 16385, 24577}
     ''' <summary>
     ''' Extra bits of the distance codes 0 to 29
     ''' </summary>
-    Friend ReadOnly cs As Integer() = {0, 0, 0, 0, 1, 1, 2, 2, 3, 3, 4, 4, 5, 5, 6, 6, 7, 7, 8, 8, 9, 9, 10, 10, 11, 11, 12, 12, 13, 13}
+    Friend ReadOnly DistanceExtra As Integer() = {0, 0, 0, 0, 1, 1, 2, 2, 3, 3, 4, 4, 5, 5, 6, 6, 7, 7, 8, 8, 9, 9, 10, 10, 11, 11, 12, 12, 13, 13}
 
     ''' <summary>
     ''' Order in which the code length code lengths are sent
     ''' </summary>
-    Friend ReadOnly co As Integer() = {16, 17, 18, 0, 8, 7, 9, 6, 10, 5, 11, 4, 12, 3, 13, 2, 14, 1, 15}
+    Friend ReadOnly CodeLengthOrder As Integer() = {16, 17, 18, 0, 8, 7, 9, 6, 10, 5, 11, 4, 12, 3, 13, 2, 14, 1, 15}
 
     ''' <summary>
     ''' Fixed literal/length codes: 0-143 in 8 bits, 144-255 in 9, 256-279 in 7, 280-287 in 8
     ''' </summary>
-    Friend ReadOnly cl As ValuePair() = FixedCodes(288)
+    Friend ReadOnly FixedLiteralCodes As ValuePair() = FixedCodes(288)
     ''' <summary>
     ''' Fixed distance codes: all 32 in 5 bits
     ''' </summary>
-    Friend ReadOnly cm As ValuePair() = FixedCodes(32)
+    Friend ReadOnly FixedDistanceCodes As ValuePair() = FixedCodes(32)
     ''' <summary>
     ''' Trees of the fixed codes
     ''' </summary>
-    Friend ReadOnly cn As HuffmanTable = cv(cl, cm)
+    Friend ReadOnly FixedTable As HuffmanTable = BuildTable(FixedLiteralCodes, FixedDistanceCodes)
 
     Private Function FixedCodes(ByVal count As Integer) As ValuePair()
         Dim lengths As Integer() = New Integer(count - 1) {}
@@ -93,7 +93,7 @@ Friend Module DeflateTables
                 lengths(i) = 8
             End If
         Next
-        Return cv(lengths)
+        Return CanonicalCodes(lengths)
     End Function
 #End Region
 
@@ -101,7 +101,7 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Base length and extra bits of a length symbol (257 to 285).
     ''' </summary>
-    Friend Sub cv(ByVal symbol As Integer, ByRef baseLength As Integer, ByRef extraBits As Integer)
+    Friend Sub LengthBase(ByVal symbol As Integer, ByRef baseLength As Integer, ByRef extraBits As Integer)
         baseLength = mLengthBase(symbol - 257)
         extraBits = mLengthExtra(symbol - 257)
     End Sub
@@ -109,7 +109,7 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Length symbol, extra value and extra bits of a match length (3 to 258).
     ''' </summary>
-    Friend Sub cw(ByVal length As Integer, ByRef code As Integer, ByRef extra As Integer, ByRef bits As Integer)
+    Friend Sub EncodeLength(ByVal length As Integer, ByRef code As Integer, ByRef extra As Integer, ByRef bits As Integer)
         Dim i As Integer = mLengthBase.Length - 1
         While mLengthBase(i) > length
             i -= 1
@@ -122,14 +122,14 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Distance code, extra value and extra bits of a match distance (1 to 32768).
     ''' </summary>
-    Friend Sub cx(ByVal distance As Integer, ByRef code As Integer, ByRef extra As Integer, ByRef bits As Integer)
-        Dim i As Integer = cr.Length - 1
-        While cr(i) > distance
+    Friend Sub EncodeDistance(ByVal distance As Integer, ByRef code As Integer, ByRef extra As Integer, ByRef bits As Integer)
+        Dim i As Integer = DistanceBase.Length - 1
+        While DistanceBase(i) > distance
             i -= 1
         End While
         code = i
-        extra = distance - cr(i)
-        bits = cs(i)
+        extra = distance - DistanceBase(i)
+        bits = DistanceExtra(i)
     End Sub
 #End Region
 
@@ -137,19 +137,19 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Canonical codes (rfc1951 3.2.2) of the given code lengths; length 0 means unused.
     ''' </summary>
-    Friend Function cv(ByVal lengths As Integer()) As ValuePair()
+    Friend Function CanonicalCodes(ByVal lengths As Integer()) As ValuePair()
         Dim codes As ValuePair() = New ValuePair(lengths.Length - 1) {}
         For i As Integer = 0 To lengths.Length - 1
             codes(i).SecondValue = lengths(i)
         Next
-        cv(codes)
+        AssignCanonicalCodes(codes)
         Return codes
     End Function
 
     ''' <summary>
     ''' Fills FirstValue with the canonical code of the length held in SecondValue.
     ''' </summary>
-    Friend Sub cv(ByVal codes As ValuePair())
+    Friend Sub AssignCanonicalCodes(ByVal codes As ValuePair())
         Dim blCount As Integer() = New Integer(15) {}
         For i As Integer = 0 To codes.Length - 1
             blCount(codes(i).SecondValue) += 1
@@ -174,10 +174,10 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Decoding trees of a literal/length and a distance code set.
     ''' </summary>
-    Friend Function cv(ByVal literalCodes As ValuePair(), ByVal distanceCodes As ValuePair()) As HuffmanTable
+    Friend Function BuildTable(ByVal literalCodes As ValuePair(), ByVal distanceCodes As ValuePair()) As HuffmanTable
         Dim table As New HuffmanTable()
-        table.dj = ie(literalCodes)
-        table.dk = ie(distanceCodes)
+        table.LiteralTree = BuildTree(literalCodes)
+        table.DistanceTree = BuildTree(distanceCodes)
         Return table
     End Function
 
@@ -185,7 +185,7 @@ Friend Module DeflateTables
     ''' Decoding tree of a code set. Symbols with length 0 get no leaf, so their bits lead to a
     ''' missing branch.
     ''' </summary>
-    Friend Function ie(ByVal codes As ValuePair()) As HuffmanNode
+    Friend Function BuildTree(ByVal codes As ValuePair()) As HuffmanNode
         Dim root As New HuffmanNode()
         For symbol As Integer = 0 To codes.Length - 1
             Dim length As Integer = codes(symbol).SecondValue
@@ -193,15 +193,15 @@ Friend Module DeflateTables
                 Dim node As HuffmanNode = root
                 For bit As Integer = length - 1 To 0 Step -1
                     If ((codes(symbol).FirstValue >> bit) And 1) = 1 Then
-                        If node.di Is Nothing Then node.di = New HuffmanNode()
-                        node = node.di
+                        If node.OneBranch Is Nothing Then node.OneBranch = New HuffmanNode()
+                        node = node.OneBranch
                     Else
-                        If node.dh Is Nothing Then node.dh = New HuffmanNode()
-                        node = node.dh
+                        If node.ZeroBranch Is Nothing Then node.ZeroBranch = New HuffmanNode()
+                        node = node.ZeroBranch
                     End If
                 Next
-                node.df = True
-                node.dg = symbol
+                node.IsLeaf = True
+                node.Symbol = symbol
             End If
         Next
         Return root
@@ -210,15 +210,15 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Huffman code lengths of the given frequencies, at most 15 bits.
     ''' </summary>
-    Friend Function id(ByVal freq As Integer()) As Integer()
-        Return cv(freq, 15)
+    Friend Function CodeLengths(ByVal freq As Integer()) As Integer()
+        Return CodeLengths(freq, 15)
     End Function
 
     ''' <summary>
     ''' Huffman code lengths of the given frequencies, at most maxBits bits. While the tree is too
     ''' deep the frequencies are halved (a used symbol keeps at least 1), which flattens it.
     ''' </summary>
-    Friend Function cv(ByVal freq As Integer(), ByVal maxBits As Integer) As Integer()
+    Friend Function CodeLengths(ByVal freq As Integer(), ByVal maxBits As Integer) As Integer()
         Dim weights As Integer() = CType(freq.Clone(), Integer())
         Do
             Dim lengths As Integer() = TreeDepths(weights)
@@ -288,7 +288,7 @@ Friend Module DeflateTables
     ''' length 3-6 times, 17 gives 3-10 zeros, 18 gives 11-138 zeros. A symbol of 16 or more is
     ''' followed by its repeat count less the least count.
     ''' </summary>
-    Friend Function cv(ByVal lengths As Integer(), ByVal start As Integer, ByVal count As Integer) As Integer()
+    Friend Function CodeLengthRuns(ByVal lengths As Integer(), ByVal start As Integer, ByVal count As Integer) As Integer()
         Dim runs As New List(Of Integer)
         Dim i As Integer = start
         While i < start + count
@@ -328,7 +328,7 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Extra bits after a code length symbol: 2 for 16, 3 for 17, 7 for 18.
     ''' </summary>
-    Friend Function cv(ByVal symbol As Integer) As Integer
+    Friend Function RunExtraBits(ByVal symbol As Integer) As Integer
         Select Case symbol
             Case 16
                 Return 2
@@ -345,7 +345,7 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Bits taken by symbols coded with the given lengths: the sum of length times frequency.
     ''' </summary>
-    Friend Function ct(ByVal a As Integer(), ByVal b As Integer()) As Integer
+    Friend Function CodedBits(ByVal a As Integer(), ByVal b As Integer()) As Integer
         Dim total As Integer = 0
         For i As Integer = 0 To Math.Min(a.Length, b.Length) - 1
             total += a(i) * b(i)
@@ -356,13 +356,13 @@ Friend Module DeflateTables
     ''' <summary>
     ''' Bits taken by the symbols of a block with the fixed codes.
     ''' </summary>
-    Friend Function cu(ByVal litFreq As Integer(), ByVal distFreq As Integer()) As Integer
+    Friend Function FixedCodedBits(ByVal litFreq As Integer(), ByVal distFreq As Integer()) As Integer
         Dim total As Integer = 0
         For i As Integer = 0 To litFreq.Length - 1
-            total += litFreq(i) * cl(i).SecondValue
+            total += litFreq(i) * FixedLiteralCodes(i).SecondValue
         Next
         For i As Integer = 0 To distFreq.Length - 1
-            total += distFreq(i) * cm(i).SecondValue
+            total += distFreq(i) * FixedDistanceCodes(i).SecondValue
         Next
         Return total
     End Function

@@ -144,17 +144,17 @@ Friend NotInheritable Class Inflater
                     _blockDone = True
                 Case 1
                     ' Fixed codes are never written out, but taken from the tables.
-                    literalLengths = DeflateTables.cl
-                    distances = DeflateTables.cm
+                    literalLengths = DeflateTables.FixedLiteralCodes
+                    distances = DeflateTables.FixedDistanceCodes
                     _storedRemaining = 0
-                    _table = DeflateTables.cn
+                    _table = DeflateTables.FixedTable
                     _blockDone = False
                 Case 2
                     ' Dynamic blocks carry their own code lengths, and both trees are built from
                     ' them for this block only.
                     ReadDynamicHeader(_input, literalLengths, distances)
                     _storedRemaining = 0
-                    _table = DeflateTables.cv(literalLengths, distances)
+                    _table = DeflateTables.BuildTable(literalLengths, distances)
                     _blockDone = False
                 Case Else
                     Throw New InvalidOperationException()
@@ -195,7 +195,7 @@ Friend NotInheritable Class Inflater
                     ' Decode compressed data
                     Dim symbol As Integer
                     Do
-                        symbol = DecodeSymbol(_input, _table.dj)
+                        symbol = DecodeSymbol(_input, _table.LiteralTree)
                         _blockDone = symbol = 256
                         If _blockDone Then
                             Exit Do
@@ -207,7 +207,7 @@ Friend NotInheritable Class Inflater
                             count -= 1
                         ElseIf symbol <= 285 Then
                             Dim length As Integer = ReadLength(_input, symbol)
-                            Dim distance As Integer = ReadDistance(_input, _table.dk)
+                            Dim distance As Integer = ReadDistance(_input, _table.DistanceTree)
                             ' A distance that reaches before the first output byte has nothing to
                             ' copy and is rejected.
                             If distance > _window._totalWritten Then
@@ -280,19 +280,19 @@ Friend NotInheritable Class Inflater
         ''' which throws.
         ''' </summary>
         Private Shared Function DecodeSymbol(reader As BitReader, node As HuffmanNode) As Integer
-            Do While node IsNot Nothing AndAlso Not node.df
+            Do While node IsNot Nothing AndAlso Not node.IsLeaf
                 Dim bit As Boolean = reader.ReadBits(1) > 0
-                node = If(bit, node.di, node.dh)
+                node = If(bit, node.OneBranch, node.ZeroBranch)
             Loop
             If node Is Nothing Then
                 Throw New InvalidOperationException()
             End If
-            Return node.dg
+            Return node.Symbol
         End Function
 
         Private Shared Function ReadLength(reader As BitReader, symbol As Integer) As Integer
             Dim baseLength As Integer, extraBits As Integer
-            DeflateTables.cv(symbol, baseLength, extraBits)
+            DeflateTables.LengthBase(symbol, baseLength, extraBits)
             ' With a base of 11 and one extra bit of value 1, the length is 12.
             If extraBits > 0 Then
                 Return baseLength + reader.ReadBits(extraBits)
@@ -306,8 +306,8 @@ Friend NotInheritable Class Inflater
             If code > 29 Then
                 Throw New InvalidOperationException()
             End If
-            Dim baseDistance As Integer = DeflateTables.cr(code)
-            Dim extraBits As Integer = DeflateTables.cs(code)
+            Dim baseDistance As Integer = DeflateTables.DistanceBase(code)
+            Dim extraBits As Integer = DeflateTables.DistanceExtra(code)
             If extraBits <= 0 Then
                 Return baseDistance
             End If
@@ -329,7 +329,7 @@ Friend NotInheritable Class Inflater
             If literalCount > 286 Then
                 Throw New InvalidOperationException()
             End If
-            Dim order As Integer() = DeflateTables.co
+            Dim order As Integer() = DeflateTables.CodeLengthOrder
             Dim codeLengths As Integer() = New Integer(18) {}
             Dim index As Integer = 0
             While index < codeLengthCount
@@ -338,8 +338,8 @@ Friend NotInheritable Class Inflater
                 codeLengths(order(index)) = reader.ReadBits(3)
                 index += 1
             End While
-            Dim codeLengthPairs As ValuePair() = DeflateTables.cv(codeLengths)
-            Dim codeLengthTree As HuffmanNode = DeflateTables.ie(codeLengthPairs)
+            Dim codeLengthPairs As ValuePair() = DeflateTables.CanonicalCodes(codeLengths)
+            Dim codeLengthTree As HuffmanNode = DeflateTables.BuildTree(codeLengthPairs)
             ' Literal and distance lengths are decoded as one run, so a repeat code may cross from
             ' one set into the other. With literalCount 260 and distanceCount 2, entries 260 and
             ' 261 are the distance lengths.
@@ -348,14 +348,14 @@ Friend NotInheritable Class Inflater
             For i As Integer = 0 To literalCount - 1
                 literalLengths(i).SecondValue = lengths(i)
             Next
-            DeflateTables.cv(literalLengths)
+            DeflateTables.AssignCanonicalCodes(literalLengths)
             distances = New ValuePair(distanceCount - 1) {}
             Dim k As Integer = 0
             While k < distanceCount
                 distances(k).SecondValue = lengths(k + literalCount)
                 k += 1
             End While
-            DeflateTables.cv(distances)
+            DeflateTables.AssignCanonicalCodes(distances)
         End Sub
 
         ''' <summary>
