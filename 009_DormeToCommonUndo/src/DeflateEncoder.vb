@@ -628,7 +628,7 @@ Partial Friend NotInheritable Class DeflateEncoder
 
             mConfig = settings
             mWindow = New SlidingWindow(65536)
-            mChain = New HashChain(32768)
+            mChain = New HashChain(kWindowSize)
             mHashed = 0
 
         End Sub
