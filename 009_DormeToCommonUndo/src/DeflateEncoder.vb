@@ -726,21 +726,21 @@ Partial Friend NotInheritable Class DeflateEncoder
                     End If
 
                     Dim found As Match = DirectCast(current, Match)
-                    Dim useMatch As Boolean = found.Length2 >= 3
+                    Dim useMatch As Boolean = found.Length >= 3
 
                     ' Lazy evaluation: matches shorter than MaxLazy (32) are held back while the
                     ' next position is searched for a match at least one byte longer.
-                    If useMatch = True AndAlso pos < count - 3 AndAlso found.Length2 < mConfig.MaxLazy Then
+                    If useMatch = True AndAlso pos < count - 3 AndAlso found.Length < mConfig.MaxLazy Then
 
                         Dim nextCursor As HashChain.ChainCursor = chain.Lookup(data, start + pos + 1)
 
                         If nextCursor IsNot Nothing Then
 
-                            Dim nextFound As Match = FindLongestMatch(data, start, count, pos + 1, nextCursor, found.Length2 + 1)
+                            Dim nextFound As Match = FindLongestMatch(data, start, count, pos + 1, nextCursor, found.Length + 1)
 
                             ' If it is longer, the current byte goes out as a literal and the
                             ' longer match is reused on the next pass without searching again.
-                            If nextFound.Length2 > found.Length2 Then
+                            If nextFound.Length > found.Length Then
                                 pending = nextFound
                                 useMatch = False
                             End If
@@ -751,12 +751,12 @@ Partial Friend NotInheritable Class DeflateEncoder
 
                     If useMatch = True Then
 
-                        Call block.AddMatch(pos - found.Distance, found.Length2)
+                        Call block.AddMatch(pos - found.Distance, found.Length)
                         ' Only the first position of a match is hashed. Advance keeps the chain
                         ' counter equal to the window position for the skipped bytes.
                         Call chain.Insert(data, start + pos)
-                        pos += found.Length2
-                        Call chain.Advance(found.Length2 - 1)
+                        pos += found.Length
+                        Call chain.Advance(found.Length - 1)
 
                     Else
                         Call block.AddLiteral(data(start + pos))
@@ -843,9 +843,9 @@ Partial Friend NotInheritable Class DeflateEncoder
 
             End While
 
-            ' A Length2 of 0 with Distance -1 means no candidate matched at checkAt.
+            ' A Length of 0 with Distance -1 means no candidate matched at checkAt.
             Dim result As New Match()
-            result.Length2 = bestLength
+            result.Length = bestLength
             result.Distance = bestPosition
             Return result
 
@@ -853,7 +853,7 @@ Partial Friend NotInheritable Class DeflateEncoder
 
         Friend Structure Match
             Public Distance As Integer
-            Public Length2 As Integer
+            Public Length As Integer
         End Structure
 
     End Class
