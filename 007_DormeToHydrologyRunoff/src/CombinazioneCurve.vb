@@ -200,7 +200,7 @@ Public Class CombinazioneCurve
     For x As Double = 0.5 To 75
       serieTemp.DatiSerie.Add(New GraphElements.Punto(x, AltezzaPioggia(x)))
     Next
-    serieTemp.NomeSerie = [String].Concat(Nome, Testi.Leggi(2506), a.ToString(Common.Helper.StringaFormato(ccg.nbDecA)), Testi.Leggi(1121), n.ToString(Common.Helper.StringaFormato(ccg.nbDecN)), Testi.Leggi(432))
+    serieTemp.NomeSerie = [String].Concat(Nome, Testi.Leggi(2506), a.ToString(Common.Helper.StringaFormato(My.Settings.nbDecA)), Testi.Leggi(1121), n.ToString(Common.Helper.StringaFormato(My.Settings.nbDecN)), Testi.Leggi(432))
     g.AddSerie(serieTemp)
 
     ' Each source curve is drawn unweighted, next to the combined curve.
@@ -209,7 +209,7 @@ Public Class CombinazioneCurve
       For x As Double = 0.5 To 75
         serieTemp.DatiSerie.Add(New GraphElements.Punto(x, c.Curva.AltezzaPioggia(x)))
       Next
-      serieTemp.NomeSerie = [String].Concat(c.Curva.Nome, Testi.Leggi(2506), c.Curva.a.ToString(Common.Helper.StringaFormato(ccg.nbDecA)), Testi.Leggi(1121), c.Curva.n.ToString(Common.Helper.StringaFormato(ccg.nbDecN)), Testi.Leggi(432))
+      serieTemp.NomeSerie = [String].Concat(c.Curva.Nome, Testi.Leggi(2506), c.Curva.a.ToString(Common.Helper.StringaFormato(My.Settings.nbDecA)), Testi.Leggi(1121), c.Curva.n.ToString(Common.Helper.StringaFormato(My.Settings.nbDecN)), Testi.Leggi(432))
       g.AddSerie(serieTemp)
     Next
 
@@ -238,7 +238,7 @@ Public Class CombinazioneCurve
 
     rep.AddParagraph(Testi.Leggi(1169), StileTesto.Titolo, TextAlignment.Left)
     rep.CreateTable(1, 100, 1, 2, 4, 100)
-    rep.AddCell(Nome, 16, StileCarattere.grassetto, TextAlignment.Center, False, ccg.TableGrayLevel, 1, 1)
+    rep.AddCell(Nome, 16, StileCarattere.grassetto, TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
     rep.AddTable()
     rep.AddSpace(2)
 
@@ -260,13 +260,13 @@ Public Class CombinazioneCurve
     rep.AddSpace()
 
     rep.CreateTable(6, 85, 0, 2, 2, 6, 30, 30, 10, 12, 12)
-    rep.AddCell(Testi.Leggi(1328), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-    rep.AddCell(Testi.Leggi(29), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-    rep.AddCell(Testi.Leggi(2616), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-    rep.AddCell(Testi.Leggi(2068), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-    rep.AddCell(Testi.Leggi(2621), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 2, 1)
-    rep.AddCell(Testi.Leggi(1421), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
-    rep.AddCell(Testi.Leggi(1423), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+    rep.AddCell(Testi.Leggi(1328), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+    rep.AddCell(Testi.Leggi(29), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+    rep.AddCell(Testi.Leggi(2616), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+    rep.AddCell(Testi.Leggi(2068), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+    rep.AddCell(Testi.Leggi(2621), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+    rep.AddCell(Testi.Leggi(1421), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+    rep.AddCell(Testi.Leggi(1423), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
 
     rep.EndTableHeader()
     For Each curva As CurvaPonderata In _serie
@@ -274,21 +274,21 @@ Public Class CombinazioneCurve
       rep.AddCell(curva.Curva.Nome, 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
       rep.AddCell(curva.Curva.NomeGenerico, 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
       rep.AddCell(curva.Peso.ToString(), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-      rep.AddCell(rep.NumberToString(curva.Curva.a, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-      rep.AddCell(rep.NumberToString(curva.Curva.n, ccg.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+      rep.AddCell(rep.NumberToString(curva.Curva.a, My.Settings.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+      rep.AddCell(rep.NumberToString(curva.Curva.n, My.Settings.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
     Next
     rep.AddTable()
 
     rep.AddSpace(2)
     rep.AddParagraph(Testi.Leggi(1985), StileTesto.Normale, TextAlignment.Left)
     rep.CreateTable(3, 85, 0, 2, 2, 25, 25, 50)
-    rep.AddCell(Testi.Leggi(1390), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 2, 1)
-    rep.AddCell(Testi.Leggi(1409), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-    rep.AddCell(Testi.Leggi(1421), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
-    rep.AddCell(Testi.Leggi(1423), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+    rep.AddCell(Testi.Leggi(1390), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+    rep.AddCell(Testi.Leggi(1409), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+    rep.AddCell(Testi.Leggi(1421), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+    rep.AddCell(Testi.Leggi(1423), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
     rep.EndTableHeader()
-    rep.AddCell(rep.NumberToString(a, ccg.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-    rep.AddCell(rep.NumberToString(n, ccg.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+    rep.AddCell(rep.NumberToString(a, My.Settings.nbDecA), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+    rep.AddCell(rep.NumberToString(n, My.Settings.nbDecN), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
     rep.AddCell(Common.GraphFormula.CurvaPioggiaToImage(Me), 16, 1, 1, 1, TextAlignment.Center)
     rep.AddTable()
     rep.AddSpace(2)
@@ -298,9 +298,9 @@ Public Class CombinazioneCurve
     ' Three column groups, each with a duration and a height, with a spacer column between
     ' groups only. That gives 2+1+2+1+2 = 8 columns, which matches CreateTable.
     For x As Integer = 1 To 3
-      rep.AddCell(Testi.Leggi(1466), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
-      rep.AddCell(Testi.Leggi(1474), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
-      If x < 3 Then rep.AddCell(Testi.Leggi(582), 8, StileCarattere.grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+      rep.AddCell(Testi.Leggi(1466), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+      rep.AddCell(Testi.Leggi(1474), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+      If x < 3 Then rep.AddCell(Testi.Leggi(582), 8, StileCarattere.grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
     Next
     rep.EndTableHeader()
     For x As Integer = 1 To 8
@@ -308,7 +308,7 @@ Public Class CombinazioneCurve
         ' Durations 1 to 24 are laid out down the columns. Row x, group y shows x+(y-1)*8, so
         ' row 2 reads 2, 10 and 18.
         rep.AddCell((x + ((y - 1) * 8)).ToString(), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
-        rep.AddCell(rep.NumberToString(AltezzaPioggia(x + (y - 1) * 8), ccg.nbDecPiogge), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
+        rep.AddCell(rep.NumberToString(AltezzaPioggia(x + (y - 1) * 8), My.Settings.nbDecPiogge), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
         If y < 3 Then rep.AddCell([String].Empty, 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
       Next
     Next
@@ -317,7 +317,7 @@ Public Class CombinazioneCurve
     ' The chart is only added when the combination is computed, because DisegnaCurva draws
     ' nothing otherwise.
     If addGraph AndAlso CurvaCalcolata Then
-      Dim g As Grafico = GetGraficoPioggiaGenerico(ccg.LarghGraficoReport, ccg.AltGraficoReport)
+      Dim g As Grafico = GetGraficoPioggiaGenerico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
       DisegnaCurva(g)
       rep.AddImage(g.GetGrafico, Nome, 100)
     End If
@@ -402,7 +402,7 @@ Public Class CombinazioneCurve
       End If
     Next
     If Not add Then
-      If _serie.Count < ccg.maxCurvePioggia Then
+      If _serie.Count < My.Settings.maxCurvePioggia Then
         If ModifiedData IsNot Nothing Then ModifiedData.Invoke(Me, New ModifiedEventArgs(String.Concat(Testi.Leggi(2015), Nome), ChangeType.oggetto, Testi.Leggi(2068), Mode.Inizio))
         _serie.Add(c)
         ' The handlers are attached before recalculation so that later changes to this source
@@ -410,7 +410,7 @@ Public Class CombinazioneCurve
         ImpostaGestori(False, c.Curva)
         CalcolaCurvalaPioggia()
       Else
-        MessageBox.Show(Testi.Leggi(2073) & (ccg.maxCurvePioggia.ToString() & Testi.Leggi(432)), Testi.Leggi(2134), MessageBoxButtons.OK, MessageBoxIcon.Information)
+        MessageBox.Show(Testi.Leggi(2073) & (My.Settings.maxCurvePioggia.ToString() & Testi.Leggi(432)), Testi.Leggi(2134), MessageBoxButtons.OK, MessageBoxIcon.Information)
       End If
     Else
       MessageBox.Show(Testi.Leggi(2156), Testi.Leggi(2134), MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -421,8 +421,8 @@ Public Class CombinazioneCurve
     ' The list must also implement IList, or DirectCast throws. The limit is checked on the
     ' whole batch before anything is added, so curves already present still count and can cause
     ' the batch to be rejected.
-    If _serie.Count + (DirectCast(l, IList)).Count > ccg.maxCurvePioggia Then
-      MessageBox.Show(Testi.Leggi(2242) & (ccg.maxCurvePioggia.ToString() & Testi.Leggi(432)), Testi.Leggi(2134), MessageBoxButtons.OK, MessageBoxIcon.Information)
+    If _serie.Count + (DirectCast(l, IList)).Count > My.Settings.maxCurvePioggia Then
+      MessageBox.Show(Testi.Leggi(2242) & (My.Settings.maxCurvePioggia.ToString() & Testi.Leggi(432)), Testi.Leggi(2134), MessageBoxButtons.OK, MessageBoxIcon.Information)
       Exit Sub
     End If
 

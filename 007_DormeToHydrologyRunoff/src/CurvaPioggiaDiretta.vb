@@ -224,7 +224,7 @@ Public Class CurvaPioggiaDiretta
 
 
     ''' <summary>
-    ''' The copy is built through New, so it gets its own chart settings from AppSettings. The
+    ''' The copy is built through New, so it gets its own chart settings from My.Settings. The
     ''' source's _impGrafico is not copied here.
     ''' </summary>
     Public Overrides Function Copy() As IBaseObject
@@ -317,21 +317,21 @@ Public Class CurvaPioggiaDiretta
         ' create undo steps. The previous flag is restored afterwards, not forced to True.
         Dim undo = MainUndoRedo.AddToHistory : MainUndoRedo.AddToHistory = False
         With _impGrafico
-            .DisegnaTitoloGrafico = AppSettings.gr_cur_titolo_presente
-            .GrigliaXP = AppSettings.gr_cur_grigliaxP
-            .GrigliaXS = AppSettings.gr_cur_grigliaxS
-            .GrigliaYP = AppSettings.gr_cur_grigliayP
-            .GrigliaYS = AppSettings.gr_cur_grigliayS
-            .DisegnaLegenda = AppSettings.gr_cur_draw_legenda
-            .TitoloLegenda = AppSettings.gr_cur_legenda_titolo
-            .DisegnaTitoloLegenda = AppSettings.gr_cur_draw_titolo_legenda
-            .TitoloAsseX = AppSettings.gr_cur_titolo_assex
-            .TracciaTitoloX = AppSettings.gr_cur_titolo_presente_assex
-            .TracciaEtichetteX = AppSettings.gr_cur_etichette_presenti_assex
-            .TitoloAsseY = AppSettings.gr_cur_titolo_assey
-            .TracciaTitoloY = AppSettings.gr_cur_titolo_presente_assey
-            .TracciaEtichetteY = AppSettings.gr_cur_etichette_presenti_assey
-            .Serie1Label = AppSettings.gr_cur_serie1_label
+            .DisegnaTitoloGrafico = My.Settings.gr_cur_titolo_presente
+            .GrigliaXP = My.Settings.gr_cur_grigliaxP
+            .GrigliaXS = My.Settings.gr_cur_grigliaxS
+            .GrigliaYP = My.Settings.gr_cur_grigliayP
+            .GrigliaYS = My.Settings.gr_cur_grigliayS
+            .DisegnaLegenda = My.Settings.gr_cur_draw_legenda
+            .TitoloLegenda = My.Settings.gr_cur_legenda_titolo
+            .DisegnaTitoloLegenda = My.Settings.gr_cur_draw_titolo_legenda
+            .TitoloAsseX = My.Settings.gr_cur_titolo_assex
+            .TracciaTitoloX = My.Settings.gr_cur_titolo_presente_assex
+            .TracciaEtichetteX = My.Settings.gr_cur_etichette_presenti_assex
+            .TitoloAsseY = My.Settings.gr_cur_titolo_assey
+            .TracciaTitoloY = My.Settings.gr_cur_titolo_presente_assey
+            .TracciaEtichetteY = My.Settings.gr_cur_etichette_presenti_assey
+            .Serie1Label = My.Settings.gr_cur_serie1_label
         End With
         MainUndoRedo.AddToHistory = undo
     End Sub
@@ -360,7 +360,7 @@ Public Class CurvaPioggiaDiretta
                 ser.DatiSerie.Add(New Punto(i, AltezzaPioggia(i)))
             Next
 
-            ser.NomeSerie = "a=" + _a.ToString(Common.Helper.StringaFormato(AppSettings.nbDecA)) + " n=" + _n.ToString(Common.Helper.StringaFormato(AppSettings.nbDecN))
+            ser.NomeSerie = "a=" + _a.ToString(Common.Helper.StringaFormato(My.Settings.nbDecA)) + " n=" + _n.ToString(Common.Helper.StringaFormato(My.Settings.nbDecN))
 
             g.UpdateSerie(ser)
 
@@ -408,7 +408,7 @@ Public Class CurvaPioggiaDiretta
         rep.AddParagraph(My.Resources.ReportSectionBoxTitle, ReportEnums.StileTesto.Titolo2, ReportEnums.TextAlignment.Left)
 
         rep.CreateTable(1, 100, 1, 2, 4, New Single() {100})
-        rep.AddCell(MyBase.Nome, 16, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, False, AppSettings.TableGrayLevel, 1, 1)
+        rep.AddCell(MyBase.Nome, 16, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
         rep.AddTable()
         rep.AddSpace(2) 'Aggiunge uno spazio largo 2
 
@@ -430,17 +430,17 @@ Public Class CurvaPioggiaDiretta
         rep.AddSpace(2) 'Aggiunge uno spazio largo 2
         rep.AddParagraph(My.Resources.ReportTableTitle, ReportEnums.StileTesto.Titolo, ReportEnums.TextAlignment.Left)
         rep.CreateTable(3, 85, 0, 2, 2, New Single() {25, 25, 50})
-        rep.AddCell(My.Resources.ReportHeaderCell1, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 2, 1)
-        rep.AddCell(My.Resources.ReportHeaderCell2, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 2)
-        rep.AddCell(My.Resources.enameA, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 1)
-        rep.AddCell(My.Resources.enameN, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 1)
+        rep.AddCell(My.Resources.ReportHeaderCell1, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+        rep.AddCell(My.Resources.ReportHeaderCell2, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell(My.Resources.enameA, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell(My.Resources.enameN, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         rep.EndTableHeader()
 
         ' Corpo della tabella
-        rep.AddCell(rep.NumberToString(a, AppSettings.nbDecA), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
+        rep.AddCell(rep.NumberToString(a, My.Settings.nbDecA), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
         ' The a and n cells fill the first two columns, and the formula image takes the
         ' remaining 50% column.
-        rep.AddCell(rep.NumberToString(n, AppSettings.nbDecN), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
+        rep.AddCell(rep.NumberToString(n, My.Settings.nbDecN), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
         rep.AddCell(Common.GraphFormula.CurvaPioggiaToImage(Me), 16, 1, 1, 1, ReportEnums.TextAlignment.Center)
         rep.AddTable()
 
@@ -450,12 +450,12 @@ Public Class CurvaPioggiaDiretta
         ' groups but not after the last one. That gives 3·2 + 2 = 8 columns.
         rep.CreateTable(8, 85, 0, 2, 2, New Single() {14, 18, 2, 14, 18, 2, 14, 18})
         For colonna As Integer = 1 To 3
-            rep.AddCell(My.Resources.ReportColumn1, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 1)
-            rep.AddCell(My.Resources.ReportColumn2, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 1)
+            rep.AddCell(My.Resources.ReportColumn1, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+            rep.AddCell(My.Resources.ReportColumn2, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             ' The cell count per row must match the 8 columns declared above, so the spacer
             ' header is skipped after the third group.
             If colonna < 3 Then
-                rep.AddCell(My.Resources.ReportColumn3, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, AppSettings.TableGrayLevel, 1, 1)
+                rep.AddCell(My.Resources.ReportColumn3, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             End If
         Next
         rep.EndTableHeader()
@@ -467,7 +467,7 @@ Public Class CurvaPioggiaDiretta
                 rep.AddCell((riga + (colonna - 1) * 8).ToString(), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
                 ' This prints NaN-derived text when the curve is incomplete, because
                 ' AltezzaPioggia does not raise an error.
-                rep.AddCell(rep.NumberToString(AltezzaPioggia(riga + (colonna - 1) * 8), AppSettings.nbDecPiogge), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(AltezzaPioggia(riga + (colonna - 1) * 8), My.Settings.nbDecPiogge), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
                 If colonna < 3 Then
                     rep.AddCell(String.Empty, 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1, 1, 1)
                 End If
@@ -480,7 +480,7 @@ Public Class CurvaPioggiaDiretta
         If addGraph AndAlso CurvaCalcolata Then
             ' This is a fresh chart with the default series, so the report never alters a
             ' chart shown on screen.
-            Dim g As Grafico = CreaGrafico(AppSettings.LarghGraficoReport, AppSettings.AltGraficoReport)
+            Dim g As Grafico = CreaGrafico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
             DisegnaCurva(g)
             rep.AddImage(g.GetGrafico, MyBase.Nome, 100)
         End If

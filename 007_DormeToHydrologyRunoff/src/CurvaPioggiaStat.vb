@@ -229,7 +229,7 @@ Imports System.Threading
 
         rep.AddParagraph("CARATTERISTICHE DELLA CURVA DI POSSIBILITA' PLUVIOMETRICA", StileTesto.Stile3, TextAlignment.Left)
         rep.CreateTable(1, 100, 1, 2, 4, 100)
-        rep.AddCell(Nome, 16, StileCarattere.Bold, TextAlignment.Center, False, Common.modGeneral.GeneralVariables.TableGrayLevel)
+        rep.AddCell(Nome, 16, StileCarattere.Bold, TextAlignment.Center, False, My.Settings.TableGrayLevel)
         rep.AddTable()
         rep.AddSpace(2)
 
@@ -253,7 +253,7 @@ Imports System.Threading
         rep.AddParagraph()
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase("Tempo di ritorno pari a ", 10, StileCarattere.Bold)
-        rep.AddPhrase(rep.NumberToString(Me._tempoDiRitorno, Common.modGeneral.GeneralVariables.nbDecTempi) & " (anni)", 11)
+        rep.AddPhrase(rep.NumberToString(Me._tempoDiRitorno, My.Settings.nbDecTempi) & " (anni)", 11)
         rep.AddParagraph()
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase("Numero di curve pioggia distinte", 10, StileCarattere.Bold)
@@ -266,20 +266,20 @@ Imports System.Threading
         rep.AddSpace(2)
         rep.AddParagraph("I coefficienti espressi rappresentano i parametri calcolati con il metodo Gumbel", StileTesto.Stile4, TextAlignment.Left)
         rep.CreateTable(4, 85, 0, 2, 2, 10, 30, 30, 30)
-        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 2)
-        rep.AddCell("Dati generali di elaborazione", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 2, 1)
-        rep.AddCell("Numero di punti", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 2)
-        rep.AddCell("Curva Pioggia", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
-        rep.AddCell("Durate", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
+        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Dati generali di elaborazione", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+        rep.AddCell("Numero di punti", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Curva Pioggia", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("Durate", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
 
         rep.EndTableHeader()
         ' One row per point. The first cell is the position of the point, counted from 1.
         For Each PuntoCurva As Punto In Me._puntiCurva
             With rep
                 .AddCell((Me._puntiCurva.IndexOf(PuntoCurva) + 1).ToString, 9, StileCarattere.Regular, TextAlignment.Center)
-                .AddCell(.NumberToString(PuntoCurva.Durata, Common.modGeneral.GeneralVariables.nbDecTempi), 9, StileCarattere.Regular, TextAlignment.Center)
+                .AddCell(.NumberToString(PuntoCurva.Durata, My.Settings.nbDecTempi), 9, StileCarattere.Regular, TextAlignment.Center)
                 .AddCell(PuntoCurva.DurataMinuti.ToString, 9, StileCarattere.Regular, TextAlignment.Center)
-                .AddCell(.NumberToString(PuntoCurva.Altezza, Common.modGeneral.GeneralVariables.nbDecPiogge), 9, StileCarattere.Regular, TextAlignment.Center)
+                .AddCell(.NumberToString(PuntoCurva.Altezza, My.Settings.nbDecPiogge), 9, StileCarattere.Regular, TextAlignment.Center)
             End With
         Next
 
@@ -287,15 +287,15 @@ Imports System.Threading
         rep.AddSpace(2)
         rep.AddParagraph("Tabella Lookup - Coefficienti generali", StileTesto.Stile4, TextAlignment.Left)
         rep.CreateTable(4, 85, 0, 2, 2, 20, 20, 20, 40)
-        rep.AddCell("Intervallo", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 3, 1)
-        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 2)
-        rep.AddCell("Coefficiente di correlazione (predittore) della serie", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
-        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
-        rep.AddCell("Coefficiente di determinazione R^2 della serie", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
+        rep.AddCell("Intervallo", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 3, 1)
+        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Coefficiente di correlazione (predittore) della serie", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("Intervallo di variabilita' della serie (Numero)", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("Coefficiente di determinazione R^2 della serie", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         rep.EndTableHeader()
-        rep.AddCell(rep.NumberToString(Me.a, Common.modGeneral.GeneralVariables.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
-        rep.AddCell(rep.NumberToString(Me.n, Common.modGeneral.GeneralVariables.nbDecN), 9, StileCarattere.Regular, TextAlignment.Center)
-        rep.AddCell(rep.NumberToString(Me.r, Common.modGeneral.GeneralVariables.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
+        rep.AddCell(rep.NumberToString(Me.a, My.Settings.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
+        rep.AddCell(rep.NumberToString(Me.n, My.Settings.nbDecN), 9, StileCarattere.Regular, TextAlignment.Center)
+        rep.AddCell(rep.NumberToString(Me.r, My.Settings.nbDecA), 9, StileCarattere.Regular, TextAlignment.Center)
         rep.AddCell(CType(Common.GraphFormula.CurvaPioggiaToImage(Me), System.Drawing.Image), 16, 1.0F, 1, 1, TextAlignment.Center)
         rep.AddTable()
         rep.AddSpace(2)
@@ -307,10 +307,10 @@ Imports System.Threading
         ' A spacer cell goes only between groups, so the header has 3×2+2 = 8 cells, matching
         ' the 8 columns.
         For i As Integer = 1 To 3
-            rep.AddCell("Tempo (min)", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
-            rep.AddCell("Altezza (m)", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
+            rep.AddCell("Tempo (min)", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+            rep.AddCell("Altezza (m)", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             If i < 3 Then
-                rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, Common.modGeneral.GeneralVariables.TableGrayLevel, 1, 1)
+                rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             End If
         Next
         rep.EndTableHeader()
@@ -320,7 +320,7 @@ Imports System.Threading
         For i As Integer = 1 To 8
             For j As Integer = 1 To 3
                 rep.AddCell((i + ((j - 1) * 8)).ToString, 9, StileCarattere.Regular, TextAlignment.Center)
-                rep.AddCell(rep.NumberToString(AltezzaPioggia(i + ((j - 1) * 8)), Common.modGeneral.GeneralVariables.nbDecPiogge), 9, StileCarattere.Regular, TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(AltezzaPioggia(i + ((j - 1) * 8)), My.Settings.nbDecPiogge), 9, StileCarattere.Regular, TextAlignment.Center)
                 If j < 3 Then
                     rep.AddCell("", 9, StileCarattere.Regular, TextAlignment.Center)
                 End If
@@ -331,7 +331,7 @@ Imports System.Threading
 
         ' The graph is drawn only when it is requested and the curve has been calculated.
         If addGraph AndAlso CurvaCalcolata Then
-            Dim gp As Grafico = CurvaPioggia.CurvaPioggiaToImage(Common.modGeneral.GeneralVariables.LarghGraficoReport, Common.modGeneral.GeneralVariables.AltGraficoReport)
+            Dim gp As Grafico = CurvaPioggia.CurvaPioggiaToImage(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
             Me.DisegnaCurva(gp)
             rep.AddImage(CType(gp.GetGrafico, System.Drawing.Image), Nome, 100)
         End If

@@ -504,7 +504,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
 
         ' A one-column table at full width that holds the estimate name as a title.
         rep.CreateTable(1, 100, 1, 2, 4, New Single() {100.0F})
-        rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
         rep.AddTable()
 
         rep.AddSpace(2)
@@ -571,13 +571,13 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
             colWidth(i) = (100 - colWidth(0)) / _elaborazioni.Count
         Next
         rep.CreateTable(_elaborazioni.Count + 1, 85, 0, 2, 2, colWidth)
-        rep.AddCell(LibText.attributi_statistici, 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 2)
+        rep.AddCell(LibText.attributi_statistici, 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
         ' The header has the label cell spanning two rows and a Durate cell spanning every
         ' duration column. Then comes one cell per duration, in list order, the same order as the
         ' data cells below.
-        rep.AddCell(LibText.Durate, 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count, 1)
+        rep.AddCell(LibText.Durate, 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
         For Each elab As StatisticaGumbel In _elaborazioni
-            rep.AddCell(Helper.TestoDurata(elab.SerieDati.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+            rep.AddCell(Helper.TestoDurata(elab.SerieDati.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         Next
         rep.EndTableHeader()
 
@@ -590,22 +590,22 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
             seriesSqm.Add(sq)
         Next
 
-        rep.AddCell(LibText.number_of_elements, 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(LibText.number_of_elements, 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As Serie In seriesSqm
             rep.AddCell(rep.NumberToString(el.NumeroDati, 0), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
 
         Next
-        rep.AddCell(LibText.mean_value, 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(LibText.mean_value, 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As Serie In seriesSqm
             rep.AddCell(rep.NumberToString(el.Media, 2), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
 
         Next
-        rep.AddCell(LibText.standard_deviation, 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(LibText.standard_deviation, 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As Serie In seriesSqm
             rep.AddCell(rep.NumberToString(el.Sqm, 2), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
 
         Next
-        rep.AddCell(LibText.parametro_statistico, 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(LibText.parametro_statistico, 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each elab As StatisticaGumbel In _elaborazioni
             If elab.IsCalcolato Then
                 rep.AddCell(rep.NumberToString(elab.DatiDistribuzione.Alfa, 4), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
@@ -613,7 +613,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
                 rep.AddCell(LibText.stringNonCalcolato, 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell(LibText.valore_centrale, 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(LibText.valore_centrale, 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each elab As StatisticaGumbel In _elaborazioni
             If elab.IsCalcolato Then
                 rep.AddCell(rep.NumberToString(elab.DatiDistribuzione.Epsilon, 3), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
@@ -631,7 +631,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
         ' Only computed estimates get a formula row. With none computed, the table has no rows.
         For Each elab As StatisticaGumbel In _elaborazioni
             If elab.IsCalcolato Then
-                rep.AddCell(elab.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, Costanti.TableGrayLevel, 1, 1)
+                rep.AddCell(elab.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, My.Settings.TableGrayLevel, 1, 1)
                 rep.AddCell(CType(Helper.FormulaToImage(elab.CalcGumbel, Helper.TipoFormula.Gumbel), Image), 36, 1, 1, 1, TextAlignment.Left)
             End If
         Next
@@ -650,14 +650,14 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
             colWidth(i) = (100 - colWidth(0)) / _elaborazioni.Count
         Next
         rep.CreateTable(_elaborazioni.Count + 1, 85, 0, 2, 2, colWidth)
-        rep.AddCell(LibText.probabilita_pluviometrica__tempo, 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 2)
-        rep.AddCell(LibText.Durate, 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count, 1)
+        rep.AddCell(LibText.probabilita_pluviometrica__tempo, 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell(LibText.Durate, 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
         For Each elab As StatisticaGumbel In _elaborazioni
-            rep.AddCell(Helper.TestoDurata(elab.SerieDati.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+            rep.AddCell(Helper.TestoDurata(elab.SerieDati.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         Next
         rep.EndTableHeader()
         For i As Integer = 0 To rit.Length - 1
-            rep.AddCell(rit(i).ToString + System.Text.Encoding.GetEncoding(28591).GetChars(New Byte() {173}), 8, StileCarattere.Standard, TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+            rep.AddCell(rit(i).ToString + System.Text.Encoding.GetEncoding(28591).GetChars(New Byte() {173}), 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             For Each elab As StatisticaGumbel In _elaborazioni
                 If elab.IsCalcolato Then
                     ' This gives the quantile of this duration for the return period of the row.
@@ -678,7 +678,7 @@ Partial Public Class ElabGumbel : Inherits ElabStimaMista
 
                 If elab.IsCalcolato Then
                     ' Each computed estimate gets its own chart of the report size.
-                    Dim gr As Grafico = ElabStimaMista.PrepareChart(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+                    Dim gr As Grafico = ElabStimaMista.PrepareChart(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
                     elab.Plot(gr)
                     rep.AddImage(gr.GetGrafico, Nome + vbCrLf + " : " + elab.Nome + " - " + Helper.TestoDurata(elab.SerieDati.Durata), 100)
                     ' A space is added unless the estimate is the last item of the list.

@@ -578,7 +578,7 @@ Public MustInherit Class ElabTcev
            rep.AddParagraph("Stima con metodo Tcev", ReportEnums.StileTesto.Sottotitolo2, ReportEnums.TextAlignment.Left)
            ' A one-column, full-width header table holding the estimate name.
            rep.CreateTable(1, 100.0!, 1, 2, 4, New Single() {100.0!})
-           rep.AddCell(Nome, 16, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, False, Costanti.TableGrayLevel, 1, 1)
+           rep.AddCell(Nome, 16, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
            rep.AddTable()
            rep.AddSpace(2)
            ' The description block is written only when Descrizione is neither Nothing nor empty.
@@ -638,10 +638,10 @@ Public MustInherit Class ElabTcev
            ' first column over both header rows. "Durate di pioggia" spans every duration column
            ' in the first row, and one cell per duration fills the second row, so both rows add
            ' up to Count + 1 columns.
-           rep.AddCell("Parametri", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 2)
-           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count, 1)
+           rep.AddCell("Parametri", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
            For Each s As StatisticaTcev In _elaborazioni
-               rep.AddCell(Common.Helper.TestoDurata(s.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell(Common.Helper.TestoDurata(s.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            Next
            rep.EndTableHeader()
            ' Sample statistics are built from each series' raw data for every estimate, including
@@ -654,15 +654,15 @@ Public MustInherit Class ElabTcev
                ss.Add(s)
            Next
 
-           rep.AddCell("y", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+           rep.AddCell("y", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each s As Stat.Serie In ss
                rep.AddCell(rep.NumberToString(s.NumeroDati, 0), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
            Next
-           rep.AddCell("L1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+           rep.AddCell("L1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each s As Stat.Serie In ss
                rep.AddCell(rep.NumberToString(s.Media, 2), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
            Next
-           rep.AddCell("L2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+           rep.AddCell("L2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each s As Stat.Serie In ss
                rep.AddCell(rep.NumberToString(s.Sqm, 2), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
            Next
@@ -675,54 +675,54 @@ Public MustInherit Class ElabTcev
            ' Livello_2 first add the regionalisation description of every estimate. For any other
            ' Tipo value, only the sample rows appear.
            If Tipo = TipoStimaTcev.Livello_0 Then
-               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                ' Each parameter row is one label cell followed by exactly one cell per estimate.
                ' Uncalculated estimates get "-" so the columns stay aligned with the duration
                ' headers.
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
                rep.AddCell("LCV", 3, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Left, True, 1.0!, _elaborazioni.Count + 1, 1)
-               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
@@ -730,115 +730,115 @@ Public MustInherit Class ElabTcev
            ElseIf Tipo = TipoStimaTcev.Livello_1 Then
                ' The description row is filled for every estimate, calculated or not, since
                ' DescrReg is not guarded by IsCalcolato.
-               rep.AddCell("Regionalizzazione", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count + 1, 1)
-               rep.AddCell("Descrizione", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("Regionalizzazione", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+               rep.AddCell("Descrizione", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    rep.AddCell(el.DescrReg, 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                Next
-               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
                rep.AddCell("LCV", 3, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Left, True, 1.0!, _elaborazioni.Count + 1, 1)
-               rep.AddCell("Primo regime", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count + 1, 1)
-               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("Primo regime", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
            ElseIf Tipo = TipoStimaTcev.Livello_2 Then
-               rep.AddCell("Regionalizzazione", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count + 1, 1)
-               rep.AddCell("Descrizione", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("Regionalizzazione", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+               rep.AddCell("Descrizione", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    rep.AddCell(el.DescrReg, 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                Next
-               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("L-Skew", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("τ", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
                ' In Livello_2, λ1 sits above the separator and the "Primo regime" band, while ϑ1,
                ' λ2 and ϑ2 follow it. The row count still totals Count + 1 cells per row.
-               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("λ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
                rep.AddCell("LCV", 3, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Left, True, 1.0!, _elaborazioni.Count + 1, 1)
-               rep.AddCell("Primo regime", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count + 1, 1)
-               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("Primo regime", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+               rep.AddCell("ϑ1", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("λ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
                Next
-               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell("ϑ2", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
-                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, Costanti.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
+                       rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, My.Settings.nbDecParProbab), 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    Else
                        rep.AddCell("-", 9, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, False, 1.0F, 1, 1)
                    End If
@@ -852,7 +852,7 @@ Public MustInherit Class ElabTcev
            ' than there are durations.
            For Each el As StatisticaTcev In _elaborazioni
                If el.IsCalcolato Then
-                   rep.AddCell(el.Nome, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Left, False, Costanti.TableGrayLevel, 1, 1)
+                   rep.AddCell(el.Nome, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Left, False, My.Settings.TableGrayLevel, 1, 1)
                    rep.AddCell(Common.Helper.FormulaToImage(el.CalcTcev, Common.Helper.TipoFormula.Tcev), 50, 1.0F, 1, 1, ReportEnums.TextAlignment.Left)
                End If
            Next
@@ -866,7 +866,7 @@ Public MustInherit Class ElabTcev
                    ' CalcoloEta is called before the growth-curve formula image is built from
                    ' CalcTcev.
                    el.CalcTcev.CalcoloEta()
-                   rep.AddCell(el.Nome, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Left, False, Costanti.TableGrayLevel, 1, 1)
+                   rep.AddCell(el.Nome, 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Left, False, My.Settings.TableGrayLevel, 1, 1)
                    rep.AddCell(Common.Helper.FormulaToImage(el.CalcTcev, Common.Helper.TipoFormula.CurvaCrescita), 45, 1.0F, 1, 1, ReportEnums.TextAlignment.Left)
                End If
            Next
@@ -886,18 +886,18 @@ Public MustInherit Class ElabTcev
            Next
 
            rep.CreateTable(_elaborazioni.Count + 1, 85.0!, 0.0!, 2.0F, 2.0F, wrk)
-           rep.AddCell("F", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 2)
+           rep.AddCell("F", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
 
-           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count, 1)
+           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
 
            For Each stima As StatisticaTcev In _elaborazioni
-               rep.AddCell(Common.Helper.TestoDurata(stima.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell(Common.Helper.TestoDurata(stima.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            Next
 
            rep.EndTableHeader()
            ' Nine rows of one label plus one cell per estimate, matching the Count + 1 columns.
            For i As Integer = 0 To vetArrF.Length - 1
-               rep.AddCell(vetArrF(i).ToString & " anni", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell(vetArrF(i).ToString & " anni", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
                        ' Quantile for the return period, rounded to 2 decimals. Only calculated
@@ -917,17 +917,17 @@ Public MustInherit Class ElabTcev
                wrk(i) = (100 - wrk(0)) / _elaborazioni.Count
            Next
            rep.CreateTable(_elaborazioni.Count + 1, 85.0!, 0.0!, 2.0F, 2.0F, wrk)
-           rep.AddCell("F", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 2)
-           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, _elaborazioni.Count, 1)
+           rep.AddCell("F", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+           rep.AddCell("Durate di pioggia", 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
 
            For Each stima As StatisticaTcev In _elaborazioni
-               rep.AddCell(Common.Helper.TestoDurata(stima.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell(Common.Helper.TestoDurata(stima.SerieDati.Durata), 8, ReportEnums.StileCarattere.Grassetto, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            Next
 
            rep.EndTableHeader()
 
            For i As Integer = 0 To vetArrF.Length - 1
-               rep.AddCell(vetArrF(i).ToString & " anni", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, Costanti.TableGrayLevel, 1, 1)
+               rep.AddCell(vetArrF(i).ToString & " anni", 8, ReportEnums.StileCarattere.Normale, ReportEnums.TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For Each el As StatisticaTcev In _elaborazioni
                    If el.IsCalcolato Then
                        ' CalcoloEta is called again before each FattoreCrescita, once per return
@@ -950,7 +950,7 @@ Public MustInherit Class ElabTcev
                        ' One chart per calculated estimate, sized with the report constants. Its
                        ' caption concatenates this estimate's name, the estimate name and the
                        ' duration text.
-                       Dim gr As Grafico = ElabStimaMista.PrepareChart(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+                       Dim gr As Grafico = ElabStimaMista.PrepareChart(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
                        el.Plot(gr)
                        rep.AddImage(gr.GetGrafico, Nome & "" & el.Nome & "" & Common.Helper.TestoDurata(el.SerieDati.Durata), 100)
                        ' Spacing goes between charts but not after the last list element. If the

@@ -357,7 +357,7 @@ Public Class ElabTcev_Liv3
         rep.AddParagraph("Elaborazione statistica a due componenti (TCEV)", StileTesto.Titolo2, TextAlignment.Left)
         ' A single full-width cell holds the analysis name as the section title.
         rep.CreateTable(1, 100, 1, 2, 4, New Single() {100})
-        rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
         rep.AddTable()
         rep.AddSpace(2)
         If Not Descrizione Is Nothing AndAlso Descrizione <> String.Empty Then
@@ -407,76 +407,76 @@ Public Class ElabTcev_Liv3
         Next
         rep.CreateTable(_elaborazioni.Count + 1, 85, 0, 2, 2, percInt)
 
-        rep.AddCell("Durate di pioggia [ore]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count, 1)
+        rep.AddCell("Durate di pioggia [ore]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
-            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         Next
         rep.EndTableHeader()
 
 
         rep.AddCell("Note", 3, StileCarattere.Standard, TextAlignment.Left, True, 1, _elaborazioni.Count + 1, 1)
-        rep.AddCell("Stazioni elaborate", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count + 1, 1)
-        rep.AddCell("Commento", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Stazioni elaborate", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+        rep.AddCell("Commento", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             rep.AddCell(el.DescrReg, 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
         Next
         ' Every parameter row writes one cell per duration, using a fixed text for analyses
         ' that are not computed, so the cells stay aligned with the duration columns.
-        rep.AddCell("Ls stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Ls stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ls, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell("Ts stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Ts stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Ts, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell("l1 stimati", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("l1 stimati", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L1, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell("m stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("m stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Media, ccg.nbDecPiogge), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.Media, My.Settings.nbDecPiogge), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
         rep.AddCell("Note", 3, StileCarattere.Standard, TextAlignment.Left, True, 1, _elaborazioni.Count + 1, 1)
-        rep.AddCell("Stazioni elaborate", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count + 1, 1)
-        rep.AddCell("Theta 1 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Stazioni elaborate", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count + 1, 1)
+        rep.AddCell("Theta 1 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T1, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell("Lambda 2 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Lambda 2 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.L2, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
         Next
-        rep.AddCell("Theta 2 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+        rep.AddCell("Theta 2 stimate", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, ccg.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
+                rep.AddCell(rep.NumberToString(el.DatiDistribuzione.T2, My.Settings.nbDecParProbab), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             Else
                 rep.AddCell("Analisi non ritenuta significativa", 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
             End If
@@ -492,7 +492,7 @@ Public Class ElabTcev_Liv3
         ' fewer rows than there are durations.
         For Each el As StatisticaTcevLiv3 In _elaborazioni
             If el.IsCalcolato Then
-                rep.AddCell(el.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, ccg.TableGrayLevel, 1, 1)
+                rep.AddCell(el.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, My.Settings.TableGrayLevel, 1, 1)
                 rep.AddCell(Common.Helper.FormulaToImage(el.CalcTcev, Common.Helper.TipoFormula.Tcev), 50, 1, 1, 1, TextAlignment.Left)
             End If
         Next
@@ -509,7 +509,7 @@ Public Class ElabTcev_Liv3
                 ' CalcoloEta is called before the growth-curve formula is rendered, as it is
                 ' before FattoreCrescita below.
                 el.CalcTcev.CalcoloEta()
-                rep.AddCell(el.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, ccg.TableGrayLevel, 1, 1)
+                rep.AddCell(el.Nome, 8, StileCarattere.Grassetto, TextAlignment.Left, False, My.Settings.TableGrayLevel, 1, 1)
                 rep.AddCell(Common.Helper.FormulaToImage(el.CalcTcev, Common.Helper.TipoFormula.CurvaCrescita), 45, 1, 1, 1, TextAlignment.Left)
             End If
         Next
@@ -532,14 +532,14 @@ Public Class ElabTcev_Liv3
 
         rep.CreateTable(_elaborazioni.Count + 1, 85, 0, 2, 2, percInt)
 
-        rep.AddCell("Probabilità Cumulata [%]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count, 1)
+        rep.AddCell("Probabilità Cumulata [%]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
-            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         Next
         rep.EndTableHeader()
         For i As Integer = 0 To ProbArray.Length - 1
-            rep.AddCell(ProbArray(i).ToString + "%", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+            rep.AddCell(ProbArray(i).ToString + "%", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             For Each el As StatisticaTcevLiv3 In _elaborazioni
                 If el.IsCalcolato Then
                     rep.AddCell(rep.NumberToString(el.CalcTcev.Frattile(ProbArray(i)), 2), 9, StileCarattere.Standard, TextAlignment.Center, False, 1, 1, 1)
@@ -559,14 +559,14 @@ Public Class ElabTcev_Liv3
         Dim colFc As Integer = _elaborazioni.Count + 1
         rep.CreateTable(colFc, 85, 0, 2, 2, percInt)
 
-        rep.AddCell("Probabilità Cumulata [%]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 2)
-        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, _elaborazioni.Count, 1)
+        rep.AddCell("Probabilità Cumulata [%]=>", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("Intervalli di osservazione [anni]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _elaborazioni.Count, 1)
         For Each el As StatisticaTcevLiv3 In _elaborazioni
-            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+            rep.AddCell(Common.Helper.TestoDurata(el.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
         Next
         rep.EndTableHeader()
         For i As Integer = 0 To ProbArray.Length - 1
-            rep.AddCell(ProbArray(i).ToString + "%", 8, StileCarattere.Standard, TextAlignment.Center, True, ccg.TableGrayLevel, 1, 1)
+            rep.AddCell(ProbArray(i).ToString + "%", 8, StileCarattere.Standard, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
             For Each el As StatisticaTcevLiv3 In _elaborazioni
                 If el.IsCalcolato Then
                     ' CalcoloEta is called again before each growth factor is read.
@@ -585,7 +585,7 @@ Public Class ElabTcev_Liv3
         If addGraph Then
             For Each el As StatisticaTcevLiv3 In _elaborazioni
                 If el.IsCalcolato Then
-                    Dim gr As Grafico = ElabTcev_Liv3.CreaGrafico(ccg.LarghGraficoReport, ccg.AltGraficoReport)
+                    Dim gr As Grafico = ElabTcev_Liv3.CreaGrafico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
                     el.Plot(gr)
                     rep.AddImage(gr.GetGrafico, String.Concat(Nome, " - Test d'affidabilita' ", el.Nome), 100)
                     ' A blank space goes only between images, not after the last analysis in

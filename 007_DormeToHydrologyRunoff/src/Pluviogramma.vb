@@ -23,19 +23,10 @@ Public Class Pluviogramma
 	Private _posPicco As Integer = -1
 	Private _direzione As Direzione = Enums.Direzione.Destra
 
-	''' <summary>
-	''' Impostazioni del programma (My.Settings).
-	''' </summary>
-	Private Shared ReadOnly Property Impostazioni As My.MySettings
-		Get
-			Return My.Settings
-		End Get
-	End Property
-
 	Sub New()
 		MyBase.New()
 		' Settings values outside 0..4 keep the Centrale default from the field initializer.
-		Select Case Impostazioni.default_tipoPluviogramma
+		Select Case My.Settings.default_tipoPluviogramma
 			Case 0
 				_tipo = Enums.PosizionePicco.Centrale
 			Case 1
@@ -47,7 +38,7 @@ Public Class Pluviogramma
 			Case 4
 				_tipo = Enums.PosizionePicco.Chicago
 		End Select
-		_r = Impostazioni.default_r_Chicago
+		_r = My.Settings.default_r_Chicago
 	End Sub
 	''' <summary>
 	''' Crea una nuovo Pluviogramma.
@@ -589,7 +580,7 @@ jump:
 		End If
 		rep.AddParagraph("Dati generali pluviogramma", StileTesto.Titolo3, TextAlignment.Left)
 		rep.CreateTable(1, 100.0F, 1.0F, 2.0F, 4.0F, 100.0F)
-		rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, Impostazioni.TableGrayLevel, 1, 1)
+		rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
 		rep.AddTable()
 		rep.AddSpace(2)
 		If Descrizione IsNot Nothing AndAlso Descrizione <> String.Empty Then
@@ -608,11 +599,11 @@ jump:
 		rep.AddParagraph()
 		rep.CreateParagraph(TextAlignment.Left)
 		rep.AddPhrase("Tempo di durata: ", 10, StileCarattere.Grassetto)
-		rep.AddPhrase(rep.NumberToString(_durata, Impostazioni.nbDecTempi) & " ore", 11, StileCarattere.Normale)
+		rep.AddPhrase(rep.NumberToString(_durata, My.Settings.nbDecTempi) & " ore", 11, StileCarattere.Normale)
 		rep.AddParagraph()
 		rep.CreateParagraph(TextAlignment.Left)
 		rep.AddPhrase("Altezza complessiva Pluviogramma: ", 10, StileCarattere.Grassetto)
-		rep.AddPhrase(rep.NumberToString(AltezzaTotale, Impostazioni.nbDecPiogge) & " mm", 11, StileCarattere.Normale)
+		rep.AddPhrase(rep.NumberToString(AltezzaTotale, My.Settings.nbDecPiogge) & " mm", 11, StileCarattere.Normale)
 		rep.AddParagraph()
 		rep.CreateParagraph(TextAlignment.Left)
 		rep.AddPhrase("Intervallo di calcolo: [min] ", 10, StileCarattere.Grassetto)
@@ -632,44 +623,44 @@ jump:
 		If _pioggia IsNot Nothing Then
 			rep.AddParagraph("Coefficienti della curva di possibilità climatica:", StileTesto.Titolo4, TextAlignment.Left)
 			rep.CreateTable(3, 85.0F, 0.0F, 2.0F, 2.0F, 20.0F, 20.0F, 40.0F)
-			rep.AddCell("Coefficienti", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 2, 1)
-			rep.AddCell("Curva di pioggia", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 2)
-			rep.AddCell("a", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-			rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
+			rep.AddCell("Coefficienti", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+			rep.AddCell("Curva di pioggia", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+			rep.AddCell("a", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+			rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
 			rep.EndTableHeader()
-			rep.AddCell(rep.NumberToString(_pioggia.a, Impostazioni.nbDecA), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
-			rep.AddCell(rep.NumberToString(_pioggia.n, Impostazioni.nbDecN), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString(_pioggia.a, My.Settings.nbDecA), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString(_pioggia.n, My.Settings.nbDecN), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
 			rep.AddCell(GraphFormula.CurvaPioggiaToImage(_pioggia), 16, 1.0F, 1, 1, TextAlignment.Center)
 			rep.AddTable()
 		End If
 		rep.AddSpace(2)
 		rep.AddParagraph("Valori calcolati del Pluviogramma:", StileTesto.Titolo4, TextAlignment.Left)
 		rep.CreateTable(6, 85.0F, 0.0F, 2.0F, 2.0F, 10.0F, 16.0F, 16.0F, 16.0F, 16.0F, 26.0F)
-		rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 2)
-		rep.AddCell("Tempi [ore]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 2, 1)
-		rep.AddCell("Tempi [min]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 2, 1)
-		rep.AddCell("Piogge [mm]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 2)
-		rep.AddCell("da t1", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-		rep.AddCell("a t2", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-		rep.AddCell("da t1", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
-		rep.AddCell("a t2", 8, StileCarattere.Grassetto, TextAlignment.Center, True, Impostazioni.TableGrayLevel, 1, 1)
+		rep.AddCell("n", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+		rep.AddCell("Tempi [ore]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+		rep.AddCell("Tempi [min]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 2, 1)
+		rep.AddCell("Piogge [mm]", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+		rep.AddCell("da t1", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+		rep.AddCell("a t2", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+		rep.AddCell("da t1", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
+		rep.AddCell("a t2", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
 		rep.EndTableHeader()
 		For i As Integer = 1 To PuntiPluviogramma
 			rep.AddCell(i.ToString, 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
 			' Row i covers (i-1)·Intervallo to i·Intervallo minutes. Example: Intervallo=15,
 			' row 3 spans 0.5-0.75 h, that is 30-45 min.
-			rep.AddCell(rep.NumberToString(((i - 1) * Intervallo) / 60, Impostazioni.nbDecTempi), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
-			rep.AddCell(rep.NumberToString((i * Intervallo) / 60, Impostazioni.nbDecTempi), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString(((i - 1) * Intervallo) / 60, My.Settings.nbDecTempi), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString((i * Intervallo) / 60, My.Settings.nbDecTempi), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
 			rep.AddCell(((i - 1) * Intervallo).ToString, 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
 			rep.AddCell((i * Intervallo).ToString, 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
-			rep.AddCell(rep.NumberToString(Me.Pluviogramma(i - 1), Impostazioni.nbDecPiogge), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
+			rep.AddCell(rep.NumberToString(Me.Pluviogramma(i - 1), My.Settings.nbDecPiogge), 9, StileCarattere.Normale, TextAlignment.Center, False, 1.0F, 1, 1)
 		Next
 		rep.AddTable()
 		rep.AddSpace(2)
 		' The chart is added only when the values were calculated. The table above is written
 		' either way.
 		If addGraph AndAlso IsPluviogrammaCalcolato Then
-			Dim gra1 As Grafico = PluvBase.CreaGrafico(Impostazioni.LarghGraficoReport, Impostazioni.AltGraficoReport)
+			Dim gra1 As Grafico = PluvBase.CreaGrafico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
 			DisegnaPluviogramma(gra1)
 			rep.AddImage(gra1.GetGrafico, Nome, 100)
 		End If

@@ -34,8 +34,8 @@ Public Class SCSCN
     Private Const cU As Double = 0.208
 
     Public Sub New()
-        _ia = Costanti.default_SCS_Ia
-        _cn = Costanti.default_SCS_CN
+        _ia = My.Settings.default_SCS_Ia
+        _cn = My.Settings.default_SCS_CN
         _U = New List(Of Double)
     End Sub
 
@@ -463,7 +463,7 @@ Public Class SCSCN
         'Idrogramma
         rep.AddParagraph(My.Resources.IdrogrammaUnit, StileTesto.Heading)
         rep.CreateTable(1, 100, 1, 2, 4, 100)
-        rep.AddCell(Nome, 16, StileCarattere.Bold, , , Costanti.TableGrayLevel)
+        rep.AddCell(Nome, 16, StileCarattere.Bold, , , My.Settings.TableGrayLevel)
         rep.AddTable()
         rep.AddSpace(2)
         If Descrizione IsNot Nothing AndAlso Not Descrizione = String.Empty Then
@@ -491,12 +491,12 @@ Public Class SCSCN
 
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase(My.Resources.ReportAra, 10, StileCarattere.Bold)
-        rep.AddPhrase(rep.NumberToString(Area, Costanti.nbDecSuperfici) + My.Resources.km2, 11)
+        rep.AddPhrase(rep.NumberToString(Area, My.Settings.nbDecSuperfici) + My.Resources.km2, 11)
         rep.AddParagraph()
 
         rep.CreateParagraph(TextAlignment.Left)
         rep.AddPhrase(My.Resources.lagTime, 10, StileCarattere.Bold)
-        rep.AddPhrase(rep.NumberToString(Tlag, Costanti.nbDecTempi) + My.Resources.min, 11)
+        rep.AddPhrase(rep.NumberToString(Tlag, My.Settings.nbDecTempi) + My.Resources.min, 11)
         rep.AddParagraph()
 
         rep.CreateParagraph(TextAlignment.Left)
@@ -519,36 +519,36 @@ Public Class SCSCN
         rep.AddParagraph("", StileTesto.subHeading)
         ' The table has seven columns whose widths, 10 + 6 × 15, add up to 100.
         rep.CreateTable(7, 85, 0, 2, 2, 10, 15, 15, 15, 15, 15, 15)
-        rep.AddCell(My.Resources.Nu, 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 2)
+        rep.AddCell(My.Resources.Nu, 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 2)
         ' The time heading spans two columns; the last two header cells are its sub-headings,
         ' matching the two time cells of each row.
-        rep.AddCell(My.Resources.Time, 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 2, 1)
-        rep.AddCell("", 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 2)
-        rep.AddCell("", 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 2)
-        rep.AddCell("", 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 2)
-        rep.AddCell(My.Resources.discharge, 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 2)
-        rep.AddCell("", 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 1)
-        rep.AddCell("", 8, StileCarattere.Bold, , True, Costanti.TableGrayLevel, 1, 1)
+        rep.AddCell(My.Resources.Time, 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 2, 1)
+        rep.AddCell("", 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("", 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("", 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell(My.Resources.discharge, 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 2)
+        rep.AddCell("", 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 1)
+        rep.AddCell("", 8, StileCarattere.Bold, , True, My.Settings.TableGrayLevel, 1, 1)
         rep.EndTableHeader()
         For index = 0 To Portata.Count - 1
             rep.AddCell((index + 1).ToString, 9, , TextAlignment.Center)
             ' Each row is one step of DT; the same instant is shown divided by 60 and as a raw
             ' multiple of DT.
-            rep.AddCell(rep.NumberToString(index * DT / 60, Costanti.nbDecTempi), 9, , TextAlignment.Center)
+            rep.AddCell(rep.NumberToString(index * DT / 60, My.Settings.nbDecTempi), 9, , TextAlignment.Center)
             rep.AddCell((index * DT).ToString(), 9, , TextAlignment.Center)
 
             ' Discharge outlasts the rainfall, so rows past the end of the rain series show
             ' zeros.
             If index <= PioggiaCalcolo.Count - 1 Then
-                rep.AddCell(rep.NumberToString(PioggiaCalcolo(index), Costanti.nbDecPiogge), 9, , TextAlignment.Center)
-                rep.AddCell(rep.NumberToString(PioggiaPersaCalcolo(index), Costanti.nbDecPiogge), 9, , TextAlignment.Center)
-                rep.AddCell(rep.NumberToString(PioggiaNettaCalcolo(index), Costanti.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(PioggiaCalcolo(index), My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(PioggiaPersaCalcolo(index), My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(PioggiaNettaCalcolo(index), My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
             Else
-                rep.AddCell(rep.NumberToString(0.0, Costanti.nbDecPiogge), 9, , TextAlignment.Center)
-                rep.AddCell(rep.NumberToString(0.0, Costanti.nbDecPiogge), 9, , TextAlignment.Center)
-                rep.AddCell(rep.NumberToString(0.0, Costanti.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(0.0, My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(0.0, My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
+                rep.AddCell(rep.NumberToString(0.0, My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
             End If
-            rep.AddCell(rep.NumberToString(Portata(index), Costanti.nbDecPortate), 9, , TextAlignment.Center)
+            rep.AddCell(rep.NumberToString(Portata(index), My.Settings.nbDecPortate), 9, , TextAlignment.Center)
         Next
         rep.AddTable()
         rep.AddSpace(2)
@@ -556,49 +556,49 @@ Public Class SCSCN
         'Parametri dell'idrogramma
         rep.AddParagraph("", StileTesto.subHeading)
         rep.CreateTable(3, 85, 0, 2, 2, 40, 40, 20)
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, Costanti.TableGrayLevel)
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, Costanti.TableGrayLevel)
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, Costanti.TableGrayLevel)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Center, True, My.Settings.TableGrayLevel)
         rep.EndTableHeader()
 
-        rep.AddCell(My.Resources.PeakDischarge, 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(QMax, Costanti.nbDecPortate), 9, , TextAlignment.Center)
+        rep.AddCell(My.Resources.PeakDischarge, 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(QMax, My.Settings.nbDecPortate), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
 
-        rep.AddCell(My.Resources.TimeToPeak, 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(TempoPicco, Costanti.nbDecTempi), 9, , TextAlignment.Center)
+        rep.AddCell(My.Resources.TimeToPeak, 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(TempoPicco, My.Settings.nbDecTempi), 9, , TextAlignment.Center)
         rep.AddCell(My.Resources.min, 9, , TextAlignment.Center)
 
-        rep.AddCell(My.Resources.TimeToPeak, 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
+        rep.AddCell(My.Resources.TimeToPeak, 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
         rep.AddCell(rep.NumberToString(TempoPicco * 60, 1), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
 
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(Durata, Costanti.nbDecTempi), 9, , TextAlignment.Center)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(Durata, My.Settings.nbDecTempi), 9, , TextAlignment.Center)
         rep.AddCell(My.Resources.min, 9, , TextAlignment.Center)
 
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(VolumeAfflusso / 1000, Costanti.nbDecVolumi), 9, , TextAlignment.Center)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(VolumeAfflusso / 1000, My.Settings.nbDecVolumi), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
 
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(VolumeDeflusso / 1000, Costanti.nbDecVolumi), 9, , TextAlignment.Center)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(VolumeDeflusso / 1000, My.Settings.nbDecVolumi), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
 
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(AltezzaAfflusso, Costanti.nbDecPiogge), 9, , TextAlignment.Center)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(AltezzaAfflusso, My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
         rep.AddCell(My.Resources.mm, 9, , TextAlignment.Center)
 
-        rep.AddCell(My.Resources.RunoffDepth, 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(AltezzaDeflusso, Costanti.nbDecPiogge), 9, , TextAlignment.Center)
+        rep.AddCell(My.Resources.RunoffDepth, 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(AltezzaDeflusso, My.Settings.nbDecPiogge), 9, , TextAlignment.Center)
         rep.AddCell(My.Resources.mm, 9, , TextAlignment.Center)
 
-        rep.AddCell(My.Resources.FluxCoeff, 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(CoeffDeflusso, Costanti.nbDecCoeffDeflusso), 9, , TextAlignment.Center)
+        rep.AddCell(My.Resources.FluxCoeff, 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(CoeffDeflusso, My.Settings.nbDecCoeffDeflusso), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
 
-        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , Costanti.TableGrayLevel)
-        rep.AddCell(rep.NumberToString(CoeffUdom, Costanti.nbDecCoeffUdometrico), 9, , TextAlignment.Center)
+        rep.AddCell("", 8, StileCarattere.Bold, TextAlignment.Right, , My.Settings.TableGrayLevel)
+        rep.AddCell(rep.NumberToString(CoeffUdom, My.Settings.nbDecCoeffUdometrico), 9, , TextAlignment.Center)
         rep.AddCell("", 9, , TextAlignment.Center)
         rep.AddTable()
         rep.AddSpace(2)
@@ -606,7 +606,7 @@ Public Class SCSCN
         ' The graph is drawn only when a hydrograph exists, since the calculation may have
         ' stopped on invalid data.
         If addGraph AndAlso IsIdrogrammaCalcolato Then
-            grafico = CreaGrafico(Costanti.LarghGraficoReport, Costanti.AltGraficoReport)
+            grafico = CreaGrafico(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
             DisegnaIdrogramma(grafico)
             rep.AddImage(grafico.GetGrafico(), Nome, 100)
         End If

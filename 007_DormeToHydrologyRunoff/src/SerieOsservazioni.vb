@@ -78,8 +78,8 @@ End Property
 
 Public ReadOnly Property IsSerieValida() As Boolean Implements ISerie.IsSerieValida
   Get
-      ' A series is valid only with at least ccg.minDimSerieDati values and a positive duration.
-      If (Dati.Count < ccg.minDimSerieDati) Then
+      ' A series is valid only with at least My.Settings.minDimSerieDati values and a positive duration.
+      If (Dati.Count < My.Settings.minDimSerieDati) Then
           Return False
       End If
       If (Durata <> Integer.MinValue AndAlso Durata > 0) Then Return True
@@ -182,21 +182,21 @@ Friend Sub LoadDefaultSettings()
   ' restored, not forced on.
   Dim tmp As Boolean = MainUndoRedo.AddToHistory
   MainUndoRedo.AddToHistory = False
-  _impGrafico.DisegnaTitoloGrafico = ccg.gr_stz_titolo_presente
-  _impGrafico.GrigliaXP = ccg.gr_stz_grigliaxP
-  _impGrafico.GrigliaXS = ccg.gr_stz_grigliaxS
-  _impGrafico.GrigliaYP = ccg.gr_stz_grigliayP
-  _impGrafico.GrigliaYS = ccg.gr_stz_grigliayS
-  _impGrafico.DisegnaLegenda = ccg.gr_stz_draw_legenda
-  _impGrafico.TitoloLegenda = ccg.gr_stz_legenda_titolo
-  _impGrafico.DisegnaTitoloLegenda = ccg.gr_stz_draw_titolo_legenda
-  _impGrafico.TitoloAsseX = ccg.gr_stz_titolo_assex
-  _impGrafico.TracciaTitoloX = ccg.gr_stz_titolo_presente_assex
-  _impGrafico.TracciaEtichetteX = ccg.gr_stz_etichette_presenti_assex
-  _impGrafico.TitoloAsseY = ccg.gr_stz_titolo_assey
-  _impGrafico.TracciaTitoloY = ccg.gr_stz_titolo_presente_assey
-  _impGrafico.TracciaEtichetteY = ccg.gr_stz_etichette_presenti_assey
-  _impGrafico.Serie1Label = ccg.gr_stz_serie1_label
+  _impGrafico.DisegnaTitoloGrafico = My.Settings.gr_stz_titolo_presente
+  _impGrafico.GrigliaXP = My.Settings.gr_stz_grigliaxP
+  _impGrafico.GrigliaXS = My.Settings.gr_stz_grigliaxS
+  _impGrafico.GrigliaYP = My.Settings.gr_stz_grigliayP
+  _impGrafico.GrigliaYS = My.Settings.gr_stz_grigliayS
+  _impGrafico.DisegnaLegenda = My.Settings.gr_stz_draw_legenda
+  _impGrafico.TitoloLegenda = My.Settings.gr_stz_legenda_titolo
+  _impGrafico.DisegnaTitoloLegenda = My.Settings.gr_stz_draw_titolo_legenda
+  _impGrafico.TitoloAsseX = My.Settings.gr_stz_titolo_assex
+  _impGrafico.TracciaTitoloX = My.Settings.gr_stz_titolo_presente_assex
+  _impGrafico.TracciaEtichetteX = My.Settings.gr_stz_etichette_presenti_assex
+  _impGrafico.TitoloAsseY = My.Settings.gr_stz_titolo_assey
+  _impGrafico.TracciaTitoloY = My.Settings.gr_stz_titolo_presente_assey
+  _impGrafico.TracciaEtichetteY = My.Settings.gr_stz_etichette_presenti_assey
+  _impGrafico.Serie1Label = My.Settings.gr_stz_serie1_label
   MainUndoRedo.AddToHistory = tmp
 End Sub
 

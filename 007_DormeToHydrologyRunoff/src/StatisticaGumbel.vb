@@ -228,25 +228,25 @@ Partial Public Class StatisticaGumbel
         ' Default chart settings are applied without recording undo entries.
         Dim uRef = MainUndoRedo.AddToHistory
         MainUndoRedo.AddToHistory = False
-        _impGrafico.DisegnaTitoloGrafico = ccg.gr_prb_titolo_presente
-        _impGrafico.GrigliaXP = ccg.gr_prb_grigliaxP
-        _impGrafico.GrigliaXS = ccg.gr_prb_grigliaxS
-        _impGrafico.GrigliaYP = ccg.gr_prb_grigliayP
-        _impGrafico.GrigliaYS = ccg.gr_prb_grigliayS
-        _impGrafico.DisegnaLegenda = ccg.gr_prb_draw_legenda
-        _impGrafico.TitoloLegenda = ccg.gr_prb_legenda_titolo
-        _impGrafico.DisegnaTitoloLegenda = ccg.gr_prb_draw_titolo_legenda
-        _impGrafico.TitoloAsseX = ccg.gr_prb_titolo_assex
-        _impGrafico.TracciaTitoloX = ccg.gr_prb_titolo_presente_assex
-        _impGrafico.TracciaEtichetteX = ccg.gr_prb_etichette_presenti_assex
-        _impGrafico.TitoloAsseY = ccg.gr_prb_titolo_assey
-        _impGrafico.TracciaTitoloY = ccg.gr_prb_titolo_presente_assey
-        _impGrafico.TracciaEtichetteY = ccg.gr_prb_etichette_presenti_assey
-        _impGrafico.TitoloAsseY2 = ccg.gr_prb_titolo_assey2
-        _impGrafico.TracciaTitoloY2 = ccg.gr_prb_titolo_presente_assey2
-        _impGrafico.TracciaEtichetteY2 = ccg.gr_prb_etichette_presenti_assey2
-        _impGrafico.Serie1Label = ccg.gr_prb_serie1_label
-        _impGrafico.Serie2Label = ccg.gr_prb_serie2_label
+        _impGrafico.DisegnaTitoloGrafico = My.Settings.gr_prb_titolo_presente
+        _impGrafico.GrigliaXP = My.Settings.gr_prb_grigliaxP
+        _impGrafico.GrigliaXS = My.Settings.gr_prb_grigliaxS
+        _impGrafico.GrigliaYP = My.Settings.gr_prb_grigliayP
+        _impGrafico.GrigliaYS = My.Settings.gr_prb_grigliayS
+        _impGrafico.DisegnaLegenda = My.Settings.gr_prb_draw_legenda
+        _impGrafico.TitoloLegenda = My.Settings.gr_prb_legenda_titolo
+        _impGrafico.DisegnaTitoloLegenda = My.Settings.gr_prb_draw_titolo_legenda
+        _impGrafico.TitoloAsseX = My.Settings.gr_prb_titolo_assex
+        _impGrafico.TracciaTitoloX = My.Settings.gr_prb_titolo_presente_assex
+        _impGrafico.TracciaEtichetteX = My.Settings.gr_prb_etichette_presenti_assex
+        _impGrafico.TitoloAsseY = My.Settings.gr_prb_titolo_assey
+        _impGrafico.TracciaTitoloY = My.Settings.gr_prb_titolo_presente_assey
+        _impGrafico.TracciaEtichetteY = My.Settings.gr_prb_etichette_presenti_assey
+        _impGrafico.TitoloAsseY2 = My.Settings.gr_prb_titolo_assey2
+        _impGrafico.TracciaTitoloY2 = My.Settings.gr_prb_titolo_presente_assey2
+        _impGrafico.TracciaEtichetteY2 = My.Settings.gr_prb_etichette_presenti_assey2
+        _impGrafico.Serie1Label = My.Settings.gr_prb_serie1_label
+        _impGrafico.Serie2Label = My.Settings.gr_prb_serie2_label
         MainUndoRedo.AddToHistory = uRef
     End Sub
     Public Sub Plot(g As Grafico) Implements IPlottable.Plot

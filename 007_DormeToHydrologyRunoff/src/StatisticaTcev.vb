@@ -300,25 +300,25 @@ Partial Public Class StatisticaTcev
 		' Filling in the chart settings must not create undo entries.
 		Dim prevAddToHistory As Boolean = MainUndoRedo.AddToHistory
 		MainUndoRedo.AddToHistory = False
-		Me._impGrafico.DisegnaTitoloGrafico = ManagerLanguage.Instance.gr_prb_titolo_presente
-		Me._impGrafico.GrigliaXP = ManagerLanguage.Instance.gr_prb_grigliaxP
-		Me._impGrafico.GrigliaXS = ManagerLanguage.Instance.gr_prb_grigliaxS
-		Me._impGrafico.GrigliaYP = ManagerLanguage.Instance.gr_prb_grigliayP
-		Me._impGrafico.GrigliaYS = ManagerLanguage.Instance.gr_prb_grigliayS
-		Me._impGrafico.DisegnaLegenda = ManagerLanguage.Instance.gr_prb_draw_legenda
-		Me._impGrafico.TitoloLegenda = ManagerLanguage.Instance.gr_prb_legenda_titolo
-		Me._impGrafico.DisegnaTitoloLegenda = ManagerLanguage.Instance.gr_prb_draw_titolo_legenda
-		Me._impGrafico.TitoloAsseX = ManagerLanguage.Instance.gr_prb_titolo_assex
-		Me._impGrafico.TracciaTitoloX = ManagerLanguage.Instance.gr_prb_titolo_presente_assex
-		Me._impGrafico.TracciaEtichetteX = ManagerLanguage.Instance.gr_prb_etichette_presenti_assex
-		Me._impGrafico.TitoloAsseY = ManagerLanguage.Instance.gr_prb_titolo_assey
-		Me._impGrafico.TracciaTitoloY = ManagerLanguage.Instance.gr_prb_titolo_presente_assey
-		Me._impGrafico.TracciaEtichetteY = ManagerLanguage.Instance.gr_prb_etichette_presenti_assey
-		Me._impGrafico.TitoloAsseY2 = ManagerLanguage.Instance.gr_prb_titolo_assey2
-		Me._impGrafico.TracciaTitoloY2 = ManagerLanguage.Instance.gr_prb_titolo_presente_assey2
-		Me._impGrafico.TracciaEtichetteY2 = ManagerLanguage.Instance.gr_prb_etichette_presenti_assey2
-		Me._impGrafico.Serie1Label = ManagerLanguage.Instance.gr_prb_serie1_label
-		Me._impGrafico.Serie2Label = ManagerLanguage.Instance.gr_prb_serie2_label
+		Me._impGrafico.DisegnaTitoloGrafico = My.Settings.gr_prb_titolo_presente
+		Me._impGrafico.GrigliaXP = My.Settings.gr_prb_grigliaxP
+		Me._impGrafico.GrigliaXS = My.Settings.gr_prb_grigliaxS
+		Me._impGrafico.GrigliaYP = My.Settings.gr_prb_grigliayP
+		Me._impGrafico.GrigliaYS = My.Settings.gr_prb_grigliayS
+		Me._impGrafico.DisegnaLegenda = My.Settings.gr_prb_draw_legenda
+		Me._impGrafico.TitoloLegenda = My.Settings.gr_prb_legenda_titolo
+		Me._impGrafico.DisegnaTitoloLegenda = My.Settings.gr_prb_draw_titolo_legenda
+		Me._impGrafico.TitoloAsseX = My.Settings.gr_prb_titolo_assex
+		Me._impGrafico.TracciaTitoloX = My.Settings.gr_prb_titolo_presente_assex
+		Me._impGrafico.TracciaEtichetteX = My.Settings.gr_prb_etichette_presenti_assex
+		Me._impGrafico.TitoloAsseY = My.Settings.gr_prb_titolo_assey
+		Me._impGrafico.TracciaTitoloY = My.Settings.gr_prb_titolo_presente_assey
+		Me._impGrafico.TracciaEtichetteY = My.Settings.gr_prb_etichette_presenti_assey
+		Me._impGrafico.TitoloAsseY2 = My.Settings.gr_prb_titolo_assey2
+		Me._impGrafico.TracciaTitoloY2 = My.Settings.gr_prb_titolo_presente_assey2
+		Me._impGrafico.TracciaEtichetteY2 = My.Settings.gr_prb_etichette_presenti_assey2
+		Me._impGrafico.Serie1Label = My.Settings.gr_prb_serie1_label
+		Me._impGrafico.Serie2Label = My.Settings.gr_prb_serie2_label
 		MainUndoRedo.AddToHistory = prevAddToHistory
 	End Sub
 	Public Sub Plot(g As Grafico) Implements IPlottable.Plot

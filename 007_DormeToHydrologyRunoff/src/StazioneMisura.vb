@@ -485,7 +485,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            rep.AddParagraph("Dati stazione di misura", StileTesto.Titolo_3, TextAlignment.Left)
 
            rep.CreateTable(1, 100, 1, 2, 4, 100)
-           rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell(Nome, 16, StileCarattere.Grassetto, TextAlignment.Center, False, My.Settings.TableGrayLevel, 1, 1)
            rep.AddTable()
            rep.AddSpace(2)
            If Descrizione Is Nothing OrElse Descrizione = String.Empty Then
@@ -559,7 +559,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
 
            For Each sr As SerieOsservazioni In _serieDati
                rep.CreateTable(2, 85, 0, 0, 5, 30, 70)
-               rep.AddCell("Numero " & (_serieDati.IndexOf(sr) + 1).ToString, 10, StileCarattere.Grassetto, TextAlignment.Right, True, proprieta.TableGrayLevel, 2, 1)
+               rep.AddCell("Numero " & (_serieDati.IndexOf(sr) + 1).ToString, 10, StileCarattere.Grassetto, TextAlignment.Right, True, My.Settings.TableGrayLevel, 2, 1)
                rep.EndTableHeader()
                rep.AddCell("Codice", 10, StileCarattere.Grassetto, TextAlignment.Right, False, 1, 1, 1)
                rep.AddCell(sr.Nome, 11, StileCarattere.normale, TextAlignment.Left, False, 1, 1, 1)
@@ -583,12 +583,12 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            Next
 
            rep.CreateTable(_serieDati.Count + 1, 85, 0, 2, 2, kj)
-           rep.AddCell("serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 2)
-           rep.AddCell("Elementi della serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, _serieDati.Count, 1)
+           rep.AddCell("serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+           rep.AddCell("Elementi della serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _serieDati.Count, 1)
 
            Dim s As SerieOsservazioni
            For Each s In _serieDati
-               rep.AddCell(TestoDurata(s.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+               rep.AddCell(TestoDurata(s.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            Next
            rep.EndTableHeader()
            Dim i As Integer
@@ -596,7 +596,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            ' Rows run to the longest series. With no series MaxDimensioneSerie is -1 and no rows
            ' are produced.
            For i = 0 To MaxDimensioneSerie - 1
-               rep.AddCell((i + 1).ToString, 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+               rep.AddCell((i + 1).ToString, 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
                For j = 0 To SerieDati.Count - 1
                    Dim k As String
                    ' Shorter series get blank cells once their data runs out. For example, row 16
@@ -620,10 +620,10 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
                kj(i) = (100 - kj(0)) / SerieDati.Count
            Next
            rep.CreateTable(_serieDati.Count + 1, 85, 0, 2, 2, kj)
-           rep.AddCell("Caratteri", 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 2)
-           rep.AddCell("Elementi della serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, _serieDati.Count, 1)
+           rep.AddCell("Caratteri", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 2)
+           rep.AddCell("Elementi della serie", 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, _serieDati.Count, 1)
            For Each s In _serieDati
-               rep.AddCell(TestoDurata(s.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+               rep.AddCell(TestoDurata(s.Durata), 8, StileCarattere.Grassetto, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            Next
            rep.EndTableHeader()
            Dim serieStatistiche As New List(Of Stat.Serie)
@@ -634,36 +634,36 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
                ser.StatisticheCampione()
                serieStatistiche.Add(ser)
            Next
-           rep.AddCell("Numero elementi", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Numero elementi", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.NumeroDati, 0), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Somma", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Somma", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.Somma, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Minimo", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Minimo", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.Min, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
 
-           rep.AddCell("Massimo", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Massimo", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.Max, 1), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Media", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Media", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.Media, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Varianza", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Varianza", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.Sqm, 2), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Coeff.ne Variazione", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Coeff.ne Variazione", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.CoeffVariazione, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
-           rep.AddCell("Coeff.ne Asimmetria", 8, StileCarattere.normale, TextAlignment.Center, True, proprieta.TableGrayLevel, 1, 1)
+           rep.AddCell("Coeff.ne Asimmetria", 8, StileCarattere.normale, TextAlignment.Center, True, My.Settings.TableGrayLevel, 1, 1)
            For Each serieStat As Stat.Serie In serieStatistiche
                rep.AddCell(rep.NumberToString(serieStat.CoeffAsimmetria, 3), 9, StileCarattere.normale, TextAlignment.Center, False, 1, 1, 1)
            Next
@@ -675,7 +675,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
                Dim dg As Grafico
 
                For Each k As ISerie In _serieDati
-                   dg = SerieOsservazioni.LoadDefaultChart(proprieta.LarghGraficoReport, proprieta.AltGraficoReport)
+                   dg = SerieOsservazioni.LoadDefaultChart(My.Settings.LarghGraficoReport, My.Settings.AltGraficoReport)
                    DirectCast(k, SerieOsservazioni).DisegnaSerie(dg)
                    rep.AddImage(dg.GetGrafico, Nome & " serie  " & k.Nome & " alla durata " & TestoDurata(k.Durata), 100)
                    ' A space is added after every graph except the last one.

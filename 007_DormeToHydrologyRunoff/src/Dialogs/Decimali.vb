@@ -28,25 +28,25 @@ Namespace Dialogs
 
         Select Case _tipo
             Case Enums.TipoCifreDecimali.AltezzaPioggia
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecPiogge
+                nm = My.Settings.nbDecPiogge
             Case Enums.TipoCifreDecimali.Tempo
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecTempi
+                nm = My.Settings.nbDecTempi
             Case Enums.TipoCifreDecimali.CurvaA
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecA
+                nm = My.Settings.nbDecA
             Case Enums.TipoCifreDecimali.CurvaN
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecN
+                nm = My.Settings.nbDecN
             Case Enums.TipoCifreDecimali.CurvaR
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecR
+                nm = My.Settings.nbDecR
             Case Enums.TipoCifreDecimali.Superficie
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecSuperfici
+                nm = My.Settings.nbDecSuperfici
             Case Enums.TipoCifreDecimali.Portata
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecPortate
+                nm = My.Settings.nbDecPortate
             Case Enums.TipoCifreDecimali.Volume
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecVolumi
+                nm = My.Settings.nbDecVolumi
             Case Enums.TipoCifreDecimali.CoefficienteDeflusso
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecCoeffDeflusso
+                nm = My.Settings.nbDecCoeffDeflusso
             Case Enums.TipoCifreDecimali.CoefficienteUdometrico
-                nm = STRINGHE_GLOBALIH_.ccg.nbDecCoeffUdometrico
+                nm = My.Settings.nbDecCoeffUdometrico
         End Select
     End Sub
 
@@ -62,30 +62,30 @@ Namespace Dialogs
     Private Sub OK_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OK_Button.Click
         Select Case _tipo
             Case Enums.TipoCifreDecimali.AltezzaPioggia
-                ccg.nbDecPiogge = nm
+                My.Settings.nbDecPiogge = nm
             Case Enums.TipoCifreDecimali.Tempo
-                ccg.nbDecTempi = nm
+                My.Settings.nbDecTempi = nm
             Case Enums.TipoCifreDecimali.CurvaA
-                ccg.nbDecA = nm
+                My.Settings.nbDecA = nm
             Case Enums.TipoCifreDecimali.CurvaN
-                ccg.nbDecN = nm
+                My.Settings.nbDecN = nm
             Case Enums.TipoCifreDecimali.CurvaR
-                ccg.nbDecR = nm
+                My.Settings.nbDecR = nm
             Case Enums.TipoCifreDecimali.Superficie
-                ccg.nbDecSuperfici = nm
+                My.Settings.nbDecSuperfici = nm
             Case Enums.TipoCifreDecimali.Portata
-                ccg.nbDecPortate = nm
+                My.Settings.nbDecPortate = nm
             Case Enums.TipoCifreDecimali.Volume
-                ccg.nbDecVolumi = nm
+                My.Settings.nbDecVolumi = nm
             Case Enums.TipoCifreDecimali.CoefficienteDeflusso
-                ccg.nbDecCoeffDeflusso = nm
+                My.Settings.nbDecCoeffDeflusso = nm
             Case Enums.TipoCifreDecimali.CoefficienteUdometrico
-                With ccg
+                With My.Settings
                     .nbDecCoeffUdometrico = nm
                 End With
         End Select
         ' Save runs even when the type matched no case above.
-        ccg.Save()
+        My.Settings.Save()
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub

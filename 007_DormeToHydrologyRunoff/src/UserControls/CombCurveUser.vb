@@ -93,8 +93,8 @@ Namespace UserControls
                 UpdateValuesControl(False)
                 TextBoxNome.Text = _curvasel.Nome
                 DescrUser1.Element = _curvasel
-                TextBoxA.Text = _curvasel.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
-                TextBoxN.Text = _curvasel.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                TextBoxA.Text = _curvasel.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
+                TextBoxN.Text = _curvasel.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
                 ' The combination is refreshed before the list is built, so the rows show its
                 ' current entries.
                 _curvasel.CalcolaCurvalaPioggia()
@@ -153,12 +153,12 @@ Namespace UserControls
             If risultato = Windows.Forms.DialogResult.OK Then
                 If sender Is DecAButton Then
                     ' A value that is not computed keeps its previous text; otherwise it is
-                    ' rewritten with the digit count now stored in ccg.
+                    ' rewritten with the digit count now stored in My.Settings.
                     If Double.IsNaN(_curvasel.a) Then Exit Sub
-                    TextBoxA.Text = _curvasel.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
+                    TextBoxA.Text = _curvasel.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
                 ElseIf sender Is DecNButton Then
                     If Double.IsNaN(_curvasel.n) Then Exit Sub
-                    TextBoxN.Text = _curvasel.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                    TextBoxN.Text = _curvasel.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
                 End If
             End If
         End Sub 'DecN_Click
@@ -227,11 +227,11 @@ Namespace UserControls
                 sub1 = New ListViewItem.ListViewSubItem(puntilista, puntoserie.Curva.NomeGenerico)
                 puntilista.SubItems.Add(sub1)
 
-                sub1 = New ListViewItem.ListViewSubItem(puntilista, puntoserie.Curva.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi))
+                sub1 = New ListViewItem.ListViewSubItem(puntilista, puntoserie.Curva.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi))
                 puntilista.SubItems.Add(sub1)
 
 
-                sub1 = New ListViewItem.ListViewSubItem(puntilista, puntoserie.Curva.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi))
+                sub1 = New ListViewItem.ListViewSubItem(puntilista, puntoserie.Curva.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi))
                 puntilista.SubItems.Add(sub1)
                 ListView1.Items.Add(puntilista)
             Next
@@ -341,7 +341,7 @@ Namespace UserControls
             _curvasel.SetImpostazioniGrafico()
             _formgraf.Dispose()
             CreateForm()
-            If ccg.MostraAvvisoRipristinoGrafico Then
+            If My.Settings.MostraAvvisoRipristinoGrafico Then
                 frmNotificaConferma = New ConfermaImpGrafico
                 frmNotificaConferma.ShowDialog(Me)
                 frmNotificaConferma.Dispose()
@@ -362,10 +362,10 @@ Namespace UserControls
         End Sub
         Private Sub _CalcolataCurvaPioggia(ByVal sender As Object, ByVal e As CurvaPioggiaCalcolataEventArgs)
             Me.ToolStripStatusLabel1.Image = My.Resources.beh
-            Me.ToolStripStatusLabel1.Text = "A = " & e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi) &
-                "; N=" & e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
-            Me.TextBoxA.Text = e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
-            Me.TextBoxN.Text = e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+            Me.ToolStripStatusLabel1.Text = "A = " & e.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi) &
+                "; N=" & e.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
+            Me.TextBoxA.Text = e.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
+            Me.TextBoxN.Text = e.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
             _changedcurva()
             _updateGraficoCurva()
         End Sub

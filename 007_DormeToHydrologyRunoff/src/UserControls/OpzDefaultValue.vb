@@ -23,7 +23,7 @@ Public Class OpzDefaultValue
     End Sub
 
     Private Sub setOpzioni()
-        With Program.OpzioniDefault
+        With My.Settings
         MomentiRadioButton.Checked = (.default_stimaEV1 = TipoStima.Moment)
         MVRadioButton.Checked = (.default_stimaEV1 = TipoStima.MaxVerosimility)
         ' The saved value is the list position, so it must be 0 to 4, and reordering the five
@@ -46,51 +46,51 @@ Public Class OpzDefaultValue
     ''' </summary>
     Private Sub MVRadioButton_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If (MomentiRadioButton.Checked) Then
-            Program.OpzioniDefault.default_stimaEV1 = TipoStima.Moment
+            My.Settings.default_stimaEV1 = TipoStima.Moment
         Else
-            Program.OpzioniDefault.default_stimaEV1 = TipoStima.MaxVerosimility
+            My.Settings.default_stimaEV1 = TipoStima.MaxVerosimility
         End If
-        Program.OpzioniDefault.Save()
+        My.Settings.Save()
     End Sub
 
   
     Private Sub TipoPluvComboBox_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_tipoPluviogramma = TipoPluvComboBox.SelectedIndex
-        Program.OpzioniDefault.Save()
+        My.Settings.default_tipoPluviogramma = TipoPluvComboBox.SelectedIndex
+        My.Settings.Save()
     End Sub
 
     Private Sub RNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_r_Chicago = Convert.ToDouble(RNumericUpDown.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.default_r_Chicago = Convert.ToDouble(RNumericUpDown.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub IntervalloNumericUpDown_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_intPluviogramma = Convert.ToInt32(IntervalloNumericUpDown.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.default_intPluviogramma = Convert.ToInt32(IntervalloNumericUpDown.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub NumericUpDownDt_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_Idr_dt = Convert.ToInt32(NumericUpDownDt.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.default_Idr_dt = Convert.ToInt32(NumericUpDownDt.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub NumericUpDownIA_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_SCS_Ia = Convert.ToDouble(NumericUpDownIA.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.default_SCS_Ia = Convert.ToDouble(NumericUpDownIA.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub NumericUpDownCN_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.default_SCS_CN = Convert.ToDouble(NumericUpDownCN.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.default_SCS_CN = Convert.ToDouble(NumericUpDownCN.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub NumericUpDownDimMinimaSerie_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        Program.OpzioniDefault.minDimSerieDati = Convert.ToInt32(NumericUpDownDimMinimaSerie.Value)
-        Program.OpzioniDefault.Save()
+        My.Settings.minDimSerieDati = Convert.ToInt32(NumericUpDownDimMinimaSerie.Value)
+        My.Settings.Save()
     End Sub
 
     Private Sub ResetButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ResetButton.Click
-        Program.OpzioniDefault.Reset()
+        My.Settings.Reset()
         ' Handlers are already attached here, so every control whose value changes saves the reset
         ' value again.
         setOpzioni()

@@ -59,8 +59,8 @@ Public Class PioggiaDirettaUser : Implements ICtrl
                 TextBoxNome.Text = .Nome
                 DescrUser1.Element = Curva
                 ' Un parametro non ancora scritto (NaN) lascia la casella vuota.
-                If Not Double.IsNaN(.a) Then TextBoxA.Text = .a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
-                If Not Double.IsNaN(.n) Then TextBoxN.Text = .n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                If Not Double.IsNaN(.a) Then TextBoxA.Text = .a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
+                If Not Double.IsNaN(.n) Then TextBoxN.Text = .n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
                 GraficoToolStripButton.Enabled = .CurvaCalcolata
                 .UndoReference.LinkToUndoMethod(.ImpostazioniGrafico)
             End With
@@ -98,7 +98,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
 
     Private Sub CurvaPioggiaCalcolata(ByVal sender As Object, ByVal e As CurvaPioggiaCalcolataEventArgs)
         ToolStripStatusLabel1.Image = My.Resources.Resources.be_MsgOk16
-        ToolStripStatusLabel1.Text = "Calcolati a= " & e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi) & " n=" & e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+        ToolStripStatusLabel1.Text = "Calcolati a= " & e.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi) & " n=" & e.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
         GraficoToolStripButton.Enabled = True
         ' Un grafico aperto viene ridisegnato con i nuovi parametri.
         If m_Form.Visible Then GraficoToolStripButton.PerformButtonClick()
@@ -148,9 +148,9 @@ Public Class PioggiaDirettaUser : Implements ICtrl
         d.ShowDialog(Me)
         If d.DialogResult = System.Windows.Forms.DialogResult.OK Then
             If sender Is DecAButton Then
-                If Not Double.IsNaN(Curva.a) Then TextBoxA.Text = Curva.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
+                If Not Double.IsNaN(Curva.a) Then TextBoxA.Text = Curva.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
             Else
-                If Not Double.IsNaN(Curva.n) Then TextBoxN.Text = Curva.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                If Not Double.IsNaN(Curva.n) Then TextBoxN.Text = Curva.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
             End If
         End If
         d.Dispose()
@@ -173,7 +173,7 @@ Public Class PioggiaDirettaUser : Implements ICtrl
         Curva.SetImpostazioniGrafico()
         m_Form.Dispose()
         InizializzaGrafico()
-        If ccg.MostraAvvisoRipristinoGrafico Then
+        If My.Settings.MostraAvvisoRipristinoGrafico Then
             Dim formConferma As New ConfermaImpGrafico
             formConferma.ShowDialog(Me)
             formConferma.Dispose()

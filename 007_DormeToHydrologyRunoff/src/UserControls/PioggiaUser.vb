@@ -68,8 +68,8 @@ Public Class PioggiaUser : Implements ICtrl
                 ' Stored a and n are shown only for a computed curve with no points. Otherwise the
                 ' curve recomputes its defaults.
                 If .CurvaCalcolata And .NumeroPunti = 0 Then
-                    TextBoxA.Text = .a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
-                    TextBoxN.Text = .n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                    TextBoxA.Text = .a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
+                    TextBoxN.Text = .n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
                 Else
                     .CalcolaCurva()
                 End If
@@ -127,10 +127,10 @@ Public Class PioggiaUser : Implements ICtrl
 
     Private Sub CurvaPioggiaCalcolata(ByVal sender As Object, ByVal e As CurvaPioggiaCalcolataEventArgs)
         ToolStripStatusLabel1.Image = My.Resources.Resources.be_MsgOk16
-        ToolStripStatusLabel1.Text = "Calcolati a= " & e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi) & " n=" & e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
-        TextBoxA.Text = e.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
-        TextBoxN.Text = e.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
-        TextBoxR.Text = e.r.ToString(Helper.StringaFormato(ccg.nbDecR), nfi)
+        ToolStripStatusLabel1.Text = "Calcolati a= " & e.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi) & " n=" & e.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
+        TextBoxA.Text = e.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
+        TextBoxN.Text = e.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
+        TextBoxR.Text = e.r.ToString(Helper.StringaFormato(My.Settings.nbDecR), nfi)
         AggiornaPulsanti()
         ' An open chart window is redrawn with the new coefficients, or hidden if the chart cannot
         ' be enabled.
@@ -187,12 +187,12 @@ Public Class PioggiaUser : Implements ICtrl
                 itertxt = Curva.PuntiCurva.IndexOf(n)
                 it = New ListViewItem(itertxt.ToString)
                 it.Tag = n
-                itt = New ListViewItem.ListViewSubItem(it, n.Durata.ToString(Helper.StringaFormato(ccg.nbDecTempi), nfi))
+                itt = New ListViewItem.ListViewSubItem(it, n.Durata.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), nfi))
                 it.SubItems.Add(itt)
                 ' Minutes are shown without decimals. For example, 0.25 h shows as "15".
                 itt = New ListViewItem.ListViewSubItem(it, (n.Durata * 60).ToString(Helper.StringaFormato(0), nfi))
                 it.SubItems.Add(itt)
-                itt = New ListViewItem.ListViewSubItem(it, n.Altezza.ToString(Helper.StringaFormato(ccg.nbDecPiogge), nfi))
+                itt = New ListViewItem.ListViewSubItem(it, n.Altezza.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), nfi))
                 it.SubItems.Add(itt)
                 Me.ListView1.Items.Add(it)
                 AggiornaPulsanti()
@@ -225,19 +225,19 @@ Public Class PioggiaUser : Implements ICtrl
             If sender Is DecPioggiaButton Then
                 q = Helper.ReadDataFromControl(TextBoxAltezza, nfi, ErrorProvider1)
                 If Not Double.IsNaN(q) Then
-                    TextBoxAltezza.Text = q.ToString(Helper.StringaFormato(ccg.nbDecPiogge), nfi)
+                    TextBoxAltezza.Text = q.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), nfi)
                 End If
             ElseIf sender Is DecAButton Then
                 If Not Double.IsNaN(Curva.a) Then
-                    TextBoxA.Text = Curva.a.ToString(Helper.StringaFormato(ccg.nbDecA), nfi)
+                    TextBoxA.Text = Curva.a.ToString(Helper.StringaFormato(My.Settings.nbDecA), nfi)
                 End If
             ElseIf sender Is DecNButton Then
                 If Not Double.IsNaN(Curva.n) Then
-                    TextBoxN.Text = Curva.n.ToString(Helper.StringaFormato(ccg.nbDecN), nfi)
+                    TextBoxN.Text = Curva.n.ToString(Helper.StringaFormato(My.Settings.nbDecN), nfi)
                 End If
             ElseIf sender Is DecRButton Then
                 If Not Double.IsNaN(Curva.r) Then
-                    TextBoxR.Text = Curva.r.ToString(Helper.StringaFormato(ccg.nbDecR), nfi)
+                    TextBoxR.Text = Curva.r.ToString(Helper.StringaFormato(My.Settings.nbDecR), nfi)
                 End If
             End If
         End If
@@ -408,7 +408,7 @@ Public Class PioggiaUser : Implements ICtrl
         Curva.SetImpostazioniGrafico()
         m_Form.Dispose()
         InizializzaGrafico()
-        If ccg.MostraAvvisoRipristinoGrafico Then
+        If My.Settings.MostraAvvisoRipristinoGrafico Then
             Dim formConferma As New ConfermaImpGrafico
             formConferma.ShowDialog(Me)
             formConferma.Dispose()

@@ -137,7 +137,7 @@ Namespace UserControls
 
         ' An undefined (NaN) duration shows as an empty box rather than "NaN".
         If Not Double.IsNaN(_pluv.Durata) Then
-            Me.txtDurata.Text = _pluv.Durata.ToString(Helper.StringaFormato(Settings.ccg.nbDecTempi), formatoNumeri)
+            Me.txtDurata.Text = _pluv.Durata.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), formatoNumeri)
         Else
             Me.txtDurata.Text = ""
         End If
@@ -344,14 +344,14 @@ Namespace UserControls
                 ' Each row spans one step: with Intervallo 10, row 3 runs from 20 / 60 = 0.33 to
                 ' 30 / 60 = 0.5.
                 valore = (i - 1) * pluv.Intervallo / 60
-                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri))
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), formatoNumeri))
                 item.SubItems.Add(subItem)
                 valore = i * pluv.Intervallo / 60
-                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri))
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), formatoNumeri))
                 item.SubItems.Add(subItem)
                 ' Rows are numbered from 1, while the rainfall array is indexed from 0.
                 valore = pluv.Pluviogramma(i - 1)
-                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri))
+                subItem = New ListViewItem.ListViewSubItem(item, valore.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), formatoNumeri))
                 item.SubItems.Add(subItem)
                 lvwPluviogramma.Items.Add(item)
             Next
@@ -361,7 +361,7 @@ Namespace UserControls
                 btnPluviogramma.PerformButtonClick()
             End If
             txtNumeroPunti.Text = _pluv.PuntiPluviogramma.ToString()
-            txtAltezzaTotale.Text = _pluv.AltezzaTotale.ToString(Helper.StringaFormato(j.ccg.nbDecPiogge), formatoNumeri)
+            txtAltezzaTotale.Text = _pluv.AltezzaTotale.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), formatoNumeri)
             lblStato.Image = My.Resources.beh
             lblStato.Text = k.aud(28019)
         End Sub
@@ -402,7 +402,7 @@ Namespace UserControls
                     If Not Double.IsNaN(durata) Then
                         ' Assigning the text raises TextChanged, so txtDurata_TextChanged recalculates the duration.
                         ' A NaN parse leaves the text untouched.
-                        txtDurata.Text = durata.ToString(Helper.StringaFormato(j.ccg.nbDecTempi), formatoNumeri)
+                        txtDurata.Text = durata.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), formatoNumeri)
                     End If
                 End If
                 dlg.Dispose()
@@ -435,7 +435,7 @@ Namespace UserControls
                 ' rain depth decimals; an unreadable value (NaN) leaves the text as typed.
                 Dim valore As Double = Helper.LeggiDouble(txtAltezzaTotale, formatoNumeri, ErrorProvider1)
                 If Not Double.IsNaN(valore) Then
-                    txtAltezzaTotale.Text = valore.ToString(Helper.StringaFormato(Globali.Opzioni.nbDecPiogge), formatoNumeri)
+                    txtAltezzaTotale.Text = valore.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), formatoNumeri)
                 End If
             End If
             dlgDecimali.Dispose()
@@ -543,7 +543,7 @@ Namespace UserControls
         _pluv.InizializzaImpostazioniGrafico()
         formPluviogramma.Dispose()
         SetGraph()
-        If Globali.Opzioni.MostraAvvisoRipristinoGrafico = True Then
+        If My.Settings.MostraAvvisoRipristinoGrafico = True Then
             Conf = New ConfermaImpGrafico
             Conf.ShowDialog(Me)
             Conf.Dispose()

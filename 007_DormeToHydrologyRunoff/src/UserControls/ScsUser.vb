@@ -152,12 +152,12 @@ Partial Public Class ScsUser
         End If
         ' NaN marks an unset value and is shown as an empty box.
         If Not Double.IsNaN(ScsCN.Area) Then
-            TextBoxArea.Text = ScsCN.Area.ToString(Helper.StringaFormato(LineeCertificazione.nbDecSuperfici), numFormatInfo)
+            TextBoxArea.Text = ScsCN.Area.ToString(Helper.StringaFormato(My.Settings.nbDecSuperfici), numFormatInfo)
         Else
             TextBoxArea.Text = ""
         End If
         If Not Double.IsNaN(ScsCN.Tlag) Then
-            TextBoxTlag.Text = ScsCN.Tlag.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
+            TextBoxTlag.Text = ScsCN.Tlag.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), numFormatInfo)
         Else
             TextBoxTlag.Text = ""
         End If
@@ -206,45 +206,45 @@ Partial Public Class ScsUser
                     row = New ListViewItem((r + 1).ToString())
                     ' The time column is r * DT / 60 and starts at zero on row 1. With DT = 15,
                     ' row 5 (r = 4) shows 1.
-                    Rigasub = New ListViewItem.ListViewSubItem(row, ((r * .DT) / 60).ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo))
+                    Rigasub = New ListViewItem.ListViewSubItem(row, ((r * .DT) / 60).ToString(Helper.StringaFormato(My.Settings.nbDecTempi), numFormatInfo))
                     row.SubItems.Add(Rigasub)
                     ' Portata can have more steps than PioggiaCalcolo. The later rows get zeros in
                     ' the three rain columns so every row has the same columns.
                     ' PioggiaPersaCalcolo and PioggiaNettaCalcolo must be at least as long as
                     ' PioggiaCalcolo.
                     If r <= .PioggiaCalcolo.Count - 1 Then
-                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaCalcolo(r).ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
-                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaPersaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaPersaCalcolo(r).ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
-                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaNettaCalcolo(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, .PioggiaNettaCalcolo(r).ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
                     Else
-                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
-                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
-                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))
+                        Rigasub = New ListViewItem.ListViewSubItem(row, 0.ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))
                         row.SubItems.Add(Rigasub)
                     End If
 
-                    Rigasub = New ListViewItem.ListViewSubItem(row, ((.Portata(r).ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo))))
+                    Rigasub = New ListViewItem.ListViewSubItem(row, ((.Portata(r).ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo))))
                     row.SubItems.Add(Rigasub)
 
                     ListViewIdrogramma.Items.Add(row)
                 Next r
                 ' The totals are read from ScsCN, while the rows above come from the sender.
-                TextBoxQMax.Text = ScsCN.QMax.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPortate), numFormatInfo)
-                TextBoxVolumeDeflusso.Text = ScsCN.VolumeDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
-                TextBoxCoeffUdom.Text = ScsCN.CoeffUdom.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffUdometrico), numFormatInfo)
-                TextBoxTempoPicco.Text = ScsCN.TempoPicco.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
-                TextBoxAltezzaAfflusso.Text = ScsCN.AltezzaAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
-                TextBoxCoeffDeflusso.Text = ScsCN.CoeffDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecCoeffDeflusso), numFormatInfo)
+                TextBoxQMax.Text = ScsCN.QMax.ToString(Helper.StringaFormato(My.Settings.nbDecPortate), numFormatInfo)
+                TextBoxVolumeDeflusso.Text = ScsCN.VolumeDeflusso.ToString(Helper.StringaFormato(My.Settings.nbDecVolumi), numFormatInfo)
+                TextBoxCoeffUdom.Text = ScsCN.CoeffUdom.ToString(Helper.StringaFormato(My.Settings.nbDecCoeffUdometrico), numFormatInfo)
+                TextBoxTempoPicco.Text = ScsCN.TempoPicco.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), numFormatInfo)
+                TextBoxAltezzaAfflusso.Text = ScsCN.AltezzaAfflusso.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), numFormatInfo)
+                TextBoxCoeffDeflusso.Text = ScsCN.CoeffDeflusso.ToString(Helper.StringaFormato(My.Settings.nbDecCoeffDeflusso), numFormatInfo)
                 ' The chart becomes available only once results exist.
                 GraficoToolStripButton.Enabled = True
-                TextBoxVolumeAfflusso.Text = ScsCN.VolumeAfflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecVolumi), numFormatInfo)
-                TextBoxDurata.Text = ScsCN.Durata.ToString(Helper.StringaFormato(LineeCertificazione.nbDecTempi), numFormatInfo)
-                TextBoxAltezzaDeflusso.Text = ScsCN.AltezzaDeflusso.ToString(Helper.StringaFormato(LineeCertificazione.nbDecPiogge), numFormatInfo)
+                TextBoxVolumeAfflusso.Text = ScsCN.VolumeAfflusso.ToString(Helper.StringaFormato(My.Settings.nbDecVolumi), numFormatInfo)
+                TextBoxDurata.Text = ScsCN.Durata.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), numFormatInfo)
+                TextBoxAltezzaDeflusso.Text = ScsCN.AltezzaDeflusso.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), numFormatInfo)
                 ' _formGrafico must already exist here. When the chart window is open, it is
                 ' redrawn with the new results.
                 If _formGrafico.Visible Then GraficoToolStripButton.PerformButtonClick()
@@ -375,7 +375,7 @@ none:
         If (risultato <> Windows.Forms.DialogResult.OK) Then Exit Sub
 
         ' After OK, the same field is read again and rewritten with the decimal count stored in
-        ' CommonClassManager.Stai for its category.
+        ' My.Settings for its category.
         If sender Is Me.DecAreaButton Then
 
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxArea, Me.numFormatInfo, Me.ErrorProvider1)
@@ -383,7 +383,7 @@ none:
             If Double.IsNaN(tu) Then Exit Sub
             ' numFormatInfo is used for both reading and writing, so the decimal separator stays
             ' consistent.
-            Me.TextBoxArea.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecSuperfici), Me.numFormatInfo)
+            Me.TextBoxArea.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecSuperfici), Me.numFormatInfo)
 
         ElseIf sender Is Me.DecTlagButton Then
 
@@ -391,7 +391,7 @@ none:
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxTlag, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.TextBoxTlag.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+            Me.TextBoxTlag.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), Me.numFormatInfo)
 
 
         ElseIf sender Is Me.DecQMaxButton Then
@@ -399,47 +399,47 @@ none:
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxQMax, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.TextBoxQMax.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPortate), Me.numFormatInfo)
+            Me.TextBoxQMax.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecPortate), Me.numFormatInfo)
 
         ElseIf sender Is Me.DecVolumeDeflussoButton Then
 
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxVolumeDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.TextBoxVolumeDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+            Me.TextBoxVolumeDeflusso.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecVolumi), Me.numFormatInfo)
         ElseIf sender Is Me.DecVolumeAfflussoButton Then
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxVolumeAfflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.TextBoxVolumeAfflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecVolumi), Me.numFormatInfo)
+            Me.TextBoxVolumeAfflusso.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecVolumi), Me.numFormatInfo)
 
         ElseIf sender Is Me.DecAltezzaDeflussoButton Then
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxAltezzaDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.TextBoxAltezzaDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+            Me.TextBoxAltezzaDeflusso.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), Me.numFormatInfo)
 
         ElseIf sender Is Me.DecAltezzaAfflussoButton Then
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxAltezzaAfflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.TextBoxAltezzaAfflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecPiogge), Me.numFormatInfo)
+            Me.TextBoxAltezzaAfflusso.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecPiogge), Me.numFormatInfo)
         ElseIf sender Is Me.DecCoeffDeflussoButton Then
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxCoeffDeflusso, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
-            Me.TextBoxCoeffDeflusso.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffDeflusso), Me.numFormatInfo)
+            Me.TextBoxCoeffDeflusso.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecCoeffDeflusso), Me.numFormatInfo)
         ElseIf sender Is Me.DecCoeffUdomButton Then
 
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxCoeffUdom, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.TextBoxCoeffUdom.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecCoeffUdometrico), Me.numFormatInfo)
+            Me.TextBoxCoeffUdom.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecCoeffUdometrico), Me.numFormatInfo)
         ElseIf sender Is Me.DecTempoPiccoButton Then
             Dim tu As Double = Helper.LeggiDouble(Me.TextBoxTempoPicco, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(tu) Then Exit Sub
 
-            Me.TextBoxTempoPicco.Text = tu.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+            Me.TextBoxTempoPicco.Text = tu.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), Me.numFormatInfo)
         ElseIf sender Is Me.DecDurataButton Then
 
             Dim f As Double = Helper.LeggiDouble(Me.TextBoxDurata, Me.numFormatInfo, Me.ErrorProvider1)
             If Double.IsNaN(f) Then Exit Sub
-            Me.TextBoxDurata.Text = f.ToString(Helper.StringaFormato(CommonClassManager.Stai.nbDecTempi), Me.numFormatInfo)
+            Me.TextBoxDurata.Text = f.ToString(Helper.StringaFormato(My.Settings.nbDecTempi), Me.numFormatInfo)
 
         End If
 
@@ -561,7 +561,7 @@ none:
 		_formGrafico.Dispose()
 		Me.InizializzaGrafico()
 		' The dialog shows after the reset is done, so it cannot cancel it.
-		If ModuloGlobale.Opzioni.MostraAvvisoRipristinoGrafico Then
+		If My.Settings.MostraAvvisoRipristinoGrafico Then
 			Dim frm As New ConfermaImpGrafico()
 			frm.ShowDialog(Me)
 			frm.Dispose()

@@ -333,7 +333,7 @@ Public Class SerieOsservUser
         formGraf.Dispose()
         InizializzaGrafico()
 
-        If Globali.ImpostazioniGenerali.MostraAvvisoRipristinoGrafico Then
+        If My.Settings.MostraAvvisoRipristinoGrafico Then
 
             Using conferma As New ConfermaImpGrafico
                 conferma.ShowDialog(Me)

@@ -56,12 +56,12 @@ Public Class StatTcev3User
     End Sub
 
     Private Sub AggiornaTextBox()
-        LsTextBox.Text = statTcev3.DatiDistribuzione.Ls.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
-        TsTextBox.Text = statTcev3.DatiDistribuzione.Ts.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
-        L1TextBox.Text = statTcev3.DatiDistribuzione.L1.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
-        T1TextBox.Text = statTcev3.DatiDistribuzione.T1.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
-        L2TextBox.Text = statTcev3.DatiDistribuzione.L2.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
-        T2TextBox.Text = statTcev3.DatiDistribuzione.T2.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
+        LsTextBox.Text = statTcev3.DatiDistribuzione.Ls.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
+        TsTextBox.Text = statTcev3.DatiDistribuzione.Ts.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
+        L1TextBox.Text = statTcev3.DatiDistribuzione.L1.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
+        T1TextBox.Text = statTcev3.DatiDistribuzione.T1.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
+        L2TextBox.Text = statTcev3.DatiDistribuzione.L2.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
+        T2TextBox.Text = statTcev3.DatiDistribuzione.T2.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
         PanelFormula.Refresh()
         GraficoToolStripButton.Enabled = statTcev3.IsCalcolato
         CalcoliToolStripButton.Enabled = statTcev3.IsCalcolato
@@ -102,7 +102,7 @@ Public Class StatTcev3User
         TipoElaborazioneLabel.Text = String.Concat("Modello dati massimi per ", statTcev3.Parent.TipoElaborazione)
         ' Assigning this text raises MediaTextBox_TextChanged, which writes the mean back to
         ' statTcev3. statTcev3 is already set at this point.
-        MediaTextBox.Text = statTcev3.DatiDistribuzione.Media.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
+        MediaTextBox.Text = statTcev3.DatiDistribuzione.Media.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
         LsTextBox.ReadOnly = False
         TsTextBox.ReadOnly = False
         L1TextBox.ReadOnly = False
@@ -193,14 +193,14 @@ Public Class StatTcev3User
                 Ls = d.RetLs
                 Ts = d.RetTs
                 L1 = d.RetL1
-                L1TextBox.Text = L1.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
+                L1TextBox.Text = L1.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
                 ' The dialog returns no mean, so the value currently typed in MediaTextBox is
                 ' used.
                 Media = Helper.LeggiDouble(MediaTextBox, nfi, ErrorProvider1)
-                LsTextBox.Text = Ls.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
+                LsTextBox.Text = Ls.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
                 ' The last argument is True here and False on manual confirm.
                 Me.statTcev3.SetLiv3(Ls, Ts, L1, Media, "Zona: " & d.RetZonaNome & " - SottoZona: " & d.RetSottozonaNome & " - Durata: " & d.RetDescrDurata, True)
-                TsTextBox.Text = Ts.ToString(Helper.StringaFormato(Configurazione.nbDecParProbab), nfi)
+                TsTextBox.Text = Ts.ToString(Helper.StringaFormato(My.Settings.nbDecParProbab), nfi)
                 LabelDescrParametri.Text = statTcev3.DescrReg
             End If
             d.Dispose()
@@ -235,7 +235,7 @@ Public Class StatTcev3User
         formGrafico.Dispose()
         InizializzaGrafico()
         Dim dialogo As ConfermaImpGrafico
-        If Configurazione.MostraAvvisoRipristinoGrafico Then
+        If My.Settings.MostraAvvisoRipristinoGrafico Then
             dialogo = New ConfermaImpGrafico
             dialogo.ShowDialog(Me)
             dialogo.Dispose()

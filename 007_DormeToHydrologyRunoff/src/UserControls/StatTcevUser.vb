@@ -116,12 +116,12 @@ Namespace UserControls
 
             ' All six parameters use the same number of decimals and _nfi, matching the text
             ' written by SelRegToolStripButton_Click.
-            LsTextBox.Text = _stat.DatiDistribuzione.Ls.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-            TsTextBox.Text = _stat.DatiDistribuzione.Ts.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-            L1TextBox.Text = _stat.DatiDistribuzione.L1.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-            T1TextBox.Text = _stat.DatiDistribuzione.T1.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-            L2TextBox.Text = _stat.DatiDistribuzione.L2.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-            T2TextBox.Text = _stat.DatiDistribuzione.T2.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
+            LsTextBox.Text = _stat.DatiDistribuzione.Ls.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+            TsTextBox.Text = _stat.DatiDistribuzione.Ts.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+            L1TextBox.Text = _stat.DatiDistribuzione.L1.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+            T1TextBox.Text = _stat.DatiDistribuzione.T1.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+            L2TextBox.Text = _stat.DatiDistribuzione.L2.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+            T2TextBox.Text = _stat.DatiDistribuzione.T2.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
             ' Refresh repaints the formula from _calc after each data change.
             PanelFormula.Refresh()
 
@@ -253,8 +253,8 @@ Namespace UserControls
                 If dg.DialogResult = DialogResult.OK Then
                     ls = dg.RetLs
                     ts = dg.RetTs
-                    LsTextBox.Text = ls.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
-                    TsTextBox.Text = ts.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
+                    LsTextBox.Text = ls.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
+                    TsTextBox.Text = ts.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
                     ' The progress tab comes first, as for a recalculation.
                     TabControl1.SelectedTab = TabPage2
 
@@ -262,7 +262,7 @@ Namespace UserControls
                         _stat.SetLiv1(ls, ts, "Ls=" & dg.RetZonaNome & " Ts=" & dg.RetDescrDurata, True)
                     ElseIf _stat.Tipo = TipoStimaTcev.Livello_2 Then
                         Dim l1 As Double = dg.RetL1
-                        L1TextBox.Text = l1.ToString(Common.Helper.StringaFormato(j.ccg.nbDecParProbab), _nfi)
+                        L1TextBox.Text = l1.ToString(Common.Helper.StringaFormato(My.Settings.nbDecParProbab), _nfi)
                         _stat.SetLiv2(ls, ts, l1, "Ls=" & dg.RetZonaNome & "" & dg.RetSottozonaNome & " Ts=" & dg.RetDescrDurata, True)
                     End If
 
@@ -295,7 +295,7 @@ Namespace UserControls
             _stat.SetImpostazioniGrafico()
             _formGrafico.Dispose()
             CreaGrafico()
-            If j.ccg.MostraAvvisoRipristinoGrafico Then
+            If My.Settings.MostraAvvisoRipristinoGrafico Then
                 Dim f As New ConfermaImpGrafico
                 f.ShowDialog(Me)
                 f.Dispose()
