@@ -1,5 +1,5 @@
 ''' <summary>
-''' Richiesta delle credenziali dell'utente per il servizio di attivazione e per quello delle stazioni (003).
+''' Richiesta delle credenziali dell'utente per il servizio di attivazione e per quello delle stazioni (AlroNix.HydroService).
 ''' </summary>
 Public Class Credenziali
 

@@ -1,7 +1,7 @@
 Namespace Enums
 
     ''' <summary>
-    ''' Tipo dell'oggetto (BaseObject.TipoOggetto). I nomi usati dal programma (006) sono alias
+    ''' Tipo dell'oggetto (BaseObject.TipoOggetto). I nomi usati dal programma (DormeTo.Hydrology.RunoffLab) sono alias
     ''' con lo stesso valore.
     ''' </summary>
     Public Enum TipoOggetto

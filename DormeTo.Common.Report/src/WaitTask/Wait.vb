@@ -3,7 +3,7 @@ Imports System.Threading
 Namespace Global.AlroNix.Common.WaitTask
 
   ''' <summary>
-  ''' Finestra di attesa su un thread proprio (stazioni di 003, rapporti), così resta visibile mentre il thread chiamante è
+  ''' Finestra di attesa su un thread proprio (stazioni di AlroNix.HydroService, rapporti), così resta visibile mentre il thread chiamante è
   ''' occupato. ShowWait la apre e restituisce il thread; HideWait la chiude.
   ''' </summary>
   Public NotInheritable Class Wait
