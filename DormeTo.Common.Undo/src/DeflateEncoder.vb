@@ -239,8 +239,7 @@ Partial Friend NotInheritable Class DeflateEncoder
 
         Friend Sub CountFrequencies(ByVal block As SymbolBuffer, ByRef litFreq() As Integer, ByRef distFreq() As Integer, ByRef extraBits As Integer)
 
-            Dim lit() As Integer = New Integer(285) {}
-            litFreq = lit
+            litFreq = New Integer(285) {}
             distFreq = New Integer(29) {}
             extraBits = 0
 
@@ -356,12 +355,11 @@ Partial Friend NotInheritable Class DeflateEncoder
                 Call mWriter.WriteBits(0, 2)
                 Call mWriter.AlignToByte()
 
-                Dim len As Integer = count
                 ' NLEN is the ones' complement of LEN in 16 bits. For example, count 5 gives
                 ' 65530.
                 Dim nlen As Integer = (Not count) And 65535
 
-                Call mWriter.WriteBits(len, 16)
+                Call mWriter.WriteBits(count, 16)
                 Call mWriter.WriteBits(nlen, 16)
                 Call mWriter.AlignToByte()
 
@@ -575,11 +573,9 @@ Partial Friend NotInheritable Class DeflateEncoder
                 blCount -= 1
             End While
 
-            Dim bl_count As Integer = blCount - 4
-
             ' 14 bits for the three counts (5 + 5 + 4), 3 bits per code-length code sent, then the
             ' coded run symbols and their extra bits.
-            Return 14 + (bl_count + 4) * 3 + blBits + extraBits
+            Return 14 + blCount * 3 + blBits + extraBits
 
         End Function
 
