@@ -87,26 +87,26 @@ Public Class Report
     Private Function InsertImage(img As System.Drawing.Image, perc As Integer, alignment As TextAlignment) As Image
         Dim png As New MemoryStream()
         img.Save(png, ImageFormat.Png)
-        Dim jpg As Image = Image.GetInstance(png.ToArray())
-        Dim tmp As Single = jpg.Width
+        Dim immagine As Image = Image.GetInstance(png.ToArray())
+        Dim tmp As Single = immagine.Width
         ' The target width is perc percent of a 21 cm page less both margins. The division is
         ' floating, so perc 50 gives 0.5, not 0. With 2 cm margins and perc 50 the image ends
         ' up 8.5 cm wide, whatever its pixel size.
         Dim tabWidth As Single = perc / 100.0 * (Helper.ConvertCmInPoint(21) - Helper.ConvertCmInPoint(PageSetup.MarginLeft) - Helper.ConvertCmInPoint(PageSetup.MarginRight))
-        jpg.ScalePercent(tabWidth / tmp * 100)
+        immagine.ScalePercent(tabWidth / tmp * 100)
         Select Case alignment
             Case TextAlignment.Left
-                jpg.Alignment = Element.ALIGN_LEFT
+                immagine.Alignment = Element.ALIGN_LEFT
             Case TextAlignment.Right
-                jpg.Alignment = Element.ALIGN_RIGHT
+                immagine.Alignment = Element.ALIGN_RIGHT
             Case TextAlignment.Center
-                jpg.Alignment = Element.ALIGN_CENTER
+                immagine.Alignment = Element.ALIGN_CENTER
             Case Else
-                jpg.Alignment = Element.ALIGN_CENTER
+                immagine.Alignment = Element.ALIGN_CENTER
         End Select
 
 
-        Return jpg
+        Return immagine
     End Function
 
 
