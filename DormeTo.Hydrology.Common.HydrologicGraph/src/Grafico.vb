@@ -648,9 +648,9 @@ Public Class Grafico
     End Sub
 
     Private Sub recupera_maxy_serie(ByVal Ay As Asse)
-        Dim maxval As Asse = Me._asseY
+        Dim altroAsse As Asse = Me._asseY
         ' Targets the other Y axis from the one that changed.
-        If Ay Is maxval Then maxval = Me._asseY2
+        If Ay Is altroAsse Then altroAsse = Me._asseY2
         Dim scala As Enums.ScalaAsse = Ay.Scala
         Select Case scala
             Case Enums.ScalaAsse.Gumbel
@@ -659,11 +659,11 @@ Public Class Grafico
                 ' restored rather than forced to True.
                 Dim oldState As Boolean = MainUndoRedo.AddToHistory
                 MainUndoRedo.AddToHistory = False
-                If Ay.MinValue <> maxval.MinValue Then
-                    maxval.SetMin(Ay.MinValue)
+                If Ay.MinValue <> altroAsse.MinValue Then
+                    altroAsse.SetMin(Ay.MinValue)
                 End If
-                If Ay.MaxValue <> maxval.MaxValue Then
-                    maxval.SetMax(Ay.MaxValue)
+                If Ay.MaxValue <> altroAsse.MaxValue Then
+                    altroAsse.SetMax(Ay.MaxValue)
                 End If
                 MainUndoRedo.AddToHistory = oldState
         End Select
