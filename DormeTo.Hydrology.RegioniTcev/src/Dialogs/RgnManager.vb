@@ -94,7 +94,7 @@ Namespace Dialogs
             Next
         End Sub
 
-        Private Sub UpDateSelectedInMIO(ByVal zona As Zona)
+        Private Sub SelezionaZona(ByVal zona As Zona)
             For Each li As ListViewItem In Me.ZoneListView.Items
                 If CType(li.Tag, Zona) Is zona Then
                     ' Focus the list so the restored selection is visible.
@@ -131,7 +131,7 @@ Namespace Dialogs
             ' Rebuild the list because the edit may have changed the name. The items are
             ' recreated, so the edited zone is found again by reference.
             UpDateListView()
-            UpDateSelectedInMIO(zona)
+            SelezionaZona(zona)
         End Sub
 
         Private Sub m_SetEnable()
