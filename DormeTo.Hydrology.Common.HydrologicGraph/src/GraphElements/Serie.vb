@@ -640,21 +640,16 @@ Public Class Serie
     Private Sub DisegnaLinee(ByVal f As Graphics)
         Dim punto2 As Punto
         Dim x1, y1, x2, y2 As Single
-        ' n points give n - 1 segments. Zero or one point draws nothing.
-        For i As Integer = 0 To _datiSerie.Count - 2
-            Dim punto1 As Punto = _datiSerie(i)
-            punto2 = _datiSerie(i + 1)
-            ClipSegmento(punto1, punto2, x1, y1, x2, y2)
-            If _graphContext IsNot Nothing AndAlso _graphContext.IsSelected(Me) Then
-                Using penna As New Pen(System.Drawing.Color.Red, 1.0F)
-                    f.DrawLine(penna, x1, y1, x2, y2)
-                End Using
-            Else
-                Using penna As New Pen(_colPrimoPiano, _spessoreLinea)
-                    f.DrawLine(penna, x1, y1, x2, y2)
-                End Using
-            End If
-        Next
+        ' A selected series is drawn in red. One pen serves every segment.
+        Using penna As Pen = If(_graphContext IsNot Nothing AndAlso _graphContext.IsSelected(Me), New Pen(System.Drawing.Color.Red, 1.0F), New Pen(_colPrimoPiano, _spessoreLinea))
+            ' n points give n - 1 segments. Zero or one point draws nothing.
+            For i As Integer = 0 To _datiSerie.Count - 2
+                Dim punto1 As Punto = _datiSerie(i)
+                punto2 = _datiSerie(i + 1)
+                ClipSegmento(punto1, punto2, x1, y1, x2, y2)
+                f.DrawLine(penna, x1, y1, x2, y2)
+            Next
+        End Using
     End Sub
 
     ''' <summary>
