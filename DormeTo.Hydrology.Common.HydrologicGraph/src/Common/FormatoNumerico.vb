@@ -120,10 +120,7 @@ Public Class FormatoNumerico
     Public Function GetFormatoNoExp(ByVal n As Double) As String
         Select Case _Formato
             Case FormatoNumero.Grado
-                Dim gradi As Double = Math.Floor(n)
-                Dim con1 As Double = Math.Round((n - gradi) * 60.0R)
-                If con1 >= 60.0R Then gradi += 1.0R : con1 = 0.0R
-                Return gradi.ToString & StringLookup.GetString(413) & con1.ToString(StringLookup.GetString(415))
+                Return GetFormato(n)
 
             Case Else
                 Return n.ToString(_GetFormatNoExp, _Provider)
