@@ -254,16 +254,7 @@ Public Class ModelloTests
         Try
             Dim rep As New Report(path, Orientamento.Portrait, "Gumbel", True)
             c.GenerateReport(rep, True, True, True, True)
-            ' Close chiede se aprire il file: il timer chiude la finestra di domanda.
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            rep.Close()
-            t.Dispose()
+            ChiudiReport(rep)
             Assert.True(New FileInfo(path).Length > 1000)
         Finally
             File.Delete(path)
@@ -280,19 +271,26 @@ Public Class ModelloTests
         Try
             Dim rep As New Report(path, Orientamento.Portrait, "Pluviogramma", True)
             p.GenerateReport(rep, True, True, False, True)
-            Dim t As New Timer With {.Interval = 200}
-            AddHandler t.Tick, Sub()
-                                   For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-                                       f.Close()
-                                   Next
-                               End Sub
-            t.Start()
-            rep.Close()
-            t.Dispose()
+            ChiudiReport(rep)
             Assert.True(New FileInfo(path).Length > 0)
         Finally
             File.Delete(path)
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Close chiede se aprire il file: il timer chiude la finestra di domanda.
+    ''' </summary>
+    Private Shared Sub ChiudiReport(rep As Report)
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub()
+                               For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   f.Close()
+                               Next
+                           End Sub
+        t.Start()
+        rep.Close()
+        t.Dispose()
     End Sub
 #End Region
 
