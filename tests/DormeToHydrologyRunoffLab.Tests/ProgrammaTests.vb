@@ -141,7 +141,9 @@ Public Class ProgrammaTests
         Seleziona(p)
         _main.SaveToolStripButton.PerformClick()
         Assert.True(p.Saved)
-        _nav.MyWorkArea.ChiudiProgetto(p)
+        Using New Risponditore(Nothing, DialogResult.Cancel)
+            _nav.MyWorkArea.ChiudiProgetto(p)
+        End Using
         Assert.Empty(Progetti)
 
         ' Riaperto come dalla riga di comando del programma, in un processo che parte dalla cartella
@@ -175,7 +177,11 @@ Public Class ProgrammaTests
         End Using
         Assert.Single(Progetti)
         p.Saved = True
-        _nav.ToolStripButtonChiudiProgetto.PerformClick()
+        ' Un progetto salvato si chiude senza domanda: se una domanda arriva lo stesso, Annulla
+        ' lo lascia aperto e il test fallisce invece di restare in attesa.
+        Using New Risponditore(Nothing, DialogResult.Cancel)
+            _nav.ToolStripButtonChiudiProgetto.PerformClick()
+        End Using
         Assert.Empty(Progetti)
         Assert.Empty(_nav.MainNode.Nodes)
     End Sub
@@ -186,14 +192,18 @@ Public Class ProgrammaTests
         Dim p As Project = _nav.MyWorkArea.AddProgetto()
         Seleziona(p)
         p.Saved = True
-        _main.ChiudiToolStripMenuItem.PerformClick()
+        Using New Risponditore(Nothing, DialogResult.Cancel)
+            _main.ChiudiToolStripMenuItem.PerformClick()
+        End Using
         Assert.Same(_nav.MainNode, _nav.TreeViewNav.SelectedNode)
         Assert.IsType(Of UserWorkArea)(_main.MainPanel.Controls(0))
         Assert.Equal("1 Progetto aperto", _main.ToolStripStatusLabel.Text)
         ' Anche con un elemento del progetto selezionato, dal pulsante dell'albero.
         Seleziona(a.StazioniMisura(0))
         a.Saved = True
-        _nav.ToolStripButtonChiudiProgetto.PerformClick()
+        Using New Risponditore(Nothing, DialogResult.Cancel)
+            _nav.ToolStripButtonChiudiProgetto.PerformClick()
+        End Using
         Assert.Same(_nav.MainNode, _nav.TreeViewNav.SelectedNode)
         Assert.Equal("0 Progetti aperti", _main.ToolStripStatusLabel.Text)
         Assert.False(_main.SaveToolStripButton.Enabled)
