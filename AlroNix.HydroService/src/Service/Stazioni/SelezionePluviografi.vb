@@ -56,6 +56,8 @@ Public Class SelezionePluviografi : Inherits List(Of Pluviografo)
                 Using stream As Stream = File.Open(dlgHandle.FileName, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
 
                     Dim formatter As New BinaryFormatter()
+                    ' Only the types of a station data file are read; any other type is refused.
+                    formatter.Binder = New SelezioneSerializationBinder()
                     Try
                         Open = DirectCast(formatter.Deserialize(stream), SelezionePluviografi)
                     Catch ex As Exception
@@ -70,5 +72,30 @@ Public Class SelezionePluviografi : Inherits List(Of Pluviografo)
 
     End Function
 
+End Class
+
+''' <summary>
+''' Resolves the types that a station data file holds (the selection, its stations, series,
+''' values and TCEV parameters, and the lists and dates that keep them), whatever version of
+''' this assembly wrote them. Any other type stops the reading.
+''' </summary>
+Friend Class SelezioneSerializationBinder
+    Inherits System.Runtime.Serialization.SerializationBinder
+
+    Private Shared ReadOnly TipiAmmessi As Type() = {GetType(SelezionePluviografi), GetType(Pluviografo), GetType(Serie), GetType(Dato), GetType(DatiTCEV), GetType(List(Of Pluviografo)), GetType(List(Of Serie)), GetType(List(Of Dato)), GetType(Nullable(Of Date))}
+
+    Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+        Dim tipo As Type = Type.GetType(typeName & ", " & assemblyName, AddressOf RisolviAssembly, Nothing, False)
+        If Array.IndexOf(TipiAmmessi, tipo) < 0 Then
+            Throw New System.Runtime.Serialization.SerializationException(typeName)
+        End If
+        Return tipo
+    End Function
+
+    Private Function RisolviAssembly(ByVal nome As System.Reflection.AssemblyName) As System.Reflection.Assembly
+        Dim questo As System.Reflection.Assembly = GetType(SelezionePluviografi).Assembly
+        If nome.Name = questo.GetName.Name Then Return questo
+        Return System.Reflection.Assembly.Load(nome)
+    End Function
 End Class
 End Namespace
