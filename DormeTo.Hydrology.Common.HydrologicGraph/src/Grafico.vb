@@ -1165,14 +1165,17 @@ Public Class Grafico
                 ' which is released once the file is created.
                 metaFile = New Metafile(.FileName, hdc)
                 gg.ReleaseHdc(hdc)
+                gg.Dispose()
 
                 m_graph = Graphics.FromImage(metaFile)
 
                 m_graph.PageUnit = GraphicsUnit.Pixel
                 Me.DisegnaAssiCartesiani(m_graph)
 
-                metaFile.Dispose()
+                ' The recording Graphics is closed first, so the metafile is complete when it is
+                ' released.
                 m_graph.Dispose()
+                metaFile.Dispose()
                 metaFile = Nothing
             End If
         End With

@@ -109,4 +109,34 @@ Public Class EditorTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub UsrAsseFollowsEachAxisItIsGiven()
+        Dim gumbel = GraficoTests.NuovoGrafico(Enums.TipoGrafico.Gumbel)
+        Dim u As New UsrAsse With {.AsseGrafico = gumbel.AsseY2}
+        Using Ospita(u)
+            u.CheckBoxTickP.Checked = False
+            u.CheckBoxTickP.Checked = True
+            Assert.False(u.CheckBoxTickS.Enabled)
+            u.AsseGrafico = gumbel.AsseY
+            Assert.True(u.ComboBoxMin.Enabled)
+            u.AsseGrafico = GraficoTests.NuovoGrafico(Enums.TipoGrafico.Lineare).AsseY
+            Assert.True(u.TextBoxTickP.Enabled)
+            Assert.True(u.TextBoxTickS.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UsrGraficoListsOnlyTheCurrentChartsAxes()
+        Dim u As New UsrGrafico
+        Using Ospita(u)
+            ' No chart yet: the legend button does nothing.
+            u.LegendButton.PerformClick()
+            u.DatiGrafico = GraficoTests.NuovoGrafico(Enums.TipoGrafico.Lineare)
+            Dim g = GraficoTests.NuovoGrafico(Enums.TipoGrafico.Lineare)
+            u.DatiGrafico = g
+            Assert.Equal(2, u.AxisComboBox.Items.Count)
+            Assert.Same(g.AsseX, u.AxisComboBox.Items(0))
+        End Using
+    End Sub
+
 End Class

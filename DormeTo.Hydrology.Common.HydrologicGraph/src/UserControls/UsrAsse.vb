@@ -77,6 +77,7 @@ Public Class UsrAsse
         Dim numero As Integer
         With Me.ComboBoxMin.Items
             .Clear()
+            Me.ComboBoxMin.Enabled = True
             With Me.ComboBoxMax.Items
                 .Clear()
                 Select Case _Asse.Scala
@@ -158,6 +159,8 @@ Public Class UsrAsse
                         Me.TextBoxMin.Visible = True
                         Me.ComboBoxMax.Visible = False
                         Me.TextBoxMax.Visible = True
+                        Me.TextBoxTickP.Enabled = True
+                        Me.TextBoxTickS.Enabled = True
                         ' Linear values are shown with the axis's own decimal count and culture,
                         ' so they parse back with the same provider.
                         Me.TextBoxMin.Text = _Asse.MinValue.ToString(FormatoNumerico.PadWithZeros(_Asse.FormatoNumAsse.NumDecimali), _Asse.FormatoNumAsse.Provider)
@@ -250,8 +253,9 @@ Public Class UsrAsse
             ' keeping it in step with the axis.
             CheckBoxTickS.Checked = _Asse.TickSPresenti
 
-            ' Secondary ticks are only editable while primary ticks are shown.
-            CheckBoxTickS.Enabled = CheckBoxTickP.Checked
+            ' Secondary ticks are only editable while primary ticks are shown, and never on a
+            ' Gumbel y2 axis.
+            CheckBoxTickS.Enabled = CheckBoxTickP.Checked AndAlso Not (_Asse.Scala = ScalaAsse.Gumbel AndAlso _Asse.TipoAsse = Enums.Asse.Assey2)
         End If
         ButtonColoreTickP.Enabled = CheckBoxTickP.Checked
 

@@ -44,6 +44,7 @@ Public Class UsrGrafico
             ColorCheckBox.Checked = _datiGrafico.TipoStampa = ModoStampa.Colore
             SeriesListBox.DataSource = _datiGrafico.ElencoSerie
             SeriesListBox.DisplayMember = "NomeSerie"
+            AxisComboBox.Items.Clear()
             AxisComboBox.Items.Add(_datiGrafico.AsseX)
             AxisComboBox.Items.Add(_datiGrafico.AsseY)
             ' The second Y axis is listed only when it has been set up, so the list holds two or
@@ -224,6 +225,7 @@ Public Class UsrGrafico
     End Sub
 
     Private Sub ButtonLegendaClick(ByVal sender As Object, ByVal e As EventArgs) Handles LegendButton.Click
+        If _datiGrafico Is Nothing Then Exit Sub
         Dim form As New FormContainer(_datiGrafico.LegendaGrafico)
 
         form.ShowDialog(Me)
