@@ -61,7 +61,7 @@ Public Class StazioneMisura : Inherits BaseObject : Implements IStazioneMisura
            Set(ByVal value As String)
 
                If ModifiedData IsNot Nothing AndAlso MainUndoRedo.PropertyCompare(_bacino, value) = False Then
-                   ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs("Modificato bacino " & NomeCompleto, ChangeType.Properties, TestoCodiceStazione))
+                   ModifiedData.Invoke(Me, New UndoEventArgs.ModifiedEventArgs("Modificato bacino " & NomeCompleto, ChangeType.Properties, TestoBacino))
                End If
 
                _bacino = value

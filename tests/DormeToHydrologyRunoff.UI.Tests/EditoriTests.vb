@@ -220,6 +220,18 @@ Public Class EditoriTests
     End Sub
 
     <Fact>
+    Public Sub PioggiaUser_SenzaCurva_IlPuntoAggiuntoSiVedeInTabella()
+        Dim pu As New PioggiaUser
+        Using f = Ospita(pu)
+            pu.DurataNumericUpDown.Value = 60
+            pu.TextBoxAltezza.Text = "20"
+            pu.AddToolStripButton.PerformClick()
+            Assert.Equal(1, pu.ListView1.Items.Count)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub CombCurveUser_ModificaUnPeso()
         Dim c1 = Curva(20, 1), c2 = Curva(40, 1)
         Dim comb = Collega(New CombinazioneCurve)
@@ -446,6 +458,22 @@ Public Class EditoriTests
             Assert.True(su.EditToolStripButton.Enabled)
             Assert.False(su.GraficoToolStripButton.Enabled)
             Assert.False(su.CalcoliToolStripButton.Enabled)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub StatTcevUser_ModificaEAnnulla_RiportaIParametriDellaStatistica()
+        Dim tcev = Collega(New ElabTcev_Liv1 With {.Dati = NuovaStazione()})
+        Dim tu As New TcevUser
+        tu.SetData(tcev, _undo)
+        Using f = Ospita(tu)
+            Dim su = CType(tu.TabControl1.TabPages(0).Controls(0), StatTcevUser)
+            Dim ls As String = su.LsTextBox.Text
+            su.EditToolStripButton.PerformClick()
+            su.LsTextBox.Text = "0.5"
+            su.CancelToolStripButton.PerformClick()
+            Assert.Equal(ls, su.LsTextBox.Text)
             f.Close()
         End Using
     End Sub

@@ -19,6 +19,7 @@ Namespace Common
 #Region " Testi della stazione "
         ' Testi dei messaggi di undo e di stato della stazione: non sono nel repository, restano vuoti.
         Friend ReadOnly TestoCodiceStazione As String = String.Empty
+        Friend ReadOnly TestoBacino As String = String.Empty
         Friend ReadOnly TestoComune As String = String.Empty
         Friend ReadOnly TestoQuota As String = String.Empty
         Friend ReadOnly TestoLatitudine As String = String.Empty

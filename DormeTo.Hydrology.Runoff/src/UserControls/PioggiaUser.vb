@@ -277,9 +277,12 @@ Public Class PioggiaUser : Implements ICtrl
     Private Sub AddToolStripButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles AddToolStripButton.Click
         ErrorProvider1.Clear()
 
-        ' This assigns the field, not the property, so SetControlData and AddHandlers do not run
-        ' for a curve created here.
-        If Curva Is Nothing Then _Curva = New CurvaPioggia
+        ' This assigns the field, not the property, so SetControlData (which needs the curve's
+        ' undo reference) does not run for a curve created here; only its handlers are attached.
+        If Curva Is Nothing Then
+            _Curva = New CurvaPioggia
+            AddHandlers(False)
+        End If
 
         Dim inputDurata As Double = CType(Me.DurataNumericUpDown.Value, Double)
         Dim inputAltezza As Double = Helper.ReadDataFromControl(Me.TextBoxAltezza, nfi, ErrorProvider1)

@@ -221,6 +221,9 @@ Namespace UserControls
                     _stat.SetLiv2(Common.Helper.LeggiDouble(LsTextBox, _nfi, ErrorProvider1), Common.Helper.LeggiDouble(TsTextBox, _nfi, ErrorProvider1), Common.Helper.LeggiDouble(L1TextBox, _nfi, ErrorProvider1), "Ls=", False)
                 End If
                 LabelDescrParametri.Text = _stat.DescrReg
+            Else
+                ' Cancel shows the statistic's stored parameters again.
+                AggiornaDati()
             End If
             AbilitaModifica(False)
         End Sub
