@@ -52,6 +52,26 @@ Public Class ControlliTests
     End Sub
 
     <Fact>
+    Public Sub SerieUser_SerieVuota_IDecimaliDelValoreSiAprono()
+        Dim su As New SerieUser
+        Using f = Ospita(su)
+            su.SerieDati = New Serie(New List(Of Double), Nothing)
+            Dim aperti As Integer = 0
+            Using t As New Timer With {.Interval = 100}
+                AddHandler t.Tick, Sub()
+                                       For Each d In Application.OpenForms.OfType(Of Decimali).ToList()
+                                           aperti += 1 : d.Close()
+                                       Next
+                                   End Sub
+                t.Start()
+                su.DecDatoButton.PerformClick()
+            End Using
+            Assert.Equal(1, aperti)
+            f.Close()
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub ReadOnlySerieUser_OrdinaCrescente()
         Dim ro As New ReadOnlySerieUser
         Using f = Ospita(ro)

@@ -298,7 +298,10 @@ Partial Public Class SerieUser
         ElseIf sender Is DecAsimmetriaButton Then
             dialog = New Dialogs.Decimali(TipoCifreDecimali.Asimmetria, Double.Parse(SeventhDetailTextBox.Text, _numberFormat), _numberFormat)
         ElseIf sender Is DecDatoButton Then
-            dialog = New Dialogs.Decimali(TipoCifreDecimali.DatoSerie, Double.Parse(NameTextBox.Text, _numberFormat), _numberFormat)
+            ' The value box is empty while the series is: the dialog then shows 0.
+            Dim valore As Double
+            Double.TryParse(NameTextBox.Text, NumberStyles.Float, _numberFormat, valore)
+            dialog = New Dialogs.Decimali(TipoCifreDecimali.DatoSerie, valore, _numberFormat)
         ElseIf sender Is DecSommaButton Then
             dialog = New Dialogs.Decimali(TipoCifreDecimali.DatoSerie, Double.Parse(SommaTextBox.Text, _numberFormat), _numberFormat)
         End If
