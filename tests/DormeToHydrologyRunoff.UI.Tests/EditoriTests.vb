@@ -444,7 +444,7 @@ Public Class EditoriTests
     End Sub
 
     <Fact>
-    Public Sub StatTcev3User_NonCalcolata_DopoModificaEAnnulla_GraficoECalcoliRestanoSpenti()
+    Public Sub StatTcev3User_NonCalcolata_DopoModificaEAnnulla_RiportaIParametri_GraficoECalcoliRestanoSpenti()
         Dim liv3 = Collega(New ElabTcev_Liv3)
         Dim stat = liv3.AggiungiElaborazione(60)
         Dim tu As New Tcev3User
@@ -453,8 +453,11 @@ Public Class EditoriTests
             Dim su = CType(tu.TabControl1.TabPages(0).Controls(0), StatTcev3User)
             Assert.False(stat.IsCalcolato)
             Assert.False(su.GraficoToolStripButton.Enabled)
+            Dim ls As String = su.LsTextBox.Text
             su.EditToolStripButton.PerformClick()
+            su.LsTextBox.Text = "0.5"
             su.CancelToolStripButton.PerformClick()
+            Assert.Equal(ls, su.LsTextBox.Text)
             Assert.True(su.EditToolStripButton.Enabled)
             Assert.False(su.GraficoToolStripButton.Enabled)
             Assert.False(su.CalcoliToolStripButton.Enabled)

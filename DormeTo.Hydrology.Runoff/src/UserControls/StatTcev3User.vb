@@ -170,12 +170,14 @@ Public Class StatTcev3User
 
     Private Sub editToolStripButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConfirmToolStripButton.Click, CancelToolStripButton.Click
         If sender Is ConfirmToolStripButton Then
-            ' Confirm stores all four box values, including the mean. Cancel only leaves edit mode
-            ' without calling SetLiv3.
+            ' Confirm stores all four box values, including the mean. Cancel calls no SetLiv3 and
+            ' shows the stored parameters again.
             Me.statTcev3.SetLiv3(Helper.LeggiDouble(Me.LsTextBox, nfi, Me.ErrorProvider1), _
             Helper.LeggiDouble(Me.TsTextBox, nfi, Me.ErrorProvider1), Helper.LeggiDouble(Me.L1TextBox, nfi, Me.ErrorProvider1), _
             Helper.LeggiDouble(Me.MediaTextBox, nfi, Me.ErrorProvider1), "statisticaManuale", False)
             LabelDescrParametri.Text = Me.statTcev3.DescrReg
+        Else
+            AggiornaTextBox()
         End If
         Change_Status_Control(False)
     End Sub
