@@ -52,10 +52,14 @@ Public Class ControlliTests
     End Sub
 
     <Fact>
-    Public Sub SerieUser_SerieVuota_IDecimaliDelValoreSiAprono()
+    Public Sub SerieUserEReadOnly_SerieVuota_IDecimaliDelValoreSiAprono()
         Dim su As New SerieUser
+        Dim ro As New ReadOnlySerieUser
         Using f = Ospita(su)
+            f.Controls.Add(ro)
             su.SerieDati = New Serie(New List(Of Double), Nothing)
+            ro.SerieDati = New Serie(Nothing)
+            ro.AggiornaDati()
             Dim aperti As Integer = 0
             Using t As New Timer With {.Interval = 100}
                 AddHandler t.Tick, Sub()
@@ -65,8 +69,9 @@ Public Class ControlliTests
                                    End Sub
                 t.Start()
                 su.DecDatoButton.PerformClick()
+                ro.DecimalsDataButton.PerformClick()
             End Using
-            Assert.Equal(1, aperti)
+            Assert.Equal(2, aperti)
             f.Close()
         End Using
     End Sub

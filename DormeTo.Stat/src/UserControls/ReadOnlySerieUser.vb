@@ -93,7 +93,10 @@ Public Class ReadOnlySerieUser
         ElseIf sender Is DecimalsAsimmetriaButton Then
             cifreDecimali = New Dialogs.Decimali(Enums.TipoCifreDecimali.Asimmetria, Double.Parse(AsimmetriaTextBox.Text, m_nfRit), m_nfRit)
         ElseIf sender Is DecimalsDataButton Then
-            cifreDecimali = New Dialogs.Decimali(Enums.TipoCifreDecimali.DatoSerie, Double.Parse(CurrentTextBox.Text, m_nfRit), m_nfRit)
+            ' The current value box is empty while the series is: the dialog then shows 0.
+            Dim valore As Double
+            Double.TryParse(CurrentTextBox.Text, Globalization.NumberStyles.Float, m_nfRit, valore)
+            cifreDecimali = New Dialogs.Decimali(Enums.TipoCifreDecimali.DatoSerie, valore, m_nfRit)
         ElseIf sender Is DecimalsSumButton Then
             ' The sum uses the DatoSerie kind, so it shares nbDecDato with the current value and
             ' the list (see AggiornaDati).
